@@ -1,0 +1,57 @@
+Partial Class NF_Chief
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tbCTraitBlockNum1 As System.Windows.Forms.TextBox
+    Friend WithEvents tbCMisTraitDn As System.Windows.Forms.TextBox
+    Friend WithEvents tbCProfTraitDn As System.Windows.Forms.TextBox
+    Friend WithEvents tbCTacTraitDn As System.Windows.Forms.TextBox
+    Friend WithEvents tbCLeadTraitDn As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents coCTACTraitGd As System.Windows.Forms.ComboBox
+    Friend WithEvents coCMISTraitGd As System.Windows.Forms.ComboBox
+    Friend WithEvents coCPROFTraitGd As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCommentError10 As System.Windows.Forms.Label
+    Friend WithEvents lblCommentError7 As System.Windows.Forms.Label
+    Friend WithEvents lblCommentError4 As System.Windows.Forms.Label
+    Friend WithEvents lblCommentError1 As System.Windows.Forms.Label
+    Friend WithEvents tbCReportingSenior As System.Windows.Forms.TextBox
+    Friend WithEvents coCRSState As System.Windows.Forms.ComboBox
+    Friend WithEvents mbCRSZipCd As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbCRSCity As System.Windows.Forms.TextBox
+    Friend WithEvents tbCRSAddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbCRSAddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents mbCRSDSN As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mbCRSPhone As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbCRRSUIC As System.Windows.Forms.TextBox
+    Friend WithEvents tbCRRSCommand As System.Windows.Forms.TextBox
+    Friend WithEvents coCRRSGrade As System.Windows.Forms.ComboBox
+    Friend WithEvents tbCRRSMI As System.Windows.Forms.TextBox
+    Friend WithEvents tbCRRSFI As System.Windows.Forms.TextBox
+    Friend WithEvents tbCRRSLastName As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents cbCEO As System.Windows.Forms.TextBox
+    Friend WithEvents tbCTraitBlockNum5 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCommentError13 As System.Windows.Forms.Label
+    Friend WithEvents tbCEOTraitDn As System.Windows.Forms.TextBox
+    Friend WithEvents tbCTraitBlockDn5 As System.Windows.Forms.TextBox
+    Friend WithEvents tbCTraitBlockTitle5 As System.Windows.Forms.TextBox
+    Friend WithEvents cbCEODN3 As System.Windows.Forms.TextBox
+    Friend WithEvents cbCEODN2 As System.Windows.Forms.TextBox
+    Friend WithEvents cbCEODN1 As System.Windows.Forms.TextBox
+    Friend WithEvents coCEOTraitGd As System.Windows.Forms.ComboBox
+    Friend WithEvents cbCMil As System.Windows.Forms.TextBox
+    Friend WithEvents tbCTraitBlockNum7 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCommentError19 As System.Windows.Forms.Label
+    Friend WithEvents tbCMilTraitDn As System.Windows.Forms.TextBox
+    Friend WithEvents tbCTraitBlockDn7 As System.Windows.Forms.TextBox
+    Friend WithEvents tbCTraitBlockTitle7 As System.Windows.Forms.TextBox
+    Friend WithEvents cbCMILDN3 As System.Windows.Forms.TextBox
+    Friend WithEvents cbCMILDN2 As System.Windows.Forms.TextBox
+    Friend WithEvents cbCMILDN1 As System.Windows.Forms.TextBox
+End Class

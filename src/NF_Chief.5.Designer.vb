@@ -1,0 +1,53 @@
+Partial Class NF_Chief
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewChiefToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveChiefToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintFrontPageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintBackPageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoSummaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpellCheckToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ValidateReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InternetHelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutBelreBexToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tabCBack As System.Windows.Forms.TabPage
+    Friend WithEvents tbCRate As System.Windows.Forms.TextBox
+    Friend WithEvents tbCDesig2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbCFullName As System.Windows.Forms.TextBox
+    Friend WithEvents tbCSocSecNm As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label383 As System.Windows.Forms.Label
+    Friend WithEvents Label405 As System.Windows.Forms.Label
+    Friend WithEvents Label406 As System.Windows.Forms.Label
+    Friend WithEvents Label407 As System.Windows.Forms.Label
+    Friend WithEvents Label409 As System.Windows.Forms.Label
+    Friend WithEvents Label278 As System.Windows.Forms.Label
+    Friend WithEvents Label314 As System.Windows.Forms.Label
+    Friend WithEvents Label351 As System.Windows.Forms.Label
+    Friend WithEvents Label356 As System.Windows.Forms.Label
+    Friend WithEvents Label358 As System.Windows.Forms.Label
+    Friend WithEvents Label361 As System.Windows.Forms.Label
+    Friend WithEvents tbCCounselerLN As System.Windows.Forms.TextBox
+    Friend WithEvents tbCPrimaryDuty As System.Windows.Forms.TextBox
+    Friend WithEvents tbCDuties As System.Windows.Forms.TextBox
+    Friend WithEvents tbCRSUIC As System.Windows.Forms.TextBox
+    Friend WithEvents tbCRSTitle As System.Windows.Forms.TextBox
+    Friend WithEvents tbCRSDesig As System.Windows.Forms.TextBox
+    Friend WithEvents tbCRSLastName As System.Windows.Forms.TextBox
+    Friend WithEvents coCPhysicalReadiness2 As System.Windows.Forms.ComboBox
+    Friend WithEvents tbCShipStation As System.Windows.Forms.TextBox
+    Friend WithEvents coCRate As System.Windows.Forms.ComboBox
+    Friend WithEvents tbCDesig1 As System.Windows.Forms.TextBox
+    Friend WithEvents tbCUIC As System.Windows.Forms.TextBox
+    Friend WithEvents tbCLastName As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class NF_Eval
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbEEO2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEEO5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEEO4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEEO3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEEO1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label278 As System.Windows.Forms.Label
+    Friend WithEvents cbEEONOB As System.Windows.Forms.CheckBox
+    Friend WithEvents Label287 As System.Windows.Forms.Label
+    Friend WithEvents Label291 As System.Windows.Forms.Label
+    Friend WithEvents cbEQual2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEProf2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEQual5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEQual4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEQual3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEQual1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label292 As System.Windows.Forms.Label
+    Friend WithEvents cbEQualNOB As System.Windows.Forms.CheckBox
+    Friend WithEvents Label296 As System.Windows.Forms.Label
+    Friend WithEvents Label303 As System.Windows.Forms.Label
+    Friend WithEvents Label309 As System.Windows.Forms.Label
+    Friend WithEvents Label313 As System.Windows.Forms.Label
+    Friend WithEvents cbEProf5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEProf4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEProf3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbEProf1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label314 As System.Windows.Forms.Label
+    Friend WithEvents cbEProfNOB As System.Windows.Forms.CheckBox
+    Friend WithEvents Label320 As System.Windows.Forms.Label
+    Friend WithEvents Label329 As System.Windows.Forms.Label
+    Friend WithEvents Label338 As System.Windows.Forms.Label
+    Friend WithEvents Label344 As System.Windows.Forms.Label
+    Friend WithEvents Label346 As System.Windows.Forms.Label
+    Friend WithEvents Label349 As System.Windows.Forms.Label
+    Friend WithEvents Label351 As System.Windows.Forms.Label
+    Friend WithEvents Label354 As System.Windows.Forms.Label
+    Friend WithEvents Label356 As System.Windows.Forms.Label
+    Friend WithEvents Label358 As System.Windows.Forms.Label
+    Friend WithEvents Label360 As System.Windows.Forms.Label
+    Friend WithEvents Label361 As System.Windows.Forms.Label
+    Friend WithEvents tbECounseler As System.Windows.Forms.TextBox
+    Friend WithEvents tbEPrimaryDuty As System.Windows.Forms.TextBox
+    Friend WithEvents tbEDuties As System.Windows.Forms.TextBox
+    Friend WithEvents tbERSUIC As System.Windows.Forms.TextBox
+    Friend WithEvents tbERSTitle As System.Windows.Forms.TextBox
+    Friend WithEvents tbERSDesig As System.Windows.Forms.TextBox
+    Friend WithEvents tbERSGrade As System.Windows.Forms.TextBox
+    Friend WithEvents tbEReportingSenior As System.Windows.Forms.TextBox
+    Friend WithEvents tbEPhysicalReadiness As System.Windows.Forms.TextBox
+    Friend WithEvents tbEShipStation As System.Windows.Forms.TextBox
+    Friend WithEvents tbERate1 As System.Windows.Forms.TextBox
+    Friend WithEvents tbEDesig1 As System.Windows.Forms.TextBox
+    Friend WithEvents tbEUIC As System.Windows.Forms.TextBox
+    Friend WithEvents tbEName1 As System.Windows.Forms.TextBox
+End Class

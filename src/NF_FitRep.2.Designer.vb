@@ -1,0 +1,57 @@
+Partial Class NF_FitRep
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbFMIL4 As CheckBox
+    Friend WithEvents cbFMIL3 As CheckBox
+    Friend WithEvents cbFMIL1 As CheckBox
+    Friend WithEvents Label278 As Label
+    Friend WithEvents cbFMILNOB As CheckBox
+    Friend WithEvents Label287 As Label
+    Friend WithEvents Label291 As Label
+    Friend WithEvents cbFEO2 As CheckBox
+    Friend WithEvents cbFProf2 As CheckBox
+    Friend WithEvents cbFEO5 As CheckBox
+    Friend WithEvents cbFEO4 As CheckBox
+    Friend WithEvents cbFEO3 As CheckBox
+    Friend WithEvents cbFEO1 As CheckBox
+    Friend WithEvents Label292 As Label
+    Friend WithEvents cbFEONOB As CheckBox
+    Friend WithEvents Label313 As Label
+    Friend WithEvents cbFProf5 As CheckBox
+    Friend WithEvents cbFProf4 As CheckBox
+    Friend WithEvents cbFProf3 As CheckBox
+    Friend WithEvents cbFProf1 As CheckBox
+    Friend WithEvents Label314 As Label
+    Friend WithEvents cbFProfNOB As CheckBox
+    Friend WithEvents Label320 As Label
+    Friend WithEvents Label329 As Label
+    Friend WithEvents Label338 As Label
+    Friend WithEvents Label344 As Label
+    Friend WithEvents Label346 As Label
+    Friend WithEvents Label349 As Label
+    Friend WithEvents Label351 As Label
+    Friend WithEvents Label354 As Label
+    Friend WithEvents Label356 As Label
+    Friend WithEvents Label358 As Label
+    Friend WithEvents Label360 As Label
+    Friend WithEvents Label361 As Label
+    Friend WithEvents tbFCounseler As TextBox
+    Friend WithEvents tbFPrimaryDuty As TextBox
+    Friend WithEvents tbFDuties As TextBox
+    Friend WithEvents tbFRSUIC As TextBox
+    Friend WithEvents tbFRSTitle As TextBox
+    Friend WithEvents tbFRSDesig As TextBox
+    Friend WithEvents tbFRSGrade As TextBox
+    Friend WithEvents tbFReportingSenior As TextBox
+    Friend WithEvents tbFPhysicalReadiness As TextBox
+    Friend WithEvents tbFShipStation As TextBox
+    Friend WithEvents tbFRate1 As TextBox
+    Friend WithEvents tbFDesig1 As TextBox
+    Friend WithEvents tbFUIC As TextBox
+    Friend WithEvents tbFName1 As TextBox
+    Friend WithEvents tbFAchievements As TextBox
+    Friend WithEvents Label362 As Label
+    Friend WithEvents Label363 As Label
+    Friend WithEvents Label365 As Label
+    Friend WithEvents Label366 As Label
+End Class

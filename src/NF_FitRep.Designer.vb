@@ -1,0 +1,61 @@
+Partial Class NF_FitRep
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewFitRepToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveFitRepToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintFrontPageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintBackPageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoSummaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpellCheckToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ValidateReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InternetHelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutBelreBexToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+    Friend WithEvents tabFBack As System.Windows.Forms.TabPage
+    Friend WithEvents tbFRate2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbFDesig2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbFName2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbFSSN2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label383 As System.Windows.Forms.Label
+    Friend WithEvents Label405 As System.Windows.Forms.Label
+    Friend WithEvents Label406 As System.Windows.Forms.Label
+    Friend WithEvents Label407 As System.Windows.Forms.Label
+    Friend WithEvents Label409 As System.Windows.Forms.Label
+    Friend WithEvents Label212 As System.Windows.Forms.Label
+    Friend WithEvents Label222 As System.Windows.Forms.Label
+    Friend WithEvents cbFMIS2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label234 As System.Windows.Forms.Label
+    Friend WithEvents cbFMIS5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbFMIS4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbFMIS3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbFMIS1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label238 As System.Windows.Forms.Label
+    Friend WithEvents Label239 As System.Windows.Forms.Label
+    Friend WithEvents cbFMISNOB As System.Windows.Forms.CheckBox
+    Friend WithEvents Label248 As System.Windows.Forms.Label
+    Friend WithEvents Label249 As System.Windows.Forms.Label
+    Friend WithEvents cbFTeam2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbFTeam5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label257 As System.Windows.Forms.Label
+    Friend WithEvents cbFTeam4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbFTeam3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbFTeam1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label261 As System.Windows.Forms.Label
+    Friend WithEvents Label262 As System.Windows.Forms.Label
+    Friend WithEvents cbFTeamNOB As System.Windows.Forms.CheckBox
+    Friend WithEvents Label270 As System.Windows.Forms.Label
+    Friend WithEvents Label271 As System.Windows.Forms.Label
+    Friend WithEvents cbFMIL2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbFMIL5 As System.Windows.Forms.CheckBox
+End Class

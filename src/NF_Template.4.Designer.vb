@@ -1,0 +1,64 @@
+Partial Class NF_Template
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbTPA5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPA4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPA3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPA2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPA1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPANOB As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTMIL5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTMIL4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTMIL3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTMIL2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTMIL1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTMILNOB As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTEO5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTEO4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTEO3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTEO2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTEO1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTEONOB As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTQual5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTQual4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTQual3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTQual2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTQUAL1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTQUALNOB As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPROF5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPROF4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPROF3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPROF2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPROF1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPROFNOB As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPromRecNOB As System.Windows.Forms.CheckBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents tbTSummaryEP As System.Windows.Forms.TextBox
+    Friend WithEvents tbTSummaryMP As System.Windows.Forms.TextBox
+    Friend WithEvents tbTSummaryProm As System.Windows.Forms.TextBox
+    Friend WithEvents tbTSummaryProg As System.Windows.Forms.TextBox
+    Friend WithEvents tbTSummarySP As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents cbTRetentionNo As System.Windows.Forms.CheckBox
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents cbTRetentionYes As System.Windows.Forms.CheckBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents cbTPromRecEP As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPromRecMP As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPromRecProm As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPromRecProg As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTPromRecSP As System.Windows.Forms.CheckBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents tbTRSInfo As System.Windows.Forms.TextBox
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents cbTStatementNo As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTStatementYes As System.Windows.Forms.CheckBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,348 @@
+Partial Public Module PrintModule
+
+    ''' <summary>
+    ''' Draws only the fixed labels and rating-scale text of page 1; no entered data is printed
+    ''' here. It has the PrintPage handler shape but never touches ev.HasMorePages or ev.Cancel, so
+    ''' paging stays with the caller. Every position is an (x, y) point in the Graphics' current
+    ''' page units. Under the default unit of a print Graphics one unit is 1/100 inch, so x = 26
+    ''' lies 0.26 inch from the origin. Brushes.Black is a shared system brush and must not be
+    ''' disposed.
+    ''' </summary>
+    Public Sub NF_EvalPage1Text(sender As Object,
+         ev As System.Drawing.Printing.PrintPageEventArgs)
+
+        'E1-E6
+        ev.Graphics.DrawString("EVALUATION REPORT & COUNSELING RECORD (E1-E6)", UseTNRFont12, Brushes.Black, 38, 9, New StringFormat())
+        ' Each call passes a bare point with a default StringFormat, so the point is the top-left
+        ' of the text. Nothing wraps and nothing is clipped, so a longer label runs straight into
+        ' the next field. Header fields 1 to 4 share y = 36 and fields 6 to 9 share y = 68, a
+        ' 32-unit band per box row.
+        ev.Graphics.DrawString("1. Name (Last, First MI Suffix)", UseTNRFont8, Brushes.Black, 26, 36, New StringFormat())
+        ev.Graphics.DrawString("2. Rate/Rating", UseTNRFont8, Brushes.Black, 404, 36, New StringFormat())
+        ev.Graphics.DrawString("3. Desig", UseTNRFont8, Brushes.Black, 495, 36, New StringFormat())
+        ev.Graphics.DrawString("4. SSN", UseTNRFont8, Brushes.Black, 635, 36, New StringFormat())
+        ' Field 5 is a row of small option labels at y = 65. Its "5." stays at x = 26 like every
+        ' other field number on the left edge.
+        ev.Graphics.DrawString("5.", UseTNRFont7d5, Brushes.Black, 26, 65, New StringFormat())
+        ev.Graphics.DrawString("ACT", UseTNRFont7d5, Brushes.Black, 42, 65, New StringFormat())
+        ev.Graphics.DrawString("TAR", UseTNRFont7d5, Brushes.Black, 82, 65, New StringFormat())
+        ev.Graphics.DrawString("INACT", UseTNRFont7d5, Brushes.Black, 117, 65, New StringFormat())
+        ev.Graphics.DrawString("AT/ADSW/", UseTNRFont7d5, Brushes.Black, 153, 65, New StringFormat())
+        ' This is the second line of the "AT/ADSW/" label, 12 units lower (77 vs 65) and shifted
+        ' right to sit under its end. Moving that label means moving this one too.
+        ev.Graphics.DrawString("265", UseTNRFont7d5, Brushes.Black, 187, 77, New StringFormat())
+        ev.Graphics.DrawString("6. UIC", UseTNRFont8, Brushes.Black, 233, 68, New StringFormat())
+        ev.Graphics.DrawString("7. Ship/Station", UseTNRFont8, Brushes.Black, 303, 68, New StringFormat())
+        ev.Graphics.DrawString("8. Promotion Status", UseTNRFont8, Brushes.Black, 574, 68, New StringFormat())
+        ev.Graphics.DrawString("9. Date Reported", UseTNRFont8, Brushes.Black, 685, 68, New StringFormat())
+        ' "Occasion for Report" and "Period of Report" are group headings at y = 98. The numbered
+        ' options under them share y = 115.
+        ev.Graphics.DrawString("Occasion for Report", UseTNRFont8, Brushes.Black, 26, 98, New StringFormat())
+        ev.Graphics.DrawString("10. Periodic", UseTNRFont8, Brushes.Black, 26, 115, New StringFormat())
+        ev.Graphics.DrawString("Detachment", UseTNRFont8, Brushes.Black, 148, 103, New StringFormat())
+        ev.Graphics.DrawString("11. of Individual", UseTNRFont8, Brushes.Black, 132, 115, New StringFormat())
+        ev.Graphics.DrawString("Promotion/", UseTNRFont8, Brushes.Black, 282, 103, New StringFormat())
+        ev.Graphics.DrawString("12. Frocking", UseTNRFont8, Brushes.Black, 267, 115, New StringFormat())
+        ev.Graphics.DrawString("13. Special", UseTNRFont8, Brushes.Black, 393, 115, New StringFormat())
+        ev.Graphics.DrawString("Period of Report", UseTNRFont8, Brushes.Black, 497, 98, New StringFormat())
+        ev.Graphics.DrawString("14. From:", UseTNRFont8, Brushes.Black, 497, 115, New StringFormat())
+        ev.Graphics.DrawString("15. To:", UseTNRFont8, Brushes.Black, 645, 115, New StringFormat())
+        ev.Graphics.DrawString("16. Not Observed", UseTNRFont8, Brushes.Black, 26, 135, New StringFormat())
+        ' Continues "16. Not Observed" 11 units lower, indented to x = 42 to clear the "16. "
+        ' prefix.
+        ev.Graphics.DrawString("Report", UseTNRFont8, Brushes.Black, 42, 146, New StringFormat())
+        ev.Graphics.DrawString("Type of Report", UseTNRFont8, Brushes.Black, 130, 135, New StringFormat())
+        ' The Type of Report options sit 16 units below their heading (151 vs 135).
+        ev.Graphics.DrawString("17. Regular", UseTNRFont8, Brushes.Black, 143, 151, New StringFormat())
+        ev.Graphics.DrawString("18. Concurrent", UseTNRFont8, Brushes.Black, 270, 151, New StringFormat())
+        ev.Graphics.DrawString("20. Physical Readiness", UseTNRFont8, Brushes.Black, 497, 135, New StringFormat())
+        ev.Graphics.DrawString("21. Billet Subcategory (if any)", UseTNRFont8, Brushes.Black, 635, 135, New StringFormat())
+        ev.Graphics.DrawString("22. Reporting Senior (Last, FI MI)", UseTNRFont8, Brushes.Black, 26, 167, New StringFormat())
+        ev.Graphics.DrawString("23. Grade", UseTNRFont8, Brushes.Black, 234, 167, New StringFormat())
+        ev.Graphics.DrawString("24. Desig", UseTNRFont8, Brushes.Black, 304, 167, New StringFormat())
+        ev.Graphics.DrawString("25. Title", UseTNRFont8, Brushes.Black, 375, 167, New StringFormat())
+        ev.Graphics.DrawString("26. UIC", UseTNRFont8, Brushes.Black, 559, 167, New StringFormat())
+        ev.Graphics.DrawString("27. SSN", UseTNRFont8, Brushes.Black, 635, 167, New StringFormat())
+    ev.Graphics.DrawString("28. Command Employment and Command Achievements", UseTNRFont8, Brushes.Black, 26, 202, New StringFormat())
+    ev.Graphics.DrawString("29. Primary/Collateral/Watchstanding duties (Enter primary duty abbreviation in box)", UseTNRFont8, Brushes.Black, 26, 268, New StringFormat())
+        ' This note is split into two calls 10 units apart because DrawString with a point never
+        ' wraps. If the wording changes, the break between the two strings has to be moved by
+        ' hand.
+        ev.Graphics.DrawString("For Mid-term Counseling Use. (When completing EVAL,", UseTNRFont7d5, Brushes.Black, 26, 352, New StringFormat())
+    ev.Graphics.DrawString("enter 30 and 31 from counseling worksheet and sign 32.)", UseTNRFont7d5, Brushes.Black, 26, 362, New StringFormat())
+        ev.Graphics.DrawString("30. Date Counseled", UseTNRFont7d5, Brushes.Black, 274, 352, New StringFormat())
+        ev.Graphics.DrawString("31. Counselor", UseTNRFont7d5, Brushes.Black, 382, 352, New StringFormat())
+        ev.Graphics.DrawString("32. Signature of Individual Counseled", UseTNRFont7d5, Brushes.Black, 574, 352, New StringFormat())
+        ' The scale legend is one sentence split across two calls 11 units apart (387, 398).
+        ' Editing it means re-balancing the split so neither line runs past the right edge of the
+        ' boxes.
+        ev.Graphics.DrawString("PERFORMANCE TRAITS: 1.0 - Below standards/not progressing or UNSAT in any one standard; 2.0 - Does not yet meet all 3.0 standards; 3.0 - Meets all 3.0", UseTNRFont8, Brushes.Black, 26, 387, New StringFormat())
+        ev.Graphics.DrawString("standards; 4.0 - Exceeds most 3.0 standards; 5.0 - Meets overall criteria and most of the specific standards for 5.0. Standards are not all inclusive.", UseTNRFont8, Brushes.Black, 26, 398, New StringFormat())
+        ' Column heads of the trait grid, each value centred over its caption: "1.0*" at x = 203
+        ' over "Below Standards" at x = 177. Single-line captions use y = 421/434. The three-line
+        ' heads for 2.0 and 4.0 use 417/427/437 so they fill the same band.
+        ev.Graphics.DrawString("PERFORMANCE", UseTNRFont6d5, Brushes.Black, 36, 422, New StringFormat())
+    ev.Graphics.DrawString("TRAITS", UseTNRFont6d5, Brushes.Black, 55, 433, New StringFormat())
+    ev.Graphics.DrawString("1.0*", UseTNRFont6d5, Brushes.Black, 203, 421, New StringFormat())
+    ev.Graphics.DrawString("Below Standards", UseTNRFont6d5, Brushes.Black, 177, 434, New StringFormat())
+    ev.Graphics.DrawString("2.0", UseTNRFont6d5, Brushes.Black, 320, 417, New StringFormat())
+    ev.Graphics.DrawString("Pro-", UseTNRFont6d5, Brushes.Black, 317, 427, New StringFormat())
+    ev.Graphics.DrawString("gressing", UseTNRFont6d5, Brushes.Black, 310, 437, New StringFormat())
+    ev.Graphics.DrawString("3.0", UseTNRFont6d5, Brushes.Black, 435, 421, New StringFormat())
+    ev.Graphics.DrawString("Meets Standards", UseTNRFont6d5, Brushes.Black, 409, 434, New StringFormat())
+    ev.Graphics.DrawString("4.0", UseTNRFont6d5, Brushes.Black, 563, 417, New StringFormat())
+    ev.Graphics.DrawString("Above", UseTNRFont6d5, Brushes.Black, 555, 427, New StringFormat())
+    ev.Graphics.DrawString("Standards", UseTNRFont6d5, Brushes.Black, 548, 437, New StringFormat())
+    ev.Graphics.DrawString("5.0", UseTNRFont6d5, Brushes.Black, 679, 421, New StringFormat())
+    ev.Graphics.DrawString("Greatly Exceeds Standards", UseTNRFont6d5, Brushes.Black, 632, 434, New StringFormat())
+    ' Every trait block uses the same columns: trait name at x = 26, NOB at x = 69, 1.0 text at
+    ' 132, 2.0 marks at 305, 3.0 text at 359, 4.0 marks at 545, 5.0 text at 599. Each dash is
+    ' drawn 4 or 5 units left of the text it bullets (128/132, 355/359, 594/599). Rows inside a
+    ' block step 10 or 11 units.
+    ev.Graphics.DrawString("33.", UseTNRFont6d5, Brushes.Black, 26, 453, New StringFormat())
+    ev.Graphics.DrawString("PROFESSIONAL", UseTNRFont6d5, Brushes.Black, 26, 464, New StringFormat())
+    ev.Graphics.DrawString("KNOWLEDGE:", UseTNRFont6d5, Brushes.Black, 26, 475, New StringFormat())
+    ev.Graphics.DrawString("Technical knowledge", UseTNRFont6d5, Brushes.Black, 26, 486, New StringFormat())
+    ev.Graphics.DrawString("and practical application", UseTNRFont6d5, Brushes.Black, 26, 497, New StringFormat())
+    ' NOB is placed at an absolute y in every block (549, 664, 785, 900, 1016), not relative to
+    ' the block's top. Moving a block means moving its NOB label separately.
+    ev.Graphics.DrawString("NOB", UseTNRFont6d5, Brushes.Black, 69, 549, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 453, New StringFormat())
+    ' 1.0 text starts at x = 132 and must end before x = 305, where the 2.0 marks sit. Nothing
+    ' clips it, so a longer phrase overprints the marks.
+    ev.Graphics.DrawString("Marginal knowledge of rating, specialty", UseTNRFont6d5, Brushes.Black, 132, 453, New StringFormat())
+    ev.Graphics.DrawString("or job", UseTNRFont6d5, Brushes.Black, 132, 464, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 475, New StringFormat())
+    ev.Graphics.DrawString("Unable to apply knowledge to solve", UseTNRFont6d5, Brushes.Black, 132, 475, New StringFormat())
+    ev.Graphics.DrawString("routine problems", UseTNRFont6d5, Brushes.Black, 132, 486, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 497, New StringFormat())
+    ev.Graphics.DrawString("Fails to meet advancement/PQS", UseTNRFont6d5, Brushes.Black, 132, 497, New StringFormat())
+    ev.Graphics.DrawString("requirements", UseTNRFont6d5, Brushes.Black, 132, 508, New StringFormat())
+    ' The 2.0 and 4.0 columns carry only dashes, one per row of the neighbouring descriptions
+    ' (here y = 453, 475, 497, matching the three bullets in the 1.0 and 3.0 columns). Adding a
+    ' bullet to a description means adding matching marks here and at x = 545.
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 453, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 475, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 497, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 453, New StringFormat())
+    ' 3.0 text runs from x = 359 up to the 4.0 marks at x = 545, about 186 units.
+    ev.Graphics.DrawString("Strong working knowledge of rating,", UseTNRFont6d5, Brushes.Black, 359, 453, New StringFormat())
+    ev.Graphics.DrawString("specialty and job", UseTNRFont6d5, Brushes.Black, 359, 464, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 475, New StringFormat())
+    ev.Graphics.DrawString("Reliably applies knowledge to", UseTNRFont6d5, Brushes.Black, 359, 475, New StringFormat())
+    ev.Graphics.DrawString("accomplish tasks", UseTNRFont6d5, Brushes.Black, 359, 486, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 497, New StringFormat())
+    ev.Graphics.DrawString("Meets advancement/PQS requirements on", UseTNRFont6d5, Brushes.Black, 359, 497, New StringFormat())
+    ev.Graphics.DrawString("time", UseTNRFont6d5, Brushes.Black, 359, 508, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 453, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 475, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 497, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 453, New StringFormat())
+    ev.Graphics.DrawString("Recognized expert, sought out by all for", UseTNRFont6d5, Brushes.Black, 599, 453, New StringFormat())
+    ev.Graphics.DrawString("technical knowledge", UseTNRFont6d5, Brushes.Black, 599, 464, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 475, New StringFormat())
+    ev.Graphics.DrawString("Uses knowledge to solve complex", UseTNRFont6d5, Brushes.Black, 599, 475, New StringFormat())
+    ev.Graphics.DrawString("technical problems", UseTNRFont6d5, Brushes.Black, 599, 486, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 497, New StringFormat())
+    ev.Graphics.DrawString("Meets advancement/PQS requirements", UseTNRFont6d5, Brushes.Black, 599, 497, New StringFormat())
+    ev.Graphics.DrawString("early/with distinction", UseTNRFont6d5, Brushes.Black, 599, 508, New StringFormat())
+    ' Trait 34 starts 120 units below trait 33 (573 vs 453). Each block has its own absolute
+    ' coordinates with no shared offset, so shifting a block means editing every y in it.
+    ev.Graphics.DrawString("34.", UseTNRFont6d5, Brushes.Black, 26, 573, New StringFormat())
+    ev.Graphics.DrawString("QUALITY OF WORK:", UseTNRFont6d5, Brushes.Black, 26, 584, New StringFormat())
+    ev.Graphics.DrawString("Standard of work;", UseTNRFont6d5, Brushes.Black, 26, 595, New StringFormat())
+    ev.Graphics.DrawString("value of end product", UseTNRFont6d5, Brushes.Black, 26, 606, New StringFormat())
+    ev.Graphics.DrawString("NOB", UseTNRFont6d5, Brushes.Black, 69, 664, New StringFormat())
+    ' In this block each dash is drawn one unit above its text (573 vs 574). Keep the pair
+    ' together when moving a row.
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 573, New StringFormat())
+    ev.Graphics.DrawString("Needs excessive supervision", UseTNRFont6d5, Brushes.Black, 132, 574, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 583, New StringFormat())
+    ev.Graphics.DrawString("Product frequently needs rework", UseTNRFont6d5, Brushes.Black, 132, 584, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 593, New StringFormat())
+    ev.Graphics.DrawString("Wasteful of resources", UseTNRFont6d5, Brushes.Black, 132, 594, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 573, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 584, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 606, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 573, New StringFormat())
+    ev.Graphics.DrawString("Needs little supervision", UseTNRFont6d5, Brushes.Black, 359, 574, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 583, New StringFormat())
+    ev.Graphics.DrawString("Produces quality work", UseTNRFont6d5, Brushes.Black, 359, 584, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 593, New StringFormat())
+    ev.Graphics.DrawString("Few errors and resulting rework", UseTNRFont6d5, Brushes.Black, 359, 594, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 603, New StringFormat())
+    ev.Graphics.DrawString("Uses resources efficiently", UseTNRFont6d5, Brushes.Black, 359, 604, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 573, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 584, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 606, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 573, New StringFormat())
+    ev.Graphics.DrawString("Needs no supervision", UseTNRFont6d5, Brushes.Black, 599, 574, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 583, New StringFormat())
+    ev.Graphics.DrawString("Always produces exceptional work", UseTNRFont6d5, Brushes.Black, 599, 584, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 593, New StringFormat())
+    ev.Graphics.DrawString("No rework required", UseTNRFont6d5, Brushes.Black, 599, 594, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 603, New StringFormat())
+    ev.Graphics.DrawString("Maximizes resources", UseTNRFont6d5, Brushes.Black, 599, 604, New StringFormat())
+    ' Trait 35 is the tallest block. Its rows step 10 units, from y = 687 down to the NOB label at
+    ' 785.
+    ev.Graphics.DrawString("35.", UseTNRFont6d5, Brushes.Black, 26, 687, New StringFormat())
+    ev.Graphics.DrawString("COMMAND OR", UseTNRFont6d5, Brushes.Black, 26, 697, New StringFormat())
+    ev.Graphics.DrawString("ORGANIZATIONAL", UseTNRFont6d5, Brushes.Black, 26, 707, New StringFormat())
+    ev.Graphics.DrawString("CLIMATE:", UseTNRFont6d5, Brushes.Black, 26, 717, New StringFormat())
+    ev.Graphics.DrawString("Contributions to growth", UseTNRFont6d5, Brushes.Black, 26, 728, New StringFormat())
+    ev.Graphics.DrawString("and development,", UseTNRFont6d5, Brushes.Black, 26, 738, New StringFormat())
+    ev.Graphics.DrawString("human worth,", UseTNRFont6d5, Brushes.Black, 26, 748, New StringFormat())
+    ev.Graphics.DrawString("community", UseTNRFont6d5, Brushes.Black, 26, 758, New StringFormat())
+    ev.Graphics.DrawString("NOB", UseTNRFont6d5, Brushes.Black, 69, 785, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 687, New StringFormat())
+    ev.Graphics.DrawString("Actions counter to Navy's retention goals", UseTNRFont6d5, Brushes.Black, 132, 688, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 697, New StringFormat())
+    ev.Graphics.DrawString("Uninvolved with mentoring or professional", UseTNRFont6d5, Brushes.Black, 132, 698, New StringFormat())
+    ev.Graphics.DrawString("development of subordinates", UseTNRFont6d5, Brushes.Black, 132, 708, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 717, New StringFormat())
+    ev.Graphics.DrawString("Demonstrates behavior that stifles command or", UseTNRFont6d5, Brushes.Black, 132, 718, New StringFormat())
+    ev.Graphics.DrawString("work center success", UseTNRFont6d5, Brushes.Black, 132, 728, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 737, New StringFormat())
+    ev.Graphics.DrawString("Actions counter to good order and", UseTNRFont6d5, Brushes.Black, 132, 738, New StringFormat())
+    ev.Graphics.DrawString("discipline and negatively affect command/", UseTNRFont6d5, Brushes.Black, 132, 748, New StringFormat())
+    ev.Graphics.DrawString("organizational climate", UseTNRFont6d5, Brushes.Black, 132, 758, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 687, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 707, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 738, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 768, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 687, New StringFormat())
+    ' This column's text switches to UseTNRFont6 while its dashes stay on UseTNRFont6d5. The lines
+    ' are longer here and still have to end before the 4.0 marks at x = 545.
+    ev.Graphics.DrawString("Positive leadership supports Navy's increased", UseTNRFont6, Brushes.Black, 359, 687, New StringFormat())
+    ev.Graphics.DrawString("retention goals. Active in decreasing attrition", UseTNRFont6, Brushes.Black, 359, 697, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 707, New StringFormat())
+    ev.Graphics.DrawString("Actions adequately encourage/support", UseTNRFont6, Brushes.Black, 359, 707, New StringFormat())
+    ev.Graphics.DrawString("subordinates' personal/professional growth", UseTNRFont6, Brushes.Black, 359, 717, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 727, New StringFormat())
+    ev.Graphics.DrawString("Fosters an atmosphere conducive to personal", UseTNRFont6, Brushes.Black, 359, 727, New StringFormat())
+    ev.Graphics.DrawString("and team success", UseTNRFont6, Brushes.Black, 359, 737, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 747, New StringFormat())
+    ev.Graphics.DrawString("Appreciates contributions of Navy personnel.", UseTNRFont6, Brushes.Black, 359, 747, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 747, New StringFormat())
+    ev.Graphics.DrawString("Personnel. Positive influence on command climate", UseTNRFont6, Brushes.Black, 359, 757, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 767, New StringFormat())
+    ev.Graphics.DrawString("Actions contribute to good order and discipline", UseTNRFont6, Brushes.Black, 359, 767, New StringFormat())
+    ev.Graphics.DrawString("and positively improves command/", UseTNRFont6, Brushes.Black, 359, 777, New StringFormat())
+    ev.Graphics.DrawString("organizational climate", UseTNRFont6, Brushes.Black, 359, 787, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 687, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 707, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 738, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 768, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 687, New StringFormat())
+    ' 5.0 text starts at x = 599 and has no column to its right. Its only limit is the printable
+    ' width of the page.
+    ev.Graphics.DrawString("Measurably contributes to Navy's increased", UseTNRFont6d5, Brushes.Black, 599, 687, New StringFormat())
+    ev.Graphics.DrawString("retention and reduced attrition objectives", UseTNRFont6d5, Brushes.Black, 599, 697, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 707, New StringFormat())
+    ev.Graphics.DrawString("Proactive leader/exemplary mentor. Involved", UseTNRFont6d5, Brushes.Black, 599, 707, New StringFormat())
+    ev.Graphics.DrawString("in subordinates' personal development leading", UseTNRFont6d5, Brushes.Black, 599, 717, New StringFormat())
+    ev.Graphics.DrawString("to professional growth/sustained commitment", UseTNRFont6d5, Brushes.Black, 599, 727, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 738, New StringFormat())
+    ev.Graphics.DrawString("Initiates support programs for military,", UseTNRFont6d5, Brushes.Black, 599, 738, New StringFormat())
+    ev.Graphics.DrawString("civilian, and families to achieve exceptional", UseTNRFont6d5, Brushes.Black, 599, 748, New StringFormat())
+    ev.Graphics.DrawString("command and organizational climate", UseTNRFont6d5, Brushes.Black, 599, 758, New StringFormat())
+    ev.Graphics.DrawString("36.", UseTNRFont6d5, Brushes.Black, 26, 809, New StringFormat())
+    ev.Graphics.DrawString("MILITARY BEARING/", UseTNRFont6d5, Brushes.Black, 26, 819, New StringFormat())
+    ev.Graphics.DrawString("CHARACTER:", UseTNRFont6d5, Brushes.Black, 26, 829, New StringFormat())
+    ev.Graphics.DrawString("Appearance, conduct,", UseTNRFont6d5, Brushes.Black, 26, 840, New StringFormat())
+    ev.Graphics.DrawString("physical fitness,", UseTNRFont6d5, Brushes.Black, 26, 850, New StringFormat())
+    ev.Graphics.DrawString("adherance to Navy Core", UseTNRFont6d5, Brushes.Black, 26, 860, New StringFormat())
+    ev.Graphics.DrawString("Values", UseTNRFont6d5, Brushes.Black, 26, 870, New StringFormat())
+    ev.Graphics.DrawString("NOB", UseTNRFont6d5, Brushes.Black, 69, 900, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 809, New StringFormat())
+    ev.Graphics.DrawString("Consistent unsatisfactory appearance", UseTNRFont6d5, Brushes.Black, 132, 809, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 819, New StringFormat())
+    ev.Graphics.DrawString("Poor self-control; conduct resulting in", UseTNRFont6d5, Brushes.Black, 132, 819, New StringFormat())
+    ev.Graphics.DrawString("disciplinary action", UseTNRFont6d5, Brushes.Black, 132, 829, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 840, New StringFormat())
+    ev.Graphics.DrawString("Unable to meet one or more physical", UseTNRFont6d5, Brushes.Black, 132, 840, New StringFormat())
+    ev.Graphics.DrawString("readiness standards", UseTNRFont6d5, Brushes.Black, 132, 850, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 860, New StringFormat())
+    ev.Graphics.DrawString("Fails to live up to one or more Navy", UseTNRFont6d5, Brushes.Black, 132, 860, New StringFormat())
+    ev.Graphics.DrawString("Core Values: HONOR, COURAGE,", UseTNRFont6d5, Brushes.Black, 132, 870, New StringFormat())
+    ev.Graphics.DrawString("COMMITMENT", UseTNRFont6d5, Brushes.Black, 132, 880, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 809, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 819, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 840, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 860, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 809, New StringFormat())
+    ev.Graphics.DrawString("Excellent personal appearance", UseTNRFont6d5, Brushes.Black, 359, 809, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 819, New StringFormat())
+    ev.Graphics.DrawString("Excellent conduct; conscientiously", UseTNRFont6d5, Brushes.Black, 359, 819, New StringFormat())
+    ev.Graphics.DrawString("complies with regulations", UseTNRFont6d5, Brushes.Black, 359, 829, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 840, New StringFormat())
+    ev.Graphics.DrawString("Complies with physical readiness", UseTNRFont6d5, Brushes.Black, 359, 840, New StringFormat())
+    ev.Graphics.DrawString("program", UseTNRFont6d5, Brushes.Black, 359, 850, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 860, New StringFormat())
+    ev.Graphics.DrawString("Always lives up to Navy Core Values:", UseTNRFont6d5, Brushes.Black, 359, 860, New StringFormat())
+    ev.Graphics.DrawString("HONOR, COURAGE, COMMITMENT", UseTNRFont6d5, Brushes.Black, 359, 870, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 809, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 819, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 840, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 860, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 809, New StringFormat())
+    ' Here the 5.0 rows step 10 units (810, 820, 830, 840), each one unit below its dash. That is
+    ' tighter than the 3.0 column of the same block, so these rows do not line up across columns.
+    ev.Graphics.DrawString("Exemplary personal appearance", UseTNRFont6d5, Brushes.Black, 599, 810, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 819, New StringFormat())
+    ev.Graphics.DrawString("Model of conduct, on and off duty", UseTNRFont6d5, Brushes.Black, 599, 820, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 829, New StringFormat())
+    ev.Graphics.DrawString("A leader in physical readiness", UseTNRFont6d5, Brushes.Black, 599, 830, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 839, New StringFormat())
+    ev.Graphics.DrawString("Exemplifies Navy Core Values:", UseTNRFont6d5, Brushes.Black, 599, 840, New StringFormat())
+    ev.Graphics.DrawString("HONOR, COURAGE, COMMITMENT", UseTNRFont6d5, Brushes.Black, 599, 850, New StringFormat())
+    ' Trait 37 is the last block. Its NOB at y = 1016 leaves 24 units above the footer at y =
+    ' 1040.
+    ev.Graphics.DrawString("37.", UseTNRFont6d5, Brushes.Black, 26, 926, New StringFormat())
+    ev.Graphics.DrawString("PERSONAL JOB", UseTNRFont6d5, Brushes.Black, 26, 936, New StringFormat())
+    ev.Graphics.DrawString("ACCOMPLISHMENT/", UseTNRFont6d5, Brushes.Black, 26, 946, New StringFormat())
+    ev.Graphics.DrawString("INITIATIVE:", UseTNRFont6d5, Brushes.Black, 26, 956, New StringFormat())
+    ev.Graphics.DrawString("Responsibility, quantity", UseTNRFont6d5, Brushes.Black, 26, 966, New StringFormat())
+    ev.Graphics.DrawString("of work", UseTNRFont6d5, Brushes.Black, 26, 976, New StringFormat())
+    ev.Graphics.DrawString("NOB", UseTNRFont6d5, Brushes.Black, 69, 1016, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 926, New StringFormat())
+    ev.Graphics.DrawString("Needs prodding to attain qualification", UseTNRFont6d5, Brushes.Black, 132, 927, New StringFormat())
+    ev.Graphics.DrawString("or finish job", UseTNRFont6d5, Brushes.Black, 132, 937, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 946, New StringFormat())
+    ev.Graphics.DrawString("Prioritizes poorly", UseTNRFont6d5, Brushes.Black, 132, 947, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 128, 956, New StringFormat())
+    ev.Graphics.DrawString("Avoids responsibility", UseTNRFont6d5, Brushes.Black, 132, 957, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 926, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 956, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 305, 976, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 926, New StringFormat())
+    ev.Graphics.DrawString("Productive and motivated. Completes", UseTNRFont6d5, Brushes.Black, 359, 927, New StringFormat())
+    ev.Graphics.DrawString("tasks and qualifications fully and on", UseTNRFont6d5, Brushes.Black, 359, 937, New StringFormat())
+    ev.Graphics.DrawString("time", UseTNRFont6d5, Brushes.Black, 359, 947, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 956, New StringFormat())
+    ev.Graphics.DrawString("Plans/prioritizes effectively", UseTNRFont6d5, Brushes.Black, 359, 957, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 966, New StringFormat())
+    ev.Graphics.DrawString("Reliable, dependable, willingly accepts", UseTNRFont6d5, Brushes.Black, 359, 967, New StringFormat())
+    ev.Graphics.DrawString("responsibility", UseTNRFont6d5, Brushes.Black, 359, 977, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 926, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 956, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 545, 976, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 926, New StringFormat())
+    ev.Graphics.DrawString("Energetic self-starter. Completes tasks or", UseTNRFont6d5, Brushes.Black, 599, 926, New StringFormat())
+    ev.Graphics.DrawString("qualifications early, far better than", UseTNRFont6d5, Brushes.Black, 599, 936, New StringFormat())
+    ev.Graphics.DrawString("expected", UseTNRFont6d5, Brushes.Black, 599, 946, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 956, New StringFormat())
+    ev.Graphics.DrawString("Plans/prioritizes wisely and with", UseTNRFont6d5, Brushes.Black, 599, 956, New StringFormat())
+    ev.Graphics.DrawString("exceptional foresight", UseTNRFont6d5, Brushes.Black, 599, 966, New StringFormat())
+    ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 594, 976, New StringFormat())
+    ev.Graphics.DrawString("Seeks extra responsibility and takes on", UseTNRFont6d5, Brushes.Black, 599, 976, New StringFormat())
+    ev.Graphics.DrawString("the hardest jobs", UseTNRFont6d5, Brushes.Black, 599, 986, New StringFormat())
+    ' The footer at y = 1040, 10.4 inches down under the default 1/100-inch unit, is the lowest
+    ' text on the page. The two footer strings share that y and sit side by side at x = 27 and x =
+    ' 339.
+    ev.Graphics.DrawString("NAVPERS 1616/26 (REV 05-2025)", UseTNRFont8, Brushes.Black, 27, 1040, New StringFormat())
+        ev.Graphics.DrawString("CUI When Filled In - Previous Editions are Obsolete", UseTNRFont8, Brushes.Black, 339, 1040, New StringFormat())
+
+    End Sub
+
+End Module
