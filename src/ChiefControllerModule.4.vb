@@ -330,7 +330,7 @@ Partial Module ChiefControllerModule
                 cmbgrade = New RankRateClass
                 ' The grade is looked up from the rate written to tbCRate earlier. With no match,
                 ' tbCMbrGrade keeps its previous text.
-                cmbgrade = rankRateArray.Find(Function(xx) xx.Rate = cRate)
+                cmbgrade = rankRateArray.Find(Function(xx) xx.RankRate = cRate)
                 If IsNothing(cmbgrade) = False Then NF_Chief.tbCMbrGrade.Text = cmbgrade.Grade
                 ' Needs both the grade and the parent already on the form, so it must stay after
                 ' those assignments.

@@ -139,11 +139,11 @@ Partial Module ChiefControllerModule
 				Dim thisPerformBlocks As New PerformBlockClass
 
 				thisPerformBlocks = performBlockArray.Find(Function(performs)
-															   ' A description row is keyed by the grade followed
-															   ' by "6" plus the trait name, so for grade 4 the
-															   ' lookup is "46" with "Lead".
-															   Return performs.PerformLine = CStr(rdr("lead")) & "6" AndAlso
-						  performs.CriteriaLine = "Lead"
+															   ' A description row is keyed by the grade value
+															   ' with ".0" and the trait name, so for grade 4 the
+															   ' lookup is "4.0" with "Lead".
+															   Return performs.PerformVal = CStr(rdr("lead")) & ".0" AndAlso
+						  performs.PerformTrt = "Lead"
 														   End Function)
 				NF_Chief.tbCLeadTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
@@ -153,8 +153,8 @@ Partial Module ChiefControllerModule
 				Dim thisPerformBlocks As New PerformBlockClass
 
 				thisPerformBlocks = performBlockArray.Find(Function(performs)
-															   Return performs.PerformLine = rdr("tac") & "6" AndAlso
-			performs.CriteriaLine = "TAC"
+															   Return performs.PerformVal = rdr("tac") & ".0" AndAlso
+			performs.PerformTrt = "TAC"
 														   End Function)
 				NF_Chief.tbCTacTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
@@ -164,8 +164,8 @@ Partial Module ChiefControllerModule
 				Dim thisPerformBlocks As New PerformBlockClass
 
 				thisPerformBlocks = performBlockArray.Find(Function(performs)
-															   Return performs.PerformLine = rdr("prof") & "6" AndAlso
-					  performs.CriteriaLine = "PROF"
+															   Return performs.PerformVal = rdr("prof") & ".0" AndAlso
+					  performs.PerformTrt = "PROF"
 														   End Function)
 				NF_Chief.tbCProfTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
@@ -175,8 +175,8 @@ Partial Module ChiefControllerModule
 				Dim thisPerformBlocks As New PerformBlockClass
 
 				thisPerformBlocks = performBlockArray.Find(Function(performs)
-															   Return performs.PerformLine = rdr("mis") & "6" AndAlso
-					  performs.CriteriaLine = "MIS"
+															   Return performs.PerformVal = rdr("mis") & ".0" AndAlso
+					  performs.PerformTrt = "MIS"
 														   End Function)
 				NF_Chief.tbCMisTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
@@ -186,8 +186,8 @@ Partial Module ChiefControllerModule
 				Dim thisPerformBlocks As New PerformBlockClass
 
 				thisPerformBlocks = performBlockArray.Find(Function(performs)
-															   Return performs.PerformLine = rdr("eo") & "6" AndAlso
-					  performs.CriteriaLine = "EO"
+															   Return performs.PerformVal = rdr("eo") & ".0" AndAlso
+					  performs.PerformTrt = "EO"
 														   End Function)
 				NF_Chief.tbCEOTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
@@ -197,8 +197,8 @@ Partial Module ChiefControllerModule
 				Dim thisPerformBlocks As New PerformBlockClass
 
 				thisPerformBlocks = performBlockArray.Find(Function(performs)
-															   Return performs.PerformLine = rdr("team") & "6" AndAlso
-					  performs.CriteriaLine = "TEAM"
+															   Return performs.PerformVal = rdr("team") & ".0" AndAlso
+					  performs.PerformTrt = "TEAM"
 														   End Function)
 				NF_Chief.tbCTeamTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
@@ -208,8 +208,8 @@ Partial Module ChiefControllerModule
 				Dim thisPerformBlocks As New PerformBlockClass
 
 				thisPerformBlocks = performBlockArray.Find(Function(performs)
-															   Return performs.PerformLine = rdr("mil") & "6" AndAlso
-					  performs.CriteriaLine = "MIL"
+															   Return performs.PerformVal = rdr("mil") & ".0" AndAlso
+					  performs.PerformTrt = "MIL"
 														   End Function)
 				NF_Chief.tbCMilTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
@@ -240,7 +240,7 @@ Partial Module ChiefControllerModule
 			If Not IsDBNull(rdr("promotionrecom")) Then
 				' The stored recommendation is matched on PromotionLine, and the combo is then
 				' selected by the description text, not by index.
-				Dim thispromrecom As PromRecomClass = promRecomArray.Find(Function(promrecom) promrecom.PromotionLine = CStr(rdr("promotionrecom")))
+				Dim thispromrecom As PromRecomClass = promRecomArray.Find(Function(promrecom) promrecom.PromotionVal = CStr(rdr("promotionrecom")))
 				If thispromrecom.PromotionDn Is Nothing Then
 					' With no description, the selection is cleared, so no earlier choice is left
 					' showing.
@@ -269,7 +269,7 @@ Partial Module ChiefControllerModule
 			Dim sessionRate As String = NF_Chief.tbCRate.Text
 			Dim sessionGrade As New RankRateClass
 
-			sessionGrade = rankRateArray.Find(Function(rankRate) rankRate.Rate = sessionRate)
+			sessionGrade = rankRateArray.Find(Function(rankRate) rankRate.RankRate = sessionRate)
 
 			If Not sessionGrade Is Nothing Then
 				NF_Chief.tbCMbrGrade.Text = sessionGrade.Grade

@@ -77,7 +77,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCLEADTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTitle = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
             tbCLeadTraitDn.Text = thePerformBlockClass.PerformDn
             cbCLead.Text = thePerformBlockClass.PerformVal
         End If
@@ -97,7 +97,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCTACTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTitle = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
             tbCTacTraitDn.Text = thePerformBlockClass.PerformDn
             cbCTac.Text = thePerformBlockClass.PerformVal
         End If
@@ -115,7 +115,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCPROFTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTitle = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
             tbCProfTraitDn.Text = thePerformBlockClass.PerformDn
             cbCProf.Text = thePerformBlockClass.PerformVal
         End If
@@ -133,7 +133,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCMISTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTitle = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
             tbCMisTraitDn.Text = thePerformBlockClass.PerformDn
             cbCMis.Text = thePerformBlockClass.PerformVal
         End If
@@ -151,7 +151,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCEOTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTitle = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
             tbCEOTraitDn.Text = thePerformBlockClass.PerformDn
             cbCEO.Text = thePerformBlockClass.PerformVal
         End If
@@ -169,7 +169,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCTEAMTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTitle = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
             tbCTeamTraitDn.Text = thePerformBlockClass.PerformDn
             cbCTeam.Text = thePerformBlockClass.PerformVal
         End If
@@ -187,7 +187,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCMILTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTitle = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
             tbCMilTraitDn.Text = thePerformBlockClass.PerformDn
             cbCMil.Text = thePerformBlockClass.PerformVal
         End If

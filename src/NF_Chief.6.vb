@@ -3,11 +3,6 @@ Imports System.Text.RegularExpressions
 Partial Public Class NF_Chief
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Edit-control message that returns the number of lines in a multiline text box.
-    ''' </summary>
-    Private Const EM_GETLINECOUNT As Integer = &HBA
-
     Private Sub TbCRSAddress1_Leave(sender As Object, e As EventArgs) Handles tbCRSAddress1.Leave
         ' Uppercasing and trimming must happen before the rebuild below so that the combined
         ' address gets the normalised text.

@@ -68,22 +68,7 @@ Partial Public Class NF_Chief
 
     ' Declare private constants for the maximum number of lines that will fit into a comments block
     ' on a report form.
-    Private ReadOnly EM_LINEINDEX As Integer
-    ''' <summary>
-    ''' Sends a message straight to a control's window handle and waits for the result. All four
-    ''' arguments are IntPtr, so pass IntPtr.Zero for unused parameters and, under Option Strict,
-    ''' convert the return value explicitly with ToInt32. Reading a control's Handle to pass here
-    ''' creates its window if it does not exist yet. No strings cross this call, so CharSet has no
-    ''' effect on marshaling, and SetLastError lets Marshal.GetLastWin32Error report a failure
-    ''' afterwards.
-    ''' </summary>
-    <System.Runtime.InteropServices.DllImport("user32.dll", EntryPoint:="SendMessage", CharSet:=System.Runtime.InteropServices.CharSet.Auto, SetLastError:=True)>
-    Private Shared Function SendMessage(
-                  ByVal hWnd As IntPtr,
-                  ByVal theMsg As Integer,
-                  ByVal wParam As IntPtr,
-                  ByVal lParam As IntPtr) As IntPtr
-    End Function
+    Private Const EM_LINEINDEX As Integer = &HBB
 
     ''' <summary>
     ''' This Win32 edit-control message returns the number of lines the multiline box displays. That

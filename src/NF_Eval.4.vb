@@ -3,18 +3,6 @@ Partial Public Class NF_Eval
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Win32 edit-control messages. EM_LINEINDEX returns the character offset where a zero-based
-    ''' line starts. EM_GETLINECOUNT returns the number of lines the control holds, which is at
-    ''' least 1 even when it is empty.
-    ''' </summary>
-    Const EM_LINEINDEX As Integer = &HBB&
-    Const EM_GETLINECOUNT As Integer = &HBA&
-    Private Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr,
-                       ByVal theMsg As Integer,
-                       ByVal wParam As IntPtr,
-                       ByVal lParam As IntPtr) As IntPtr
-
-    ''' <summary>
     ''' The promotion recommendations are mutually exclusive, so this box clears the others first.
     ''' The summary counts always come from NF_Main's totals, plus one only for the box that is
     ''' checked. For example, tbPromPG "3" shows 4 when checked and 3 when unchecked. Each NF_Main

@@ -58,18 +58,6 @@ Partial Public Class NF_Eval
     Private Const EM_GETLINECOUNT As Integer = &HBA
 #End Region
 
-    ' Win32 functions
-#Region "Win32 Functions"
-    ''' <summary>
-    ''' Declare Auto binds to the wide-character SendMessageW on current Windows. Every argument is
-    ''' an IntPtr, so character set marshalling does not matter, and IntPtr follows the process
-    ''' pointer size, so the same declaration works in 32-bit and 64-bit runs. The call is
-    ''' synchronous: it returns only after the target window procedure has handled the message. Pass
-    ''' a control's Handle as hWnd; reading Handle creates the window if it does not exist yet.
-    ''' </summary>
-    Private Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal theMsg As Int32, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
-#End Region
-
     ' Local variables  
     Dim DataHasChanged As Boolean
 

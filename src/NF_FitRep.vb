@@ -34,15 +34,4 @@ Partial Public Class NF_FitRep
     ''' </summary>
     Private DataHasChanged As Boolean
 
-    ''' <summary>
-    ''' Auto lets the runtime bind to the Unicode entry point, SendMessageW, on current Windows.
-    ''' wParam, lParam and the result are IntPtr so they are pointer-sized under both 32-bit and
-    ''' 64-bit processes. Declaring them Integer would truncate on 64-bit. The call is synchronous:
-    ''' it runs the control's window procedure and returns only when that finishes, so it must be
-    ''' made on the thread that owns the control. hWnd is normally a control's Handle, and reading
-    ''' Handle creates the window if it does not exist yet. Convert the result with ToInt32 for line
-    ''' counts and indexes.
-    ''' </summary>
-    Private Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal theMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
-
 End Class

@@ -93,15 +93,4 @@ Partial Public Class NF_Template
     ''' </summary>
     Public ReadOnly templateCommentLineMax As Integer
 
-    ''' <summary>
-    ''' CharSet.Auto binds to the Unicode SendMessageW on current Windows. The IntPtr parameters and
-    ''' result keep the call correct in both 32-bit and 64-bit processes, so convert the result with
-    ''' ToInt32 before using it as a count or index. SetLastError lets Marshal.GetLastWin32Error
-    ''' report the failure code. The call blocks until the thread that owns hWnd processes the
-    ''' message. Reading Control.Handle to pass it creates the window if it does not exist yet.
-    ''' </summary>
-    <DllImport("user32.dll", EntryPoint:="SendMessage", CharSet:=CharSet.Auto, SetLastError:=True)>
-    Private Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal theMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
-
-    End Function
 End Class

@@ -28,11 +28,15 @@ Partial Public Module PrintModule
 #Region "Evaluation Page 1"
 
     ''' <summary>
+    ''' The report row being printed, which the trait predicates below read.
+    ''' </summary>
+    Private RS_NFRecords As OleDbDataReader
+
+    ''' <summary>
     ''' PrintPage handler that draws page 1 only, for the report whose id is typed in
     ''' NF_Main.tbRptId. If DBPath is empty nothing is drawn, and the page comes out blank.
     ''' </summary>
     Public Sub NF_ChiefPage1Data(ByVal sender As System.Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
-        Dim RS_NFRecords As OleDbDataReader
 
         Dim CN_NFEvaluation_Database As OleDbConnectionStringBuilder
         Dim NavyFitnessConnection As OleDbConnection
@@ -415,6 +419,22 @@ Partial Public Module PrintModule
             NavyFitnessConnection = Nothing
         End If
     End Sub
+
+    Private Function LeadFunct(ByVal thisBlock As PerformBlockClass) As Boolean
+        Return thisBlock.PerformTrt = "Lead" AndAlso thisBlock.PerformVal = RS_NFRecords.Item("lead")
+    End Function
+
+    Private Function TacticalFunct(ByVal thisBlock As PerformBlockClass) As Boolean
+        Return thisBlock.PerformTrt = "TAC" AndAlso thisBlock.PerformVal = RS_NFRecords.Item("tac")
+    End Function
+
+    Private Function ProfessionalFunct(ByVal thisBlock As PerformBlockClass) As Boolean
+        Return thisBlock.PerformTrt = "PROF" AndAlso thisBlock.PerformVal = RS_NFRecords.Item("prof")
+    End Function
+
+    Private Function MiscellaneousFunct(ByVal thisBlock As PerformBlockClass) As Boolean
+        Return thisBlock.PerformTrt = "MIS" AndAlso thisBlock.PerformVal = RS_NFRecords.Item("mis")
+    End Function
 
 #End Region
 

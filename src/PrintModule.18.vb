@@ -98,7 +98,7 @@ Partial Public Module PrintModule
             If Not IsDBNull(cl("eo")) Then
                 ' The stored trait value is used both as the PerformId to look up and, below, as
                 ' the number summed into the average.
-                br = performBlockArray.Find(Function(p) p.PerformId = CInt(cl("eo")))
+                br = performBlockArray.Find(Function(p) p.PerformVal = CInt(cl("eo")))
                 ev.Graphics.DrawString(br.PerformGd, UseTNRFont8fB, Brushes.Black, 176, g(4) + 8, New StringFormat())
                 ev.Graphics.DrawString(br.PerformDn, UseTNRFont6, Brushes.Black, New RectangleF(176, g(4) + 23, 155, g(5) - g(4) - 23))
                 ev.Graphics.DrawString(br.PerformVal, UseTNRFont10fB, Brushes.Black, 308, g(5) - 20, New StringFormat())
@@ -119,7 +119,7 @@ Partial Public Module PrintModule
             End If
 
             If Not IsDBNull(cl("team")) Then
-                br = performBlockArray.Find(Function(p) p.PerformId = CInt(cl("team")))
+                br = performBlockArray.Find(Function(p) p.PerformVal = CInt(cl("team")))
                 ev.Graphics.DrawString(br.PerformGd, UseTNRFont8fB, Brushes.Black, 176, g(5) + 8, New StringFormat())
                 ev.Graphics.DrawString(br.PerformDn, UseTNRFont6, Brushes.Black, New RectangleF(176, g(5) + 23, 155, g(6) - g(5) - 23))
                 ev.Graphics.DrawString(br.PerformVal, UseTNRFont10fB, Brushes.Black, 308, g(6) - 20, New StringFormat())
@@ -138,7 +138,7 @@ Partial Public Module PrintModule
             End If
 
             If Not IsDBNull(cl("mil")) Then
-                br = performBlockArray.Find(Function(p) p.PerformId = CInt(cl("mil")))
+                br = performBlockArray.Find(Function(p) p.PerformVal = CInt(cl("mil")))
                 ev.Graphics.DrawString(br.PerformGd, UseTNRFont8fB, Brushes.Black, 176, g(6) + 8, New StringFormat())
                 ev.Graphics.DrawString(br.PerformDn, UseTNRFont6, Brushes.Black, New RectangleF(176, g(6) + 23, 155, g(7) - g(6) - 23))
                 ev.Graphics.DrawString(br.PerformVal, UseTNRFont10fB, Brushes.Black, 308, g(7) - 20, New StringFormat())
@@ -165,7 +165,7 @@ Partial Public Module PrintModule
             End If
 
             If Not IsDBNull(cl("promotionrecom")) Then
-                Dim pr As PromRecomClass = promRecomArray.Find(Function(p) p.PromotionRecommendationId = CInt(cl("promotionrecom")))
+                Dim pr As PromRecomClass = promRecomArray.Find(Function(p) p.PromotionVal = CInt(cl("promotionrecom")))
                 ev.Graphics.DrawString(pr.PromotionDn, UseCNFont9, Brushes.Black, 112, 748, New StringFormat())
             Else
                 ev.Graphics.DrawString("NOB", UseCNFont12, Brushes.Black, 112, 748, New StringFormat())
@@ -217,7 +217,7 @@ Partial Public Module PrintModule
             ' The rank lookup runs only when Rate holds non-blank text. Otherwise rrc keeps its
             ' new empty instance.
             If Not IsDBNull(cl("Rate")) AndAlso Len(Trim(CStr(cl("Rate")))) > 0 Then
-                rrc = rankRateArray.Find(Function(p) p.RateId = CInt(cl("Rate")))
+                rrc = rankRateArray.Find(Function(p) p.RankRate = CStr(cl("Rate")))
             End If
 
             Dim sRank42 As String

@@ -7,9 +7,7 @@ Partial Public Module PrintModule
     ''' Header values drawn unchanged at the top of every continuation page. These handlers only
     ''' read them.
     ''' </summary>
-    Private strName, strGrade, strSocSecNm, strUIC, strPayGrade, strPromStat, strDesig, strDutyStat,
-            strBilletSubcat, strReportType, strMbrUIC, strRptEndDte, strBreakOut, strSP, strProg, strProm,
-            strMP, strEP As String
+    Private strName As String
 
     '**************************************
     'cn 12 Report Summary Letter 3rd page report code

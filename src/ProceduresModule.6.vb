@@ -3,8 +3,6 @@ Imports System.Globalization
 
 Partial Module ProceduresModule
 
-    Const theUrl As String = "https://www.personnel-command.example/Career-Management/Performance-Evaluation/"
-
     'PERFORMANCE ENHANCEMENT ROUTINE.  IMPORT ALL REPORT IDS WITHIN A PARENT ID AT ONE TIME.
     Sub SubImportFolderReports(ByVal folderID As String)
         If Len(My.Settings.DBPath) <= 0 Then Exit Sub

@@ -39,7 +39,7 @@ Partial Module ProceduresModule
             Dim msWordApp As Object
             ' Word is created late-bound from its ProgID, so nothing here depends on a referenced
             ' Word library at compile time.
-            msWordApp = Activator.CreateInstance(Type.GetTypeFromProgID("Word.Application"))
+            msWordApp = CreateObject("Word.Application")
             If IsNothing(msWordApp) Then
                 MsgBox("MS Word must be installed to perform spelling checks",, "Spell check is not available")
                 spellWorking = False : Exit Sub

@@ -1,0 +1,20 @@
+' Stand-in for user32.dll SendMessage, which answers 0 under Mono. It answers the two edit-control
+' messages the report screens send (EM_GETLINECOUNT, EM_LINEINDEX) from the TextBox itself.
+Module User32
+
+    Private Const EM_GETLINECOUNT As Integer = &HBA
+    Private Const EM_LINEINDEX As Integer = &HBB
+
+    Public Function SendMessage(ByVal hWnd As IntPtr, ByVal theMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+        Dim box As TextBoxBase = TryCast(Control.FromHandle(hWnd), TextBoxBase)
+        If box Is Nothing Then Return IntPtr.Zero
+        Select Case theMsg
+            Case EM_GETLINECOUNT
+                Return New IntPtr(box.GetLineFromCharIndex(box.TextLength) + 1)
+            Case EM_LINEINDEX
+                Return New IntPtr(box.GetFirstCharIndexFromLine(wParam.ToInt32()))
+        End Select
+        Return IntPtr.Zero
+    End Function
+
+End Module
