@@ -17,14 +17,14 @@ Partial Class NF_Chief
     ''' Activated fires every time the form regains activation, not just the first time, so focus
     ''' returns to the last name box each time.
     ''' </summary>
-    Private Sub NF_Chief_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NF_Chief_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
 
         Me.tbCLastName.Focus()
 
     End Sub
 
-    Private Sub NF_Chief_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NF_Chief_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.WindowState = FormWindowState.Maximized
         FillComboBoxesChief()

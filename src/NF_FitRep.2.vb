@@ -14,11 +14,11 @@ Partial Public Class NF_FitRep
         End Get
     End Property
 
-    Private Sub NF_FitRep_Activated(sender As Object, e As EventArgs)
+    Private Sub NF_FitRep_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         tbFName1.Focus()
     End Sub
 
-    Private Sub NF_FitRep_Load(sender As Object, e As EventArgs)
+    Private Sub NF_FitRep_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         Me.WindowState = FormWindowState.Maximized

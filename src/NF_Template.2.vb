@@ -1,13 +1,13 @@
 Partial Public Class NF_Template
     Inherits System.Windows.Forms.Form
 
-    Private Sub NF_Template_Disposed(sender As Object, e As EventArgs)
+    Private Sub NF_Template_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
         ' Makes the main window visible again whenever this form is disposed, so closing the
         ' template returns the user to it.
         My.Forms.NF_Main.Visible = True
     End Sub
 
-    Private Sub NF_Template_Load( sender As Object,  e As EventArgs)
+    Private Sub NF_Template_Load( sender As Object,  e As EventArgs) Handles MyBase.Load
         ' Lists are filled first, so every combo box already holds its items before a saved
         ' template is loaded into the fields.
         FillComboBoxesTemplate()
