@@ -1,6 +1,8 @@
 Imports System.Reflection
 Imports System.Threading
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs the program's screens for the tests on one thread with a message loop, as the program runs
 ''' them, and answers the framework's dialogs (message boxes, file and print dialogs) that they open.
@@ -71,7 +73,7 @@ Public Module Ui
             Dim buttons = AllControls(f).OfType(Of Button)().ToList()
             If reply IsNot Nothing AndAlso reply.Contains("/") Then
                 ' A file dialog: the path goes in its file name box, then Open or Save.
-                AllControls(f).OfType(Of ComboBox)().First().Text = reply
+                AllControls(f).Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = reply
                 reply = If(buttons.Any(Function(b) Label(b) = "Save"), "Save", "Open")
             End If
             Dim target = buttons.FirstOrDefault(Function(b) Label(b) = reply)
