@@ -765,6 +765,11 @@ Module TemplateControllerModule
                 Else
                     NF_Template.cbTConcurrent.Checked = False
                 End If
+                If CType(olecdr3.Item("opscdr"), Boolean) Then
+                    NF_Template.cbTOpsCdr.Checked = True
+                Else
+                    NF_Template.cbTOpsCdr.Checked = False
+                End If
                 If Not IsDBNull(olecdr3.Item("physicalreadiness")) Then
                     NF_Template.tbTPhysicalReadiness.Text = CType(olecdr3.Item("physicalreadiness"), String)
                 End If
