@@ -74,6 +74,7 @@ Public Class NF_Main
         ValidateFolderToolStripMenuItem.Enabled = True
         PrintFolder.Enabled = True
         PrintFolderToolStripMenuItem.Enabled = True
+        FindReportToolStripMenuItem.Enabled = True
     End Sub
 
 
@@ -113,6 +114,7 @@ Public Class NF_Main
         PrintReportBackPageToolStripMenuItem.Enabled = False
         PrintFolder.Enabled = False
         PrintFolderToolStripMenuItem.Enabled = False
+        FindReportToolStripMenuItem.Enabled = False
     End Sub
 
     Private Sub TreeView1_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles tvFolders.AfterSelect

@@ -142,7 +142,8 @@ Partial Module ProceduresModule
             MyCommand4 = New OleDbCommand("Select FolderName from Folders Where FolderID = ? ", MyConnection_Search)
             NF_Search.tbSFolderID.Text = If(NF_Search.tbSFolderID.Text, "0")
             MyCommand4.Parameters.Clear()
-            MyCommand4.Parameters.AddWithValue("FolderID", NF_Search.tbSFolderID.Text)
+            ' The hit's Parent is "a " and the folder id, so the id starts at the third character.
+            MyCommand4.Parameters.AddWithValue("FolderID", Mid(NF_Search.tbSFolderID.Text, 3))
             MyDatareader = MyCommand4.ExecuteReader()
             If MyDatareader.HasRows Then
                 MyDatareader.Read()
