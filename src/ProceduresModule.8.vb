@@ -4,9 +4,10 @@ Partial Module ProceduresModule
 
     ''' <summary>
     ''' Copies every folder and report of the old-format database at oldPath into the open, newly
-    ''' created database. Folders whose parent is not an old folder (the old root, Parent=0) go
-    ''' under the open database's root. Columns are copied by name; the member name columns an old
-    ''' format lacks are built from FullName or from the name parts.
+    ''' created database. The old root (the folder with the lowest Parent, as PopulateFolders finds
+    ''' it) is the open database's root: its values go onto that row, and its folders and reports
+    ''' come directly under it. Columns are copied by name; the member name columns an old format
+    ''' lacks are built from FullName or from the name parts.
     ''' </summary>
     Public Sub ConvertOldDatabasetoNewDatabase(ByVal oldPath As String)
         Dim oldBuilder = AddDataDBPath(oldPath)
@@ -32,33 +33,44 @@ Partial Module ProceduresModule
                           For y = 0 To dr.FieldCount - 1 : d(dr.GetName(y)) = dr(y) : Next
                           Return d
                       End Function
-        ' Inserts the values of the table's columns, except the key and empty values, which keep
-        ' the table's default.
+        ' The table's columns that have a value in the row, except the skipped ones. Empty values
+        ' keep the table's default.
+        Dim filled = Function(cols As List(Of String), skip As String(), d As Dictionary(Of String, Object))
+                         Return cols.Where(Function(c) Not skip.Contains(c, StringComparer.OrdinalIgnoreCase) AndAlso d.ContainsKey(c) AndAlso d(c) IsNot Nothing AndAlso Not IsDBNull(d(c)) AndAlso CStr(d(c)) <> "").ToList()
+                     End Function
+        ' Inserts the filled values of the table's columns, except the key.
         Dim insertRow = Sub(table As String, cols As List(Of String), key As String, d As Dictionary(Of String, Object))
-                            Dim cmd As New OleDbCommand("", newConn), names As New List(Of String)
-                            For Each c In cols
-                                If Not c.Equals(key, StringComparison.OrdinalIgnoreCase) AndAlso d.ContainsKey(c) AndAlso d(c) IsNot Nothing AndAlso Not IsDBNull(d(c)) AndAlso CStr(d(c)) <> "" Then
-                                    names.Add(c)
-                                    cmd.Parameters.AddWithValue(c, d(c))
-                                End If
-                            Next
+                            Dim names = filled(cols, {key}, d)
+                            Dim cmd As New OleDbCommand("", newConn)
+                            For Each n In names : cmd.Parameters.AddWithValue(n, d(n)) : Next
                             cmd.CommandText = "INSERT into " & table & " (" & String.Join(", ", names) & ") values(" & String.Join(", ", names.Select(Function(n) "?")) & ")"
                             cmd.ExecuteNonQuery()
                         End Sub
 
-        ' The root is the folder with the lowest Parent, as PopulateFolders finds it.
+        ' The root, new and old, is the folder with the lowest Parent, as PopulateFolders finds it.
         Dim rootID As Integer = CInt(New OleDbCommand("Select FolderID from Folders where Parent is not null order by Parent", newConn).ExecuteScalar())
+        Dim oldRootID As Integer = CInt(New OleDbCommand("Select FolderID from Folders where Parent is not null order by Parent", oldConn).ExecuteScalar())
 
         ' Each folder is inserted under the root first; its parent is set once every new id is known.
+        ' The old root's values are written onto the root, which keeps its FolderID and Parent.
         Dim tree As New List(Of ConvertFolderTreeClass)
         Dim tableCols = newColumns("Folders")
         Dim reader = New OleDbCommand("Select * from Folders", oldConn).ExecuteReader()
         Do While reader.Read
             Dim d = readRow(reader)
             tree.Add(New ConvertFolderTreeClass With {.OldFolderID = CInt(d("FolderID")), .OldParentID = If(IsDBNull(d("Parent")), 0, CInt(d("Parent")))})
-            d("Parent") = rootID
-            insertRow("Folders", tableCols, "FolderID", d)
-            tree.Last.NewFolderID = CInt(New OleDbCommand("Select max(FolderID) from Folders", newConn).ExecuteScalar())
+            If tree.Last.OldFolderID = oldRootID Then
+                Dim names = filled(tableCols, {"FolderID", "Parent"}, d)
+                Dim cmd As New OleDbCommand("Update Folders Set " & String.Join(", ", names.Select(Function(n) n & " = ?")) & " Where FolderID = ?", newConn)
+                For Each n In names : cmd.Parameters.AddWithValue(n, d(n)) : Next
+                cmd.Parameters.AddWithValue("FolderID", rootID)
+                cmd.ExecuteNonQuery()
+                tree.Last.NewFolderID = rootID
+            Else
+                d("Parent") = rootID
+                insertRow("Folders", tableCols, "FolderID", d)
+                tree.Last.NewFolderID = CInt(New OleDbCommand("Select max(FolderID) from Folders", newConn).ExecuteScalar())
+            End If
         Loop
         reader.Close()
 
