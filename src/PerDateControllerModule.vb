@@ -79,14 +79,15 @@ Module PerDateControllerModule
         IdentifySettings.AddDBProvider(MyConnectionBuilder)
         Dim oledbConn As New OleDb.OleDbConnection(MyConnectionBuilder.ConnectionString)
 
+        Dim opened As Boolean = False
         Try
             oledbConn.Open()
+            opened = True
         Catch ex As System.InvalidOperationException
             dbType = Nothing
         Finally
-            ' The test reads dbType, not the result of Open, so the list is also skipped when
-            ' dbType was already Nothing before this call.
-            If dbType Is Nothing Then
+            ' The list is skipped only when the database did not open.
+            If Not opened Then
                 oledbConn.Close()
                 oledbConn.Dispose()
                 oledbConn = Nothing
