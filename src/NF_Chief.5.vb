@@ -13,7 +13,9 @@ Partial Public Class NF_Chief
         Clipboard.SetDataObject(DirectCast(ActiveControl, TextBox).SelectedText)
         Dim s As String = ActiveControl.Text
         Dim selStart = DirectCast(ActiveControl, TextBox).SelectionStart
-        Dim selLen = DirectCast(ActiveControl, TextBox).SelectionLength
+        ' Mono's SelectionLength counts too many when the selection crosses a wrapped line, so the
+        ' length is taken from the selected text.
+        Dim selLen = DirectCast(ActiveControl, TextBox).SelectedText.Length
         ' The selection is removed from a copy of the text, and the whole text is then assigned
         ' back, which resets the caret.
         s = s.Remove(selStart, selLen)
@@ -45,7 +47,7 @@ Partial Public Class NF_Chief
     Private Sub DeleteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteToolStripMenuItem.Click
         Dim s As String = ActiveControl.Text
         Dim selStart = DirectCast(ActiveControl, TextBox).SelectionStart
-        Dim selLen = DirectCast(ActiveControl, TextBox).SelectionLength
+        Dim selLen = DirectCast(ActiveControl, TextBox).SelectedText.Length
         s = s.Remove(selStart, selLen)
         ActiveControl.Text = s
     End Sub

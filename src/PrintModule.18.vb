@@ -96,9 +96,9 @@ Partial Public Module PrintModule
             Dim br As PerformBlockClass = New PerformBlockClass()
 
             If Not IsDBNull(cl("eo")) Then
-                ' The stored trait value is used both as the PerformId to look up and, below, as
-                ' the number summed into the average.
-                br = performBlockArray.Find(Function(p) p.PerformVal = CInt(cl("eo")))
+                ' The block is looked up by trait and stored value; the value is also summed into the
+                ' average below.
+                br = performBlockArray.Find(Function(p) p.PerformTrt = "EO" AndAlso p.PerformVal = CInt(cl("eo")))
                 ev.Graphics.DrawString(br.PerformGd, UseTNRFont8fB, Brushes.Black, 176, g(4) + 8, New StringFormat())
                 ev.Graphics.DrawString(br.PerformDn, UseTNRFont6, Brushes.Black, New RectangleF(176, g(4) + 23, 155, g(5) - g(4) - 23))
                 ev.Graphics.DrawString(br.PerformVal, UseTNRFont10fB, Brushes.Black, 308, g(5) - 20, New StringFormat())
@@ -119,7 +119,7 @@ Partial Public Module PrintModule
             End If
 
             If Not IsDBNull(cl("team")) Then
-                br = performBlockArray.Find(Function(p) p.PerformVal = CInt(cl("team")))
+                br = performBlockArray.Find(Function(p) p.PerformTrt = "TEAM" AndAlso p.PerformVal = CInt(cl("team")))
                 ev.Graphics.DrawString(br.PerformGd, UseTNRFont8fB, Brushes.Black, 176, g(5) + 8, New StringFormat())
                 ev.Graphics.DrawString(br.PerformDn, UseTNRFont6, Brushes.Black, New RectangleF(176, g(5) + 23, 155, g(6) - g(5) - 23))
                 ev.Graphics.DrawString(br.PerformVal, UseTNRFont10fB, Brushes.Black, 308, g(6) - 20, New StringFormat())
@@ -138,7 +138,7 @@ Partial Public Module PrintModule
             End If
 
             If Not IsDBNull(cl("mil")) Then
-                br = performBlockArray.Find(Function(p) p.PerformVal = CInt(cl("mil")))
+                br = performBlockArray.Find(Function(p) p.PerformTrt = "MIL" AndAlso p.PerformVal = CInt(cl("mil")))
                 ev.Graphics.DrawString(br.PerformGd, UseTNRFont8fB, Brushes.Black, 176, g(6) + 8, New StringFormat())
                 ev.Graphics.DrawString(br.PerformDn, UseTNRFont6, Brushes.Black, New RectangleF(176, g(6) + 23, 155, g(7) - g(6) - 23))
                 ev.Graphics.DrawString(br.PerformVal, UseTNRFont10fB, Brushes.Black, 308, g(7) - 20, New StringFormat())
@@ -211,7 +211,9 @@ Partial Public Module PrintModule
                 d2 = CDbl(c2) / CDbl(c1)
             End If
 
-            ev.Graphics.DrawString(CStr(cl("SummaryRank")), UseCNFont10, Brushes.Black, 135, 773, New StringFormat())
+            If Not IsDBNull(cl("SummaryRank")) Then
+                ev.Graphics.DrawString(CStr(cl("SummaryRank")), UseCNFont10, Brushes.Black, 135, 773, New StringFormat())
+            End If
 
             Dim rrc As RankRateClass = New RankRateClass()
             ' The rank lookup runs only when Rate holds non-blank text. Otherwise rrc keeps its
@@ -263,11 +265,11 @@ Partial Public Module PrintModule
                 ev.Graphics.DrawString(CStr(cl("recommendb")), UseCNFont10, Brushes.Black, New RectangleF(600, 775, 184, 20))
             End If
 
-            ev.Graphics.DrawString(FormatTextNumber(CStr(cl("summarysp"))), UseCNFont12, Brushes.Black, 181, 815, New StringFormat())
-            ev.Graphics.DrawString(FormatTextNumber(CStr(cl("summaryprog"))), UseCNFont12, Brushes.Black, 261, 815, New StringFormat())
-            ev.Graphics.DrawString(FormatTextNumber(CStr(cl("summaryprom"))), UseCNFont12, Brushes.Black, 331, 815, New StringFormat())
-            ev.Graphics.DrawString(FormatTextNumber(CStr(cl("summarymp"))), UseCNFont12, Brushes.Black, 403, 815, New StringFormat())
-            ev.Graphics.DrawString(FormatTextNumber(CStr(cl("summaryep"))), UseCNFont12, Brushes.Black, 477, 815, New StringFormat())
+            ev.Graphics.DrawString(FormatTextNumber(Sanitize(cl("summarysp"))), UseCNFont12, Brushes.Black, 181, 815, New StringFormat())
+            ev.Graphics.DrawString(FormatTextNumber(Sanitize(cl("summaryprog"))), UseCNFont12, Brushes.Black, 261, 815, New StringFormat())
+            ev.Graphics.DrawString(FormatTextNumber(Sanitize(cl("summaryprom"))), UseCNFont12, Brushes.Black, 331, 815, New StringFormat())
+            ev.Graphics.DrawString(FormatTextNumber(Sanitize(cl("summarymp"))), UseCNFont12, Brushes.Black, 403, 815, New StringFormat())
+            ev.Graphics.DrawString(FormatTextNumber(Sanitize(cl("summaryep"))), UseCNFont12, Brushes.Black, 477, 815, New StringFormat())
 
             ' The reporting senior's name, grade, command and UIC are printed together, and only
             ' when the combined text is not blank.

@@ -112,7 +112,8 @@ Partial Module ProceduresModule
     End Function
 
     Public Sub HelpToolStripMenuItem_Click()
-        Process.Start(theUrl)
+        ' Mono does not hand an address to the system's browser by itself, so xdg-open is called.
+        Process.Start("xdg-open", theUrl)
     End Sub
 
     Function CombineNameFields(Optional ByVal firstInitStr As Object = Nothing, Optional ByVal midInitStr As Object = Nothing, Optional ByVal lastNameStr As Object = Nothing, Optional ByVal suffixStr As Object = Nothing) As String

@@ -10,7 +10,8 @@ Module User32
         If box Is Nothing Then Return IntPtr.Zero
         Select Case theMsg
             Case EM_GETLINECOUNT
-                Return New IntPtr(box.GetLineFromCharIndex(box.TextLength) + 1)
+                ' Mono numbers the lines from 1, Windows from 0: counted from the first line's number.
+                Return New IntPtr(box.GetLineFromCharIndex(box.TextLength) - box.GetLineFromCharIndex(0) + 1)
             Case EM_LINEINDEX
                 Return New IntPtr(box.GetFirstCharIndexFromLine(wParam.ToInt32()))
         End Select

@@ -10,6 +10,7 @@ Imports System.Threading
 Public Module Ui
     Private invoker As Control
     Private ReadOnly answers As New Queue(Of String)
+    Private unhandled As Exception
     ''' <summary>Caption and message of every dialog answered, in order.</summary>
     Public ReadOnly Seen As New List(Of String)
 
@@ -35,6 +36,8 @@ Public Module Ui
         SyncLock answers
             answers.Clear()
         End SyncLock
+        If failure Is Nothing Then failure = unhandled
+        unhandled = Nothing
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
@@ -52,6 +55,8 @@ Public Module Ui
                                          invoker.CreateControl()
                                          Dim poll As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
                                          AddHandler poll.Tick, AddressOf AnswerDialogs
+                                         ' An error in an event handler fails the test instead of waiting in the framework's error dialog.
+                                         AddHandler Application.ThreadException, Sub(s, e) unhandled = If(unhandled, e.Exception)
                                          ready.Set()
                                          Application.Run()
                                      End Sub) With {.IsBackground = True}
