@@ -234,10 +234,10 @@ Partial Module ChiefControllerModule
                     NF_Chief.coCLEADTraitGd.SelectedItem = NF_Chief.coCLEADTraitGd.Items(reader("lead"))
                     Dim newEntry As New PerformBlockClass
 
-                    ' Leadership is matched on PerformGd, while the other traits below are matched
-                    ' on PerformVal. performBlockArray must already be loaded and must contain a
-                    ' match, because the result is dereferenced without a check.
-                    newEntry = performBlockArray.Find(Function(xx) xx.PerformGd = reader("lead"))
+                    ' Each trait is matched on its own name and the stored value. performBlockArray
+                    ' must already be loaded and must contain a match, because the result is
+                    ' dereferenced without a check.
+                    newEntry = performBlockArray.Find(Function(xx) xx.PerformTrt = "Lead" AndAlso xx.PerformVal = reader("lead"))
 
                     NF_Chief.tbCLeadTraitDn.Text = newEntry.PerformDn
                 End If
@@ -249,7 +249,7 @@ Partial Module ChiefControllerModule
 
                     ' Find returns Nothing when no entry has this PerformVal. The stored value
                     ' must therefore be one the array holds.
-                    newEntry = performBlockArray.Find(Function(xx) xx.PerformVal = reader("Tac"))
+                    newEntry = performBlockArray.Find(Function(xx) xx.PerformTrt = "TAC" AndAlso xx.PerformVal = reader("Tac"))
 
                     NF_Chief.coCTACTraitGd.SelectedItem = newEntry.PerformGd
                     NF_Chief.tbCTacTraitDn.Text = newEntry.PerformDn
@@ -261,7 +261,7 @@ Partial Module ChiefControllerModule
                 If IsDBNull(reader("prof")) = False Then
                     Dim newEntry As New PerformBlockClass
 
-                    newEntry = performBlockArray.Find(Function(xx) xx.PerformVal = reader("Prof"))
+                    newEntry = performBlockArray.Find(Function(xx) xx.PerformTrt = "PROF" AndAlso xx.PerformVal = reader("Prof"))
 
                     NF_Chief.coCPROFTraitGd.SelectedItem = newEntry.PerformGd
                     NF_Chief.tbCProfTraitDn.Text = newEntry.PerformDn
@@ -276,7 +276,7 @@ Partial Module ChiefControllerModule
                 If IsDBNull(reader("mis")) = False Then
                     Dim newEntry As New PerformBlockClass
 
-                    newEntry = performBlockArray.Find(Function(xx) xx.PerformVal = reader("mis"))
+                    newEntry = performBlockArray.Find(Function(xx) xx.PerformTrt = "MIS" AndAlso xx.PerformVal = reader("mis"))
 
                     NF_Chief.coCMISTraitGd.SelectedItem = newEntry.PerformGd
                     NF_Chief.tbCMisTraitDn.Text = newEntry.PerformDn
@@ -288,7 +288,7 @@ Partial Module ChiefControllerModule
                 If IsDBNull(reader("eo")) = False Then
                     Dim newEntry As New PerformBlockClass
 
-                    newEntry = performBlockArray.Find(Function(xx) xx.PerformVal = reader("EO"))
+                    newEntry = performBlockArray.Find(Function(xx) xx.PerformTrt = "EO" AndAlso xx.PerformVal = reader("EO"))
 
                     NF_Chief.coCEOTraitGd.SelectedItem = newEntry.PerformGd
                     NF_Chief.tbCEOTraitDn.Text = newEntry.PerformDn
@@ -300,7 +300,7 @@ Partial Module ChiefControllerModule
                 If IsDBNull(reader("team")) = False Then
                     Dim newEntry As New PerformBlockClass
 
-                    newEntry = performBlockArray.Find(Function(xx) xx.PerformVal = reader("team"))
+                    newEntry = performBlockArray.Find(Function(xx) xx.PerformTrt = "TEAM" AndAlso xx.PerformVal = reader("team"))
 
                     NF_Chief.coCTEAMTraitGd.SelectedItem = newEntry.PerformGd
                     NF_Chief.tbCTeamTraitDn.Text = newEntry.PerformDn
@@ -312,7 +312,7 @@ Partial Module ChiefControllerModule
                 If IsDBNull(reader("mil")) = False Then
                     Dim newEntry As New PerformBlockClass
 
-                    newEntry = performBlockArray.Find(Function(xx) xx.PerformVal = reader("mil"))
+                    newEntry = performBlockArray.Find(Function(xx) xx.PerformTrt = "MIL" AndAlso xx.PerformVal = reader("mil"))
 
                     NF_Chief.coCMILTraitGd.SelectedItem = newEntry.PerformGd
                     NF_Chief.tbCMilTraitDn.Text = newEntry.PerformDn
@@ -354,9 +354,9 @@ Partial Module ChiefControllerModule
                     NF_Chief.tbCSummaryEP.Text = NF_Main.tbPromEP.Text
                 End If
                 If IsDBNull(reader("promotionrecom")) = False Then
-                    ' Matched by description, so the stored text must equal a PromotionDn in
+                    ' Matched by value, so the stored number must equal a PromotionVal in
                     ' promRecomArray. A NULL selects "NOB".
-                    Dim newEntry As PromRecomClass = promRecomArray.Find(Function(xx) xx.PromotionDn = reader("promotionrecom"))
+                    Dim newEntry As PromRecomClass = promRecomArray.Find(Function(xx) xx.PromotionVal = reader("promotionrecom"))
                     NF_Chief.coCIndPromRecom.SelectedItem = newEntry.PromotionDn
                 Else : NF_Chief.coCIndPromRecom.SelectedItem = "NOB"
                 End If

@@ -64,6 +64,12 @@ Partial Public Class NF_Chief
 
         Dim traitPerformance As String
         coCLeadTraitGd.Items.Clear()
+        coCTacTraitGd.Items.Clear()
+        coCProfTraitGd.Items.Clear()
+        coCMisTraitGd.Items.Clear()
+        coCMilTraitGd.Items.Clear()
+        coCEOTraitGd.Items.Clear()
+        coCTeamTraitGd.Items.Clear()
         For Each traitPerformance In LoadTraitPerformance(conn)
             ' All seven trait boxes share one list, so each index means the same grade in every
             ' trait.

@@ -68,8 +68,8 @@ Partial Public Class NF_Chief
     End Sub
 
     ''' <summary>
-    ''' Fills the leadership description and value from the first performBlockArray entry whose
-    ''' PerformTitle matches the chosen grade text exactly.
+    ''' Fills the leadership description and value from the performBlockArray entry of the Lead
+    ''' trait whose PerformGd matches the chosen grade text exactly.
     ''' </summary>
     Private Sub TbCLEADTraitGd_SelectedIndexChanged(sender As Object, e As EventArgs) Handles coCLEADTraitGd.SelectedIndexChanged
         Dim selectedTrait As String
@@ -79,7 +79,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCLEADTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTrt = "Lead" AndAlso PerformBlock.PerformGd = traitTitle)
             tbCLeadTraitDn.Text = thePerformBlockClass.PerformDn
             cbCLead.Text = thePerformBlockClass.PerformVal
         End If
@@ -99,7 +99,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCTACTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTrt = "TAC" AndAlso PerformBlock.PerformGd = traitTitle)
             tbCTacTraitDn.Text = thePerformBlockClass.PerformDn
             cbCTac.Text = thePerformBlockClass.PerformVal
         End If
@@ -117,7 +117,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCPROFTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTrt = "PROF" AndAlso PerformBlock.PerformGd = traitTitle)
             tbCProfTraitDn.Text = thePerformBlockClass.PerformDn
             cbCProf.Text = thePerformBlockClass.PerformVal
         End If
@@ -135,7 +135,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCMISTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTrt = "MIS" AndAlso PerformBlock.PerformGd = traitTitle)
             tbCMisTraitDn.Text = thePerformBlockClass.PerformDn
             cbCMis.Text = thePerformBlockClass.PerformVal
         End If
@@ -153,7 +153,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCEOTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTrt = "EO" AndAlso PerformBlock.PerformGd = traitTitle)
             tbCEOTraitDn.Text = thePerformBlockClass.PerformDn
             cbCEO.Text = thePerformBlockClass.PerformVal
         End If
@@ -171,7 +171,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCTEAMTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTrt = "TEAM" AndAlso PerformBlock.PerformGd = traitTitle)
             tbCTeamTraitDn.Text = thePerformBlockClass.PerformDn
             cbCTeam.Text = thePerformBlockClass.PerformVal
         End If
@@ -189,7 +189,7 @@ Partial Public Class NF_Chief
             ' Use the selected item's text as the title.
             Dim traitTitle As String = coCMILTraitGd.SelectedItem.ToString()
             Dim thePerformBlockClass As New PerformBlockClass
-            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformGd = traitTitle)
+            thePerformBlockClass = performBlockArray.Find(Function(PerformBlock) PerformBlock.PerformTrt = "MIL" AndAlso PerformBlock.PerformGd = traitTitle)
             tbCMilTraitDn.Text = thePerformBlockClass.PerformDn
             cbCMil.Text = thePerformBlockClass.PerformVal
         End If
