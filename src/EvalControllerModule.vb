@@ -1,14 +1,15 @@
 Imports System.Data.OleDb
 
 ''' <summary>
-''' Moves the Evaluation screen NF_Eval to and from its Reports row (ReportType "Eval", Parent "a "
-''' and the folder id), and fills a new report from its folder's template row in Folders, as
-''' ChiefControllerModule does for NF_Chief. Nothing happens while DBPath is empty.
+''' Moves a report screen to and from its Reports row (ReportType, Parent "a " and the folder id),
+''' and fills a new report from its folder's template row in Folders, as ChiefControllerModule does
+''' for NF_Chief. The Friend Subs take the screen and its field table: the Public Subs here pass
+''' NF_Eval's, FitRepControllerModule passes NF_FitRep's. Nothing happens while DBPath is empty.
 ''' </summary>
 Module EvalControllerModule
 
     ''' <summary>
-    ''' Every screen field by its column. The order is the save and load order: the address parts
+    ''' Every NF_Eval field by its column. The order is the save and load order: the address parts
     ''' come before rsaddress, because loading a part rebuilds the combined address on the screen.
     ''' A CheckBox() is one INT: the index of its checked box, NOB = 0 and grades 1 to 5 (for the
     ''' promotion recommendation SP 1 to EP 5), NULL when none is checked.
@@ -48,8 +49,8 @@ Module EvalControllerModule
         End With
     End Function
 
-    ' Texts are saved trimmed and cut to these lengths, as the Chief and template code save them;
-    ' the multi-line blocks in AsTyped are saved as typed.
+    ' Texts are saved trimmed and cut to these lengths (the same for every report type), as the
+    ' Chief and template code save them; the multi-line blocks in AsTyped are saved as typed.
     Private ReadOnly Cut As New Dictionary(Of String, Integer) From {{"FullName", 27}, {"RSTitle", 14}, {"DateCounseled", 8}, {"Counseler", 20}, {"RecommendA", 20}, {"RecommendB", 20}, {"rsaddress1", 30}, {"rsaddress2", 30}, {"rscity", 15}}
     Private ReadOnly AsTyped As String() = {"Achievements", "Comments", "Qualifications"}
 
@@ -95,31 +96,30 @@ Module EvalControllerModule
     ''' Fills the screen from a Reports or Folders row. Columns a template row lacks (RaterDate,
     ''' CommentsPitch, ...) leave their fields as they are.
     ''' </summary>
-    Private Sub Fill(r As OleDbDataReader)
+    Private Sub Fill(form As Form, table As Dictionary(Of String, Object), r As OleDbDataReader)
         Dim cols As New List(Of String)
         For i = 0 To r.FieldCount - 1
             cols.Add(r.GetName(i).ToUpper)
         Next
-        For Each f In Fields()
+        For Each f In table
             If cols.Contains(f.Key.ToUpper) Then Show(f.Value, r(f.Key))
         Next
-        With NF_Eval
-            ' As in LoadChiefForm, a blank FullName is rebuilt from the name parts.
-            If Trim(.tbEName1.Text) = "" AndAlso cols.Contains("LASTNAME") Then .tbEName1.Text = Left(CombineNameFields(r("FirstName"), r("MI"), r("LastName"), r("Suffix")), 27)
-            ' The duties text starts after 21 spaces, where the primary duty is shown.
-            If Trim(.tbEDuties.Text) <> "" Then .tbEDuties.Text = Space(21) & Trim(.tbEDuties.Text) : .tbEDuties.SelectionStart = 20
-        End With
-        Mirror()
+        Dim name = table("FullName"), duties = table("Duties")
+        ' As in LoadChiefForm, a blank FullName is rebuilt from the name parts.
+        If Trim(name.Text) = "" AndAlso cols.Contains("LASTNAME") Then name.Text = Left(CombineNameFields(r("FirstName"), r("MI"), r("LastName"), r("Suffix")), 27)
+        ' The duties text starts after 21 spaces, where the primary duty is shown.
+        If Trim(duties.Text) <> "" Then duties.Text = Space(21) & Trim(duties.Text) : duties.SelectionStart = 20
+        Mirror(form, table)
     End Sub
 
-    ''' <summary>The back page repeats name, rate, designator and SSN, as their Leave handlers copy them.</summary>
-    Private Sub Mirror()
-        With NF_Eval
-            .tbEName2.Text = .tbEName1.Text
-            .tbERate2.Text = .tbERate1.Text
-            .tbEDesig2.Text = .tbEDesig1.Text
-            .tbESSN2.Text = .tbESSN1.Text
-        End With
+    ''' <summary>
+    ''' The back page repeats name, rate, designator and SSN, as their Leave handlers copy them: each
+    ''' front box's name ends in 1, its back page box has the same name ending in 2.
+    ''' </summary>
+    Private Sub Mirror(form As Form, table As Dictionary(Of String, Object))
+        For Each col In {"FullName", "Rate", "Desig", "SSN"}
+            form.Controls.Find(table(col).Name.TrimEnd("1"c) & "2", True)(0).Text = table(col).Text
+        Next
     End Sub
 
     Private Function OpenDb() As OleDbConnection
@@ -143,8 +143,8 @@ Module EvalControllerModule
     ''' The screen as column values added to v. The Chief name parts are split from the full name.
     ''' Every save sets IsValidated to 0, so a changed report must be validated again.
     ''' </summary>
-    Private Function Saved(v As Dictionary(Of String, Object)) As Dictionary(Of String, Object)
-        For Each f In Fields()
+    Private Function Saved(table As Dictionary(Of String, Object), v As Dictionary(Of String, Object)) As Dictionary(Of String, Object)
+        For Each f In table
             v(f.Key) = Value(f.Key, f.Value)
         Next
         For Each p In {"LastName", "FirstName", "MI", "Suffix"}
@@ -158,82 +158,101 @@ Module EvalControllerModule
     ''' With Auto Summary on, every report of the folder gets the five summary counts just saved,
     ''' as InsertChief and UpdateChief do.
     ''' </summary>
-    Private Sub AutoSummary(cn As OleDbConnection, v As Dictionary(Of String, Object))
-        If NF_Eval.AutoSummaryToolStripMenuItem.Checked Then Cmd(cn, "UPDATE Reports SET SummarySP=?, SummaryProg=?, SummaryProm=?, SummaryMP=?, SummaryEP=? WHERE Parent = ? ", v("SummarySP"), v("SummaryProg"), v("SummaryProm"), v("SummaryMP"), v("SummaryEP"), "a " & NF_Main.tbFolderSelection.Text).ExecuteNonQuery()
+    Private Sub AutoSummary(cn As OleDbConnection, v As Dictionary(Of String, Object), autoSummaryOn As Boolean)
+        If autoSummaryOn Then Cmd(cn, "UPDATE Reports SET SummarySP=?, SummaryProg=?, SummaryProm=?, SummaryMP=?, SummaryEP=? WHERE Parent = ? ", v("SummarySP"), v("SummaryProg"), v("SummaryProm"), v("SummaryMP"), v("SummaryEP"), "a " & NF_Main.tbFolderSelection.Text).ExecuteNonQuery()
     End Sub
 
     ''' <summary>
-    ''' Fills NF_Eval from the Reports row rptId and sets ScreenAction to "Update". Unless the report
-    ''' is NOB, the summary counts are the folder's current ones from NF_Main (the other reports, as
-    ''' LoadChiefForm takes them) plus this report's own recommendation, as the Block 45 boxes add it.
+    ''' Fills the screen from the Reports row rptId and sets ScreenAction to "Update". Unless the
+    ''' report is NOB, the summary counts are the folder's current ones from NF_Main (the other
+    ''' reports, as LoadChiefForm takes them) plus this report's own recommendation, as the Block 45
+    ''' boxes add it.
     ''' </summary>
-    Public Sub LoadEvaluationForm(rptId As String)
+    Friend Sub LoadReport(form As Form, table As Dictionary(Of String, Object), rptId As String)
         If Len(My.Settings.DBPath) = 0 Then Return
         Dim cn = OpenDb()
         Dim r = Cmd(cn, "Select * from Reports where reportid = ? ", CInt(Trim(rptId))).ExecuteReader
         If r.HasRows Then
             r.Read()
-            Fill(r)
-            With NF_Eval
-                If Not .cbENOB.Checked Then
-                    Dim rec = If(IsDBNull(r("PromotionRecom")), 0, CInt(r("PromotionRecom")))
-                    Dim s = {.tbESummarySP, .tbESummaryProg, .tbESummaryProm, .tbESummaryMP, .tbESummaryEP}
-                    Dim m = {NF_Main.tbPromSP, NF_Main.tbPromPG, NF_Main.tbPromPM, NF_Main.tbPromMP, NF_Main.tbPromEP}
-                    For i = 0 To 4
-                        s(i).Text = CStr(CInt(m(i).Text) + If(rec = i + 1, 1, 0))
-                    Next
-                End If
-            End With
+            Fill(form, table, r)
+            If Not table("NOB").Checked Then
+                Dim rec = If(IsDBNull(r("PromotionRecom")), 0, CInt(r("PromotionRecom")))
+                Dim s = {"SummarySP", "SummaryProg", "SummaryProm", "SummaryMP", "SummaryEP"}
+                Dim m = {NF_Main.tbPromSP, NF_Main.tbPromPG, NF_Main.tbPromPM, NF_Main.tbPromMP, NF_Main.tbPromEP}
+                For i = 0 To 4
+                    table(s(i)).Text = CStr(CInt(m(i).Text) + If(rec = i + 1, 1, 0))
+                Next
+            End If
         End If
         r.Close()
         cn.Close()
         My.Settings.ScreenAction = "Update"
     End Sub
 
-    ''' <summary>Fills a new Eval from the template values of the Folders row folderId.</summary>
-    Public Sub LoadEvalFromTemplate(folderId As String)
+    ''' <summary>Fills a new report from the template values of the Folders row folderId.</summary>
+    Friend Sub LoadTemplate(form As Form, table As Dictionary(Of String, Object), folderId As String)
         If Len(My.Settings.DBPath) = 0 Then Return
         Dim cn = OpenDb()
         Dim r = Cmd(cn, "Select * from Folders where FolderID = ? ", CInt(Trim(folderId))).ExecuteReader
-        If r.HasRows Then r.Read() : Fill(r)
+        If r.HasRows Then r.Read() : Fill(form, table, r)
         r.Close()
         cn.Close()
     End Sub
 
     ''' <summary>
-    ''' Saves the screen as a new Reports row, only in "Create" mode, and then shows its ReportId and
-    ''' type on NF_Main and sets ScreenAction to "Update", as InsertChief does.
+    ''' Saves the screen as a new Reports row of reportType, only in "Create" mode, and then shows
+    ''' its ReportId and type on NF_Main and sets ScreenAction to "Update", as InsertChief does.
     ''' </summary>
-    Public Sub InsertEvaluation()
+    Friend Sub InsertReport(table As Dictionary(Of String, Object), reportType As String, autoSummaryOn As Boolean)
         If My.Settings.ScreenAction <> "Create" OrElse Len(My.Settings.DBPath) = 0 Then Return
         Dim parent = "a " & Trim(NF_Main.tbFolderSelection.Text)
-        Dim v = Saved(New Dictionary(Of String, Object) From {{"Parent", parent}, {"ReportType", "Eval"}})
+        Dim v = Saved(table, New Dictionary(Of String, Object) From {{"Parent", parent}, {"ReportType", reportType}})
         Dim cn = OpenDb()
         Cmd(cn, "INSERT into Reports (" & String.Join(", ", v.Keys) & ") values(" & String.Join(", ", v.Keys.Select(Function(k) "?")) & ")", v.Values.ToArray).ExecuteNonQuery()
         ' The new report is the highest ReportId of the folder.
         NF_Main.tbRptId.Text = CStr(Cmd(cn, "Select max(ReportId) from Reports where parent = ? ", parent).ExecuteScalar())
-        NF_Main.tbRptType.Text = "Eval"
-        AutoSummary(cn, v)
+        NF_Main.tbRptType.Text = reportType
+        AutoSummary(cn, v, autoSummaryOn)
         My.Settings.ScreenAction = "Update"
         cn.Close()
     End Sub
 
     ''' <summary>Saves the screen to the Reports row whose ReportId is in NF_Main.tbRptId.</summary>
-    Public Sub UpdateEvaluation()
+    Friend Sub UpdateReport(table As Dictionary(Of String, Object), autoSummaryOn As Boolean)
         If Len(My.Settings.DBPath) = 0 Then Return
-        Dim v = Saved(New Dictionary(Of String, Object))
+        Dim v = Saved(table, New Dictionary(Of String, Object))
         Dim cn = OpenDb()
         Cmd(cn, "UPDATE Reports SET " & String.Join("=?, ", v.Keys) & "=? WHERE ReportId = ? ", v.Values.Concat({CObj(CInt(NF_Main.tbRptId.Text))}).ToArray).ExecuteNonQuery()
-        AutoSummary(cn, v)
+        AutoSummary(cn, v, autoSummaryOn)
         cn.Close()
     End Sub
 
-    ''' <summary>Blanks every field of NF_Eval for a new report; pickers show no date.</summary>
-    Public Sub ClearEval()
-        For Each f In Fields()
+    ''' <summary>Blanks every field of the screen for a new report; pickers show no date.</summary>
+    Friend Sub ClearReport(form As Form, table As Dictionary(Of String, Object))
+        For Each f In table
             Show(f.Value, DBNull.Value)
         Next
-        Mirror()
+        Mirror(form, table)
+    End Sub
+
+    Public Sub LoadEvaluationForm(rptId As String)
+        LoadReport(NF_Eval, Fields(), rptId)
+    End Sub
+
+    Public Sub LoadEvalFromTemplate(folderId As String)
+        LoadTemplate(NF_Eval, Fields(), folderId)
+    End Sub
+
+    Public Sub InsertEvaluation()
+        InsertReport(Fields(), "Eval", NF_Eval.AutoSummaryToolStripMenuItem.Checked)
+    End Sub
+
+    Public Sub UpdateEvaluation()
+        UpdateReport(Fields(), NF_Eval.AutoSummaryToolStripMenuItem.Checked)
+    End Sub
+
+    Public Sub ClearEval()
+        ClearReport(NF_Eval, Fields())
     End Sub
 
 End Module

@@ -501,7 +501,7 @@ Partial Public Class NF_Eval
         Clipboard.SetDataObject(CType(ActiveControl, TextBox).SelectedText)
         Dim tempLine = CType(ActiveControl, TextBox).Text
         Dim tempPos = CType(ActiveControl, TextBox).SelectionStart
-        Dim tempLength = CType(ActiveControl, TextBox).SelectionLength
+        Dim tempLength = CType(ActiveControl, TextBox).SelectedText.Length
         tempLine = tempLine.Remove(tempPos, tempLength)
         ActiveControl.Text = tempLine
     End Sub
@@ -527,7 +527,7 @@ Partial Public Class NF_Eval
     Private Sub DeleteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteToolStripMenuItem.Click
         Dim tempLine = CType(ActiveControl, TextBox).Text
         Dim tempPos = CType(ActiveControl, TextBox).SelectionStart
-        Dim tempLength = CType(ActiveControl, TextBox).SelectionLength
+        Dim tempLength = CType(ActiveControl, TextBox).SelectedText.Length
         tempLine = tempLine.Remove(tempPos, tempLength)
         ActiveControl.Text = tempLine
     End Sub

@@ -3379,7 +3379,6 @@ Partial Class NF_Eval
         Me.tbESumGrpAvg.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbESumGrpAvg.Enabled = False
         Me.tbESumGrpAvg.Font = New System.Drawing.Font("Courier New", 12.0!)
-        Me.tbESumGrpAvg.ForeColor = System.Drawing.SystemColors.Window
         Me.tbESumGrpAvg.Location = New System.Drawing.Point(780, 1003)
         Me.tbESumGrpAvg.Name = "tbESumGrpAvg"
         Me.tbESumGrpAvg.ReadOnly = True
@@ -3426,7 +3425,6 @@ Partial Class NF_Eval
         Me.tbESummaryEP.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbESummaryEP.Enabled = False
         Me.tbESummaryEP.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbESummaryEP.ForeColor = System.Drawing.SystemColors.Window
         Me.tbESummaryEP.Location = New System.Drawing.Point(564, 1003)
         Me.tbESummaryEP.MaxLength = 3
         Me.tbESummaryEP.Name = "tbESummaryEP"
@@ -3442,7 +3440,6 @@ Partial Class NF_Eval
         Me.tbESummaryMP.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbESummaryMP.Enabled = False
         Me.tbESummaryMP.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbESummaryMP.ForeColor = System.Drawing.SystemColors.Window
         Me.tbESummaryMP.Location = New System.Drawing.Point(472, 1003)
         Me.tbESummaryMP.MaxLength = 3
         Me.tbESummaryMP.Multiline = True
@@ -3459,7 +3456,6 @@ Partial Class NF_Eval
         Me.tbESummaryProm.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbESummaryProm.Enabled = False
         Me.tbESummaryProm.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbESummaryProm.ForeColor = System.Drawing.SystemColors.Window
         Me.tbESummaryProm.Location = New System.Drawing.Point(387, 1003)
         Me.tbESummaryProm.MaxLength = 3
         Me.tbESummaryProm.Name = "tbESummaryProm"
@@ -3475,7 +3471,6 @@ Partial Class NF_Eval
         Me.tbESummaryProg.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbESummaryProg.Enabled = False
         Me.tbESummaryProg.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbESummaryProg.ForeColor = System.Drawing.SystemColors.Window
         Me.tbESummaryProg.Location = New System.Drawing.Point(305, 1003)
         Me.tbESummaryProg.MaxLength = 3
         Me.tbESummaryProg.Name = "tbESummaryProg"
@@ -3491,7 +3486,6 @@ Partial Class NF_Eval
         Me.tbESummarySP.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbESummarySP.Enabled = False
         Me.tbESummarySP.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbESummarySP.ForeColor = System.Drawing.SystemColors.Window
         Me.tbESummarySP.Location = New System.Drawing.Point(206, 1003)
         Me.tbESummarySP.MaxLength = 3
         Me.tbESummarySP.Name = "tbESummarySP"

@@ -274,7 +274,7 @@ Partial Public Class NF_FitRep
         ' empty selection, Remove leaves the text unchanged.
         Dim tsString As String = CType(ActiveControl, TextBox).Text
         Dim tnStart As Integer = CType(ActiveControl, TextBox).SelectionStart
-        Dim tnLength As Integer = CType(ActiveControl, TextBox).SelectionLength
+        Dim tnLength As Integer = CType(ActiveControl, TextBox).SelectedText.Length
         tsString = tsString.Remove(tnStart, tnLength)
         ActiveControl.Text = tsString
     End Sub
@@ -297,7 +297,7 @@ Partial Public Class NF_FitRep
         ' Same as Cut, but the clipboard is not touched.
         Dim tsString As String = CType(ActiveControl, TextBox).Text
         Dim tnStart As Integer = CType(ActiveControl, TextBox).SelectionStart
-        Dim tnLength As Integer = CType(ActiveControl, TextBox).SelectionLength
+        Dim tnLength As Integer = CType(ActiveControl, TextBox).SelectedText.Length
         tsString = tsString.Remove(tnStart, tnLength)
         ActiveControl.Text = tsString
     End Sub

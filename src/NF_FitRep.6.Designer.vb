@@ -3214,7 +3214,6 @@ Partial Class NF_FitRep
         Me.tbFSumGrpAvg.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbFSumGrpAvg.Enabled = False
         Me.tbFSumGrpAvg.Font = New System.Drawing.Font("Courier New", 12.0!)
-        Me.tbFSumGrpAvg.ForeColor = System.Drawing.SystemColors.Window
         Me.tbFSumGrpAvg.Location = New System.Drawing.Point(780, 865)
         Me.tbFSumGrpAvg.Name = "tbFSumGrpAvg"
         Me.tbFSumGrpAvg.ReadOnly = True
@@ -3241,7 +3240,6 @@ Partial Class NF_FitRep
         Me.tbFSummaryEP.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbFSummaryEP.Enabled = False
         Me.tbFSummaryEP.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbFSummaryEP.ForeColor = System.Drawing.SystemColors.Window
         Me.tbFSummaryEP.Location = New System.Drawing.Point(564, 865)
         Me.tbFSummaryEP.MaxLength = 3
         Me.tbFSummaryEP.Name = "tbFSummaryEP"
@@ -3257,7 +3255,6 @@ Partial Class NF_FitRep
         Me.tbFSummaryMP.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbFSummaryMP.Enabled = False
         Me.tbFSummaryMP.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbFSummaryMP.ForeColor = System.Drawing.SystemColors.Window
         Me.tbFSummaryMP.Location = New System.Drawing.Point(472, 865)
         Me.tbFSummaryMP.MaxLength = 3
         Me.tbFSummaryMP.Multiline = True
@@ -3274,7 +3271,6 @@ Partial Class NF_FitRep
         Me.tbFSummaryProm.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbFSummaryProm.Enabled = False
         Me.tbFSummaryProm.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbFSummaryProm.ForeColor = System.Drawing.SystemColors.Window
         Me.tbFSummaryProm.Location = New System.Drawing.Point(387, 865)
         Me.tbFSummaryProm.MaxLength = 3
         Me.tbFSummaryProm.Name = "tbFSummaryProm"
@@ -3290,7 +3286,6 @@ Partial Class NF_FitRep
         Me.tbFSummaryProg.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbFSummaryProg.Enabled = False
         Me.tbFSummaryProg.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbFSummaryProg.ForeColor = System.Drawing.SystemColors.Window
         Me.tbFSummaryProg.Location = New System.Drawing.Point(305, 865)
         Me.tbFSummaryProg.MaxLength = 3
         Me.tbFSummaryProg.Name = "tbFSummaryProg"
@@ -3306,7 +3301,6 @@ Partial Class NF_FitRep
         Me.tbFSummarySP.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbFSummarySP.Enabled = False
         Me.tbFSummarySP.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tbFSummarySP.ForeColor = System.Drawing.SystemColors.Window
         Me.tbFSummarySP.Location = New System.Drawing.Point(206, 865)
         Me.tbFSummarySP.MaxLength = 3
         Me.tbFSummarySP.Name = "tbFSummarySP"
