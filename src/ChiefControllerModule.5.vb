@@ -238,7 +238,7 @@ Partial Module ChiefControllerModule
 				NF_Chief.tbCSummaryEP.Text = NF_Main.tbPromEP.Text
 			End If
 			If Not IsDBNull(rdr("promotionrecom")) Then
-				' The stored recommendation is matched on PromotionLine, and the combo is then
+				' The stored recommendation is matched on PromotionVal, and the combo is then
 				' selected by the description text, not by index.
 				Dim thispromrecom As PromRecomClass = promRecomArray.Find(Function(promrecom) promrecom.PromotionVal = CStr(rdr("promotionrecom")))
 				If thispromrecom.PromotionDn Is Nothing Then

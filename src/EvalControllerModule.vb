@@ -49,8 +49,8 @@ Module EvalControllerModule
         End With
     End Function
 
-    ' Texts are saved trimmed and cut to these lengths (the same for every report type), as the
-    ' Chief and template code save them; the multi-line blocks in AsTyped are saved as typed.
+    ' Texts are saved trimmed and cut to these lengths (the same for every report type); the
+    ' multi-line blocks in AsTyped are saved as typed.
     Private ReadOnly Cut As New Dictionary(Of String, Integer) From {{"FullName", 27}, {"RSTitle", 14}, {"DateCounseled", 8}, {"Counseler", 20}, {"RecommendA", 20}, {"RecommendB", 20}, {"rsaddress1", 30}, {"rsaddress2", 30}, {"rscity", 15}}
     Private ReadOnly AsTyped As String() = {"Achievements", "Comments", "Qualifications"}
 
@@ -93,8 +93,8 @@ Module EvalControllerModule
     End Sub
 
     ''' <summary>
-    ''' Fills the screen from a Reports or Folders row. Columns a template row lacks (RaterDate,
-    ''' CommentsPitch, ...) leave their fields as they are.
+    ''' Fills the screen from a Reports or Folders row. Columns a template row lacks (CommentsPitch,
+    ''' the name parts) leave their fields as they are.
     ''' </summary>
     Private Sub Fill(form As Form, table As Dictionary(Of String, Object), r As OleDbDataReader)
         Dim cols As New List(Of String)

@@ -262,7 +262,7 @@ Partial Public Class NF_Eval
                 ' The periodic end date depends on the rate and the chosen duty status. An empty
                 ' result sends focus back to the rate box so it can be corrected.
                 Dim strToDate As String = PopulateToDate(tbERate1.Text, cbEActive.CheckState, cbEInactive.CheckState, cbETAR.CheckState, cbEATADSW.CheckState)
-                If Len(Trim(strToDate)) > 0 Then
+                If Len(strToDate.Trim) > 0 Then
                     ' The string is converted to a date implicitly, and text that cannot be read
                     ' as a date throws.
                     dteEToDate.Value = strToDate
@@ -283,7 +283,7 @@ Partial Public Class NF_Eval
         If cbEATADSW.Checked = True Then
             If cbEPeriodic.Checked = True Then
                 Dim strToDate As String = PopulateToDate(tbERate1.Text, cbEActive.CheckState, cbEInactive.CheckState, cbETAR.CheckState, cbEATADSW.CheckState)
-                If Len(Trim(strToDate)) > 0 Then
+                If Len(strToDate.Trim) > 0 Then
                     dteEToDate.Value = strToDate
                     dteEToDate.Visible = True
                 Else
@@ -302,7 +302,7 @@ Partial Public Class NF_Eval
         If cbEInactive.Checked = True Then
             If cbEPeriodic.Checked = True Then
                 Dim strToDate As String = PopulateToDate(tbERate1.Text, cbEActive.CheckState, cbEInactive.CheckState, cbETAR.CheckState, cbEATADSW.CheckState)
-                If Len(Trim(strToDate)) > 0 Then
+                If Len(strToDate.Trim) > 0 Then
                     dteEToDate.Value = strToDate
                     dteEToDate.Visible = True
                 Else
@@ -321,7 +321,7 @@ Partial Public Class NF_Eval
         If cbETAR.Checked = True Then
             If cbEPeriodic.Checked = True Then
                 Dim strToDate As String = PopulateToDate(tbERate1.Text, cbEActive.CheckState, cbEInactive.CheckState, cbETAR.CheckState, cbEATADSW.CheckState)
-                If Len(Trim(strToDate)) > 0 Then
+                If Len(strToDate.Trim) > 0 Then
                     dteEToDate.Value = strToDate
                     dteEToDate.Visible = True
                 Else
@@ -363,6 +363,7 @@ Partial Public Class NF_Eval
             ' checked but no date is filled in.
             If cbEActive.Checked = True OrElse cbEInactive.Checked = True OrElse cbETAR.Checked = True OrElse cbEATADSW.Checked = True Then
                 Dim strToDate As String = PopulateToDate(tbERate1.Text, cbEActive.CheckState, cbEInactive.CheckState, cbETAR.CheckState, cbEATADSW.CheckState)
+                ' This is the only call site that guards against Nothing before trimming.
                 If strToDate IsNot Nothing AndAlso Len(strToDate.Trim) > 0 Then
                     ' Two-digit year, abbreviated month, then day.
                     dteEToDate.CustomFormat = "yyMMMdd"

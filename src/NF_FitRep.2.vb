@@ -207,7 +207,7 @@ Partial Public Class NF_FitRep
             ' and on which component is checked. CheckState converts to 0 for unchecked and 1 for
             ' checked.
             Dim ptds As String = PopulateToDate(tbFRate1.Text, CUInt(cbFActive.CheckState), CUInt(cbFInactive.CheckState), CUInt(cbFTAR.CheckState), CUInt(cbFATADSW.CheckState))
-            If Len(Trim(ptds)) > 0 Then
+            If Len(ptds.Trim) > 0 Then
                 dteFToDate.Value = CDate(ptds)
                 dteFToDate.Visible = True
             Else
@@ -227,7 +227,7 @@ Partial Public Class NF_FitRep
         cbFInactive.Checked = False
         If cbFATADSW.Checked AndAlso cbFPeriodic.Checked Then
             Dim ptds As String = PopulateToDate(tbFRate1.Text, CUInt(cbFActive.CheckState), CUInt(cbFInactive.CheckState), CUInt(cbFTAR.CheckState), CUInt(cbFATADSW.CheckState))
-            If Len(Trim(ptds)) > 0 Then
+            If Len(ptds.Trim) > 0 Then
                 dteFToDate.Value = CDate(ptds)
                 dteFToDate.Visible = True
             Else
@@ -246,7 +246,7 @@ Partial Public Class NF_FitRep
         cbFATADSW.Checked = False
         If cbFInactive.Checked AndAlso cbFPeriodic.Checked Then
             Dim ptds As String = PopulateToDate(tbFRate1.Text, CUInt(cbFActive.CheckState), CUInt(cbFInactive.CheckState), CUInt(cbFTAR.CheckState), CUInt(cbFATADSW.CheckState))
-            If Len(Trim(ptds)) > 0 Then
+            If Len(ptds.Trim) > 0 Then
                 dteFToDate.Value = CDate(ptds)
                 dteFToDate.Visible = True
             Else
@@ -265,7 +265,7 @@ Partial Public Class NF_FitRep
         cbFATADSW.Checked = False
         If cbFTAR.Checked AndAlso cbFPeriodic.Checked Then
             Dim ptds As String = PopulateToDate(tbFRate1.Text, CUInt(cbFActive.CheckState), CUInt(cbFInactive.CheckState), CUInt(cbFTAR.CheckState), CUInt(cbFATADSW.CheckState))
-            If Len(Trim(ptds)) > 0 Then
+            If Len(ptds.Trim) > 0 Then
                 dteFToDate.Value = CDate(ptds)
                 dteFToDate.Visible = True
             Else

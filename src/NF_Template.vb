@@ -1,5 +1,3 @@
-Imports System.Runtime.InteropServices
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class NF_Template
     Inherits System.Windows.Forms.Form

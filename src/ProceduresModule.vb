@@ -206,14 +206,14 @@ Partial Module ProceduresModule
         End Select
         If Len(Trim(mbrRate)) = 0 Then
             MsgBox("Grade/Rate is required to determine the ToDate of the Periodic Report ", MsgBoxStyle.Critical, "BELREBEX Error")
-            Return Nothing
+            Return ""
         ElseIf mbrRate = "CMDCS" Then
                 Return CalculateToDateValue("NOV15")
         End If
 
         Dim payGrade As String = RateToPayGrade(mbrRate)
-        ' An unknown rate returns Nothing with no message, because RateToPayGrade found no row.
-        If Len(Trim(payGrade)) = 0 Then Return Nothing
+        ' An unknown rate returns an empty string with no message, because RateToPayGrade found no row.
+        If Len(Trim(payGrade)) = 0 Then Return ""
 
         Dim MyConnection As OleDbConnection
         Dim subLookUpdateCaseData As OleDbDataReader

@@ -104,16 +104,14 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' The SQL runs as written, except outside string literals: each "@name" becomes a "?"
-        ''' (Access takes them by position too), @@IDENTITY becomes last_insert_rowid(), and the
-        ''' function Left, a keyword in SQLite, becomes AccessLeft. Booleans are stored as 1/0 and
-        ''' Nothing as NULL.
+        ''' (Access takes them by position too), and the function Left, a keyword in SQLite, becomes
+        ''' AccessLeft. Booleans are stored as 1/0 and Nothing as NULL.
         ''' </summary>
         Private Function Build() As SqliteCommand
             Dim marks = 0
-            Dim sql = Regex.Replace(CommandText, "'[^']*'|@@identity|@\w+|\?|\bLeft(?=\s*\()",
+            Dim sql = Regex.Replace(CommandText, "'[^']*'|@\w+|\?|\bLeft(?=\s*\()",
                 Function(m)
                     If m.Value.StartsWith("'") Then Return m.Value
-                    If m.Value.StartsWith("@@") Then Return "last_insert_rowid()"
                     If m.Value.ToUpper = "LEFT" Then Return "AccessLeft"
                     marks += 1
                     Return "?"
