@@ -51,44 +51,44 @@ Module EvalControllerModule
 
     ' Texts are saved trimmed and cut to these lengths (the same for every report type); the
     ' multi-line blocks in AsTyped are saved as typed.
-    Private ReadOnly Cut As New Dictionary(Of String, Integer) From {{"FullName", 27}, {"RSTitle", 14}, {"DateCounseled", 8}, {"Counseler", 20}, {"RecommendA", 20}, {"RecommendB", 20}, {"rsaddress1", 30}, {"rsaddress2", 30}, {"rscity", 15}}
+    Private ReadOnly Cut As New Dictionary(Of String, Integer) From {{"FullName", 27}, {"ReportingSenior", 18}, {"RSTitle", 14}, {"DateCounseled", 8}, {"Counseler", 20}, {"RecommendA", 20}, {"RecommendB", 20}, {"RSInfo", 18}, {"rsaddress1", 30}, {"rsaddress2", 30}, {"rscity", 15}}
     Private ReadOnly AsTyped As String() = {"Achievements", "Comments", "Qualifications"}
 
     ''' <summary>The value a screen field is saved as.</summary>
-    Private Function Value(col As String, c As Object) As Object
-        If TypeOf c Is CheckBox() Then
-            Dim i = Array.FindIndex(CType(c, CheckBox()), Function(b) b.Checked)
-            Return If(i < 0, DBNull.Value, CObj(i))
-        ElseIf TypeOf c Is CheckBox Then
-            Return c.Checked
-        ElseIf TypeOf c Is DateTimePicker Then
+    Private Function Value(columnName As String, theControl As Object) As Object
+        If TypeOf theControl Is CheckBox() Then
+            Dim index = Array.FindIndex(CType(theControl, CheckBox()), Function(b) b.Checked)
+            Return If(index < 0, DBNull.Value, CObj(index))
+        ElseIf TypeOf theControl Is CheckBox Then
+            Return theControl.Checked
+        ElseIf TypeOf theControl Is DateTimePicker Then
             ' A blank CustomFormat marks a picker that holds no date.
-            Return If(Trim(c.CustomFormat) = "", DBNull.Value, c.Value)
-        ElseIf col.EndsWith("SSN") Then
+            Return If(Trim(theControl.CustomFormat) = "", DBNull.Value, theControl.Value)
+        ElseIf columnName.EndsWith("SSN") Then
             ' SSN and RSSSN: only 9 digits are kept, anything else is saved as NULL.
-            Dim s = FillSocSecNmb(c.Text, 9, False)
-            Return If(Len(s) = 9, CObj(s), DBNull.Value)
+            Dim ssn = FillSocSecNmb(theControl.Text, 9, False)
+            Return If(Len(ssn) = 9, CObj(ssn), DBNull.Value)
         End If
-        Dim t As String = If(AsTyped.Contains(col), c.Text, Trim(c.Text))
-        Return If(Cut.ContainsKey(col), Left(t, Cut(col)), t)
+        Dim theText As String = If(AsTyped.Contains(columnName), theControl.Text, Trim(theControl.Text))
+        Return If(Cut.ContainsKey(columnName), Left(theText, Cut(columnName)), theText)
     End Function
 
     ''' <summary>Shows a stored value in its screen field; DBNull blanks the field.</summary>
-    Private Sub Show(c As Object, v As Object)
-        Dim isNull = IsDBNull(v)
-        If TypeOf c Is CheckBox() Then
-            Dim boxes = CType(c, CheckBox())
+    Private Sub Show(theControl As Object, theValue As Object)
+        Dim isNull = IsDBNull(theValue)
+        If TypeOf theControl Is CheckBox() Then
+            Dim checkBoxes = CType(theControl, CheckBox())
             For i = 0 To 5
-                boxes(i).Checked = Not isNull AndAlso i = CInt(v)
+                checkBoxes(i).Checked = Not isNull AndAlso i = CInt(theValue)
             Next
-        ElseIf TypeOf c Is CheckBox Then
-            c.Checked = Not isNull AndAlso CBool(v)
-        ElseIf TypeOf c Is DateTimePicker Then
+        ElseIf TypeOf theControl Is CheckBox Then
+            theControl.Checked = Not isNull AndAlso CBool(theValue)
+        ElseIf TypeOf theControl Is DateTimePicker Then
             ' The format goes first, so the date shows as yyMMMdd; a single space shows a blank box.
-            c.CustomFormat = If(isNull, " ", "yyMMMdd")
-            If Not isNull Then c.Value = CDate(v)
+            theControl.CustomFormat = If(isNull, " ", "yyMMMdd")
+            If Not isNull Then theControl.Value = CDate(theValue)
         Else
-            c.Text = If(isNull, "", CStr(v))
+            theControl.Text = If(isNull, "", CStr(theValue))
         End If
     End Sub
 
@@ -96,17 +96,17 @@ Module EvalControllerModule
     ''' Fills the screen from a Reports or Folders row. Columns a template row lacks (CommentsPitch,
     ''' the name parts) leave their fields as they are.
     ''' </summary>
-    Private Sub Fill(form As Form, table As Dictionary(Of String, Object), r As OleDbDataReader)
-        Dim cols As New List(Of String)
-        For i = 0 To r.FieldCount - 1
-            cols.Add(r.GetName(i).ToUpper)
+    Private Sub Fill(form As Form, table As Dictionary(Of String, Object), myReader As OleDbDataReader)
+        Dim columnNames As New List(Of String)
+        For i = 0 To myReader.FieldCount - 1
+            columnNames.Add(myReader.GetName(i).ToUpper)
         Next
-        For Each f In table
-            If cols.Contains(f.Key.ToUpper) Then Show(f.Value, r(f.Key))
+        For Each field In table
+            If columnNames.Contains(field.Key.ToUpper) Then Show(field.Value, myReader(field.Key))
         Next
         Dim name = table("FullName"), duties = table("Duties")
         ' As in LoadChiefForm, a blank FullName is rebuilt from the name parts.
-        If Trim(name.Text) = "" AndAlso cols.Contains("LASTNAME") Then name.Text = Left(CombineNameFields(r("FirstName"), r("MI"), r("LastName"), r("Suffix")), 27)
+        If Trim(name.Text) = "" AndAlso columnNames.Contains("LASTNAME") Then name.Text = Left(CombineNameFields(myReader("FirstName"), myReader("MI"), myReader("LastName"), myReader("Suffix")), 27)
         ' The duties text starts after 21 spaces, where the primary duty is shown.
         If Trim(duties.Text) <> "" Then duties.Text = Space(21) & Trim(duties.Text) : duties.SelectionStart = 20
         Mirror(form, table)
@@ -117,49 +117,49 @@ Module EvalControllerModule
     ''' front box's name ends in 1, its back page box has the same name ending in 2.
     ''' </summary>
     Private Sub Mirror(form As Form, table As Dictionary(Of String, Object))
-        For Each col In {"FullName", "Rate", "Desig", "SSN"}
-            form.Controls.Find(table(col).Name.TrimEnd("1"c) & "2", True)(0).Text = table(col).Text
+        For Each columnName In {"FullName", "Rate", "Desig", "SSN"}
+            form.Controls.Find(table(columnName).Name.TrimEnd("1"c) & "2", True)(0).Text = table(columnName).Text
         Next
     End Sub
 
     Private Function OpenDb() As OleDbConnection
-        Dim b = AddDataSourceDBPath()
-        AddDBProvider(b)
-        Dim cn As New OleDbConnection(b.ConnectionString)
-        cn.Open()
-        Return cn
+        Dim dbConnectionString = AddDataSourceDBPath()
+        AddDBProvider(dbConnectionString)
+        Dim dbconn As New OleDbConnection(dbConnectionString.ConnectionString)
+        dbconn.Open()
+        Return dbconn
     End Function
 
-    ''' <summary>A command whose "?" marks take vals in order.</summary>
-    Private Function Cmd(cn As OleDbConnection, sql As String, ParamArray vals() As Object) As OleDbCommand
-        Dim c As New OleDbCommand(sql, cn)
-        For Each x In vals
-            c.Parameters.AddWithValue("?", x)
+    ''' <summary>A command whose "?" marks take theValues in order.</summary>
+    Private Function Cmd(dbconn As OleDbConnection, sqlString As String, ParamArray theValues() As Object) As OleDbCommand
+        Dim myCommand As New OleDbCommand(sqlString, dbconn)
+        For Each theValue In theValues
+            myCommand.Parameters.AddWithValue("?", theValue)
         Next
-        Return c
+        Return myCommand
     End Function
 
     ''' <summary>
-    ''' The screen as column values added to v. The Chief name parts are split from the full name.
+    ''' The screen as column values added to columnValues. The Chief name parts are split from the full name.
     ''' Every save sets IsValidated to 0, so a changed report must be validated again.
     ''' </summary>
-    Private Function Saved(table As Dictionary(Of String, Object), v As Dictionary(Of String, Object)) As Dictionary(Of String, Object)
-        For Each f In table
-            v(f.Key) = Value(f.Key, f.Value)
+    Private Function Saved(table As Dictionary(Of String, Object), columnValues As Dictionary(Of String, Object)) As Dictionary(Of String, Object)
+        For Each field In table
+            columnValues(field.Key) = Value(field.Key, field.Value)
         Next
-        For Each p In {"LastName", "FirstName", "MI", "Suffix"}
-            v(p) = GetNameField(p, v("FullName")) & ""
+        For Each namePart In {"LastName", "FirstName", "MI", "Suffix"}
+            columnValues(namePart) = GetNameField(namePart, columnValues("FullName")) & ""
         Next
-        v("IsValidated") = False
-        Return v
+        columnValues("IsValidated") = False
+        Return columnValues
     End Function
 
     ''' <summary>
     ''' With Auto Summary on, every report of the folder gets the five summary counts just saved,
     ''' as InsertChief and UpdateChief do.
     ''' </summary>
-    Private Sub AutoSummary(cn As OleDbConnection, v As Dictionary(Of String, Object), autoSummaryOn As Boolean)
-        If autoSummaryOn Then Cmd(cn, "UPDATE Reports SET SummarySP=?, SummaryProg=?, SummaryProm=?, SummaryMP=?, SummaryEP=? WHERE Parent = ? ", v("SummarySP"), v("SummaryProg"), v("SummaryProm"), v("SummaryMP"), v("SummaryEP"), "a " & NF_Main.tbFolderSelection.Text).ExecuteNonQuery()
+    Private Sub AutoSummary(dbconn As OleDbConnection, columnValues As Dictionary(Of String, Object), autoSummaryOn As Boolean)
+        If autoSummaryOn Then Cmd(dbconn, "UPDATE Reports SET SummarySP=?, SummaryProg=?, SummaryProm=?, SummaryMP=?, SummaryEP=? WHERE Parent = ? ", columnValues("SummarySP"), columnValues("SummaryProg"), columnValues("SummaryProm"), columnValues("SummaryMP"), columnValues("SummaryEP"), "a " & NF_Main.tbFolderSelection.Text).ExecuteNonQuery()
     End Sub
 
     ''' <summary>
@@ -170,33 +170,33 @@ Module EvalControllerModule
     ''' </summary>
     Friend Sub LoadReport(form As Form, table As Dictionary(Of String, Object), rptId As String)
         If Len(My.Settings.DBPath) = 0 Then Return
-        Dim cn = OpenDb()
-        Dim r = Cmd(cn, "Select * from Reports where reportid = ? ", CInt(Trim(rptId))).ExecuteReader
-        If r.HasRows Then
-            r.Read()
-            Fill(form, table, r)
+        Dim dbconn = OpenDb()
+        Dim myReader = Cmd(dbconn, "Select * from Reports where reportid = ? ", CInt(Trim(rptId))).ExecuteReader
+        If myReader.HasRows Then
+            myReader.Read()
+            Fill(form, table, myReader)
             If Not table("NOB").Checked Then
-                Dim rec = If(IsDBNull(r("PromotionRecom")), 0, CInt(r("PromotionRecom")))
-                Dim s = {"SummarySP", "SummaryProg", "SummaryProm", "SummaryMP", "SummaryEP"}
-                Dim m = {NF_Main.tbPromSP, NF_Main.tbPromPG, NF_Main.tbPromPM, NF_Main.tbPromMP, NF_Main.tbPromEP}
+                Dim promotionRecom = If(IsDBNull(myReader("PromotionRecom")), 0, CInt(myReader("PromotionRecom")))
+                Dim summaryColumns = {"SummarySP", "SummaryProg", "SummaryProm", "SummaryMP", "SummaryEP"}
+                Dim folderCounts = {NF_Main.tbPromSP, NF_Main.tbPromPG, NF_Main.tbPromPM, NF_Main.tbPromMP, NF_Main.tbPromEP}
                 For i = 0 To 4
-                    table(s(i)).Text = CStr(CInt(m(i).Text) + If(rec = i + 1, 1, 0))
+                    table(summaryColumns(i)).Text = CStr(CInt(folderCounts(i).Text) + If(promotionRecom = i + 1, 1, 0))
                 Next
             End If
         End If
-        r.Close()
-        cn.Close()
+        myReader.Close()
+        dbconn.Close()
         My.Settings.ScreenAction = "Update"
     End Sub
 
     ''' <summary>Fills a new report from the template values of the Folders row folderId.</summary>
     Friend Sub LoadTemplate(form As Form, table As Dictionary(Of String, Object), folderId As String)
         If Len(My.Settings.DBPath) = 0 Then Return
-        Dim cn = OpenDb()
-        Dim r = Cmd(cn, "Select * from Folders where FolderID = ? ", CInt(Trim(folderId))).ExecuteReader
-        If r.HasRows Then r.Read() : Fill(form, table, r)
-        r.Close()
-        cn.Close()
+        Dim dbconn = OpenDb()
+        Dim myReader = Cmd(dbconn, "Select * from Folders where FolderID = ? ", CInt(Trim(folderId))).ExecuteReader
+        If myReader.HasRows Then myReader.Read() : Fill(form, table, myReader)
+        myReader.Close()
+        dbconn.Close()
     End Sub
 
     ''' <summary>
@@ -206,31 +206,31 @@ Module EvalControllerModule
     Friend Sub InsertReport(table As Dictionary(Of String, Object), reportType As String, autoSummaryOn As Boolean)
         If My.Settings.ScreenAction <> "Create" OrElse Len(My.Settings.DBPath) = 0 Then Return
         Dim parent = "a " & Trim(NF_Main.tbFolderSelection.Text)
-        Dim v = Saved(table, New Dictionary(Of String, Object) From {{"Parent", parent}, {"ReportType", reportType}})
-        Dim cn = OpenDb()
-        Cmd(cn, "INSERT into Reports (" & String.Join(", ", v.Keys) & ") values(" & String.Join(", ", v.Keys.Select(Function(k) "?")) & ")", v.Values.ToArray).ExecuteNonQuery()
+        Dim columnValues = Saved(table, New Dictionary(Of String, Object) From {{"Parent", parent}, {"ReportType", reportType}})
+        Dim dbconn = OpenDb()
+        Cmd(dbconn, "INSERT into Reports (" & String.Join(", ", columnValues.Keys) & ") values(" & String.Join(", ", columnValues.Keys.Select(Function(k) "?")) & ")", columnValues.Values.ToArray).ExecuteNonQuery()
         ' The new report is the highest ReportId of the folder.
-        NF_Main.tbRptId.Text = CStr(Cmd(cn, "Select max(ReportId) from Reports where parent = ? ", parent).ExecuteScalar())
+        NF_Main.tbRptId.Text = CStr(Cmd(dbconn, "Select max(ReportId) from Reports where parent = ? ", parent).ExecuteScalar())
         NF_Main.tbRptType.Text = reportType
-        AutoSummary(cn, v, autoSummaryOn)
+        AutoSummary(dbconn, columnValues, autoSummaryOn)
         My.Settings.ScreenAction = "Update"
-        cn.Close()
+        dbconn.Close()
     End Sub
 
     ''' <summary>Saves the screen to the Reports row whose ReportId is in NF_Main.tbRptId.</summary>
     Friend Sub UpdateReport(table As Dictionary(Of String, Object), autoSummaryOn As Boolean)
         If Len(My.Settings.DBPath) = 0 Then Return
-        Dim v = Saved(table, New Dictionary(Of String, Object))
-        Dim cn = OpenDb()
-        Cmd(cn, "UPDATE Reports SET " & String.Join("=?, ", v.Keys) & "=? WHERE ReportId = ? ", v.Values.Concat({CObj(CInt(NF_Main.tbRptId.Text))}).ToArray).ExecuteNonQuery()
-        AutoSummary(cn, v, autoSummaryOn)
-        cn.Close()
+        Dim columnValues = Saved(table, New Dictionary(Of String, Object))
+        Dim dbconn = OpenDb()
+        Cmd(dbconn, "UPDATE Reports SET " & String.Join("=?, ", columnValues.Keys) & "=? WHERE ReportId = ? ", columnValues.Values.Concat({CObj(CInt(NF_Main.tbRptId.Text))}).ToArray).ExecuteNonQuery()
+        AutoSummary(dbconn, columnValues, autoSummaryOn)
+        dbconn.Close()
     End Sub
 
     ''' <summary>Blanks every field of the screen for a new report; pickers show no date.</summary>
     Friend Sub ClearReport(form As Form, table As Dictionary(Of String, Object))
-        For Each f In table
-            Show(f.Value, DBNull.Value)
+        For Each field In table
+            Show(field.Value, DBNull.Value)
         Next
         Mirror(form, table)
     End Sub

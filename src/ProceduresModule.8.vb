@@ -29,21 +29,21 @@ Partial Module ProceduresModule
                          End Function
         ' One old row by column name.
         Dim readRow = Function(dr As OleDbDataReader)
-                          Dim d As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-                          For y = 0 To dr.FieldCount - 1 : d(dr.GetName(y)) = dr(y) : Next
-                          Return d
+                          Dim rowValues As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+                          For y = 0 To dr.FieldCount - 1 : rowValues(dr.GetName(y)) = dr(y) : Next
+                          Return rowValues
                       End Function
         ' The table's columns that have a value in the row, except the skipped ones. Empty values
         ' keep the table's default.
-        Dim filled = Function(cols As List(Of String), skip As String(), d As Dictionary(Of String, Object))
-                         Return cols.Where(Function(c) Not skip.Contains(c, StringComparer.OrdinalIgnoreCase) AndAlso d.ContainsKey(c) AndAlso d(c) IsNot Nothing AndAlso Not IsDBNull(d(c)) AndAlso CStr(d(c)) <> "").ToList()
+        Dim filled = Function(cols As List(Of String), skip As String(), rowValues As Dictionary(Of String, Object))
+                         Return cols.Where(Function(columnName) Not skip.Contains(columnName, StringComparer.OrdinalIgnoreCase) AndAlso rowValues.ContainsKey(columnName) AndAlso rowValues(columnName) IsNot Nothing AndAlso Not IsDBNull(rowValues(columnName)) AndAlso CStr(rowValues(columnName)) <> "").ToList()
                      End Function
         ' Inserts the filled values of the table's columns, except the key.
-        Dim insertRow = Sub(table As String, cols As List(Of String), key As String, d As Dictionary(Of String, Object))
-                            Dim names = filled(cols, {key}, d)
+        Dim insertRow = Sub(table As String, cols As List(Of String), key As String, rowValues As Dictionary(Of String, Object))
+                            Dim names = filled(cols, {key}, rowValues)
                             Dim cmd As New OleDbCommand("", newConn)
-                            For Each n In names : cmd.Parameters.AddWithValue(n, d(n)) : Next
-                            cmd.CommandText = "INSERT into " & table & " (" & String.Join(", ", names) & ") values(" & String.Join(", ", names.Select(Function(n) "?")) & ")"
+                            For Each columnName In names : cmd.Parameters.AddWithValue(columnName, rowValues(columnName)) : Next
+                            cmd.CommandText = "INSERT into " & table & " (" & String.Join(", ", names) & ") values(" & String.Join(", ", names.Select(Function(columnName) "?")) & ")"
                             cmd.ExecuteNonQuery()
                         End Sub
 
@@ -57,29 +57,29 @@ Partial Module ProceduresModule
         Dim tableCols = newColumns("Folders")
         Dim reader = New OleDbCommand("Select * from Folders", oldConn).ExecuteReader()
         Do While reader.Read
-            Dim d = readRow(reader)
-            tree.Add(New ConvertFolderTreeClass With {.OldFolderID = CInt(d("FolderID")), .OldParentID = If(IsDBNull(d("Parent")), 0, CInt(d("Parent")))})
+            Dim rowValues = readRow(reader)
+            tree.Add(New ConvertFolderTreeClass With {.OldFolderID = CInt(rowValues("FolderID")), .OldParentID = If(IsDBNull(rowValues("Parent")), 0, CInt(rowValues("Parent")))})
             If tree.Last.OldFolderID = oldRootID Then
-                Dim names = filled(tableCols, {"FolderID", "Parent"}, d)
-                Dim cmd As New OleDbCommand("Update Folders Set " & String.Join(", ", names.Select(Function(n) n & " = ?")) & " Where FolderID = ?", newConn)
-                For Each n In names : cmd.Parameters.AddWithValue(n, d(n)) : Next
+                Dim names = filled(tableCols, {"FolderID", "Parent"}, rowValues)
+                Dim cmd As New OleDbCommand("Update Folders Set " & String.Join(", ", names.Select(Function(columnName) columnName & " = ?")) & " Where FolderID = ?", newConn)
+                For Each columnName In names : cmd.Parameters.AddWithValue(columnName, rowValues(columnName)) : Next
                 cmd.Parameters.AddWithValue("FolderID", rootID)
                 cmd.ExecuteNonQuery()
                 tree.Last.NewFolderID = rootID
             Else
-                d("Parent") = rootID
-                insertRow("Folders", tableCols, "FolderID", d)
+                rowValues("Parent") = rootID
+                insertRow("Folders", tableCols, "FolderID", rowValues)
                 tree.Last.NewFolderID = CInt(New OleDbCommand("Select max(FolderID) from Folders", newConn).ExecuteScalar())
             End If
         Loop
         reader.Close()
 
-        For Each f In tree
-            Dim p = tree.Find(Function(t) t.OldFolderID = f.OldParentID)
-            If p IsNot Nothing Then
+        For Each folder In tree
+            Dim parentFolder = tree.Find(Function(treeFolder) treeFolder.OldFolderID = folder.OldParentID)
+            If parentFolder IsNot Nothing Then
                 Dim cmd As New OleDbCommand("Update Folders Set Parent = ? Where FolderID = ?", newConn)
-                cmd.Parameters.AddWithValue("Parent", p.NewFolderID)
-                cmd.Parameters.AddWithValue("FolderID", f.NewFolderID)
+                cmd.Parameters.AddWithValue("Parent", parentFolder.NewFolderID)
+                cmd.Parameters.AddWithValue("FolderID", folder.NewFolderID)
                 cmd.ExecuteNonQuery()
             End If
         Next
@@ -87,20 +87,20 @@ Partial Module ProceduresModule
         tableCols = newColumns("Reports")
         reader = New OleDbCommand("Select * from Reports", oldConn).ExecuteReader()
         Do While reader.Read
-            Dim d = readRow(reader)
-            Dim g = Function(c As String) If(d.ContainsKey(c), d(c), DBNull.Value)
+            Dim rowValues = readRow(reader)
+            Dim columnValue = Function(columnName As String) If(rowValues.ContainsKey(columnName), rowValues(columnName), DBNull.Value)
             ' Format 31 has no FullName: build it as the Chief form does. Formats without the parts
             ' (32): split them from FullName.
-            If Not d.ContainsKey("FullName") Then
-                d("FullName") = Left(CombineNameFields(g("FirstName"), g("MI"), g("LastName"), g("Suffix")), 27)
+            If Not rowValues.ContainsKey("FullName") Then
+                rowValues("FullName") = Left(CombineNameFields(columnValue("FirstName"), columnValue("MI"), columnValue("LastName"), columnValue("Suffix")), 27)
             Else
                 For Each part In {"LastName", "FirstName", "MI", "Suffix"}
-                    If Not d.ContainsKey(part) Then d(part) = GetNameField(part, d("FullName"))
+                    If Not rowValues.ContainsKey(part) Then rowValues(part) = GetNameField(part, rowValues("FullName"))
                 Next
             End If
-            Dim f = tree.Find(Function(t) "a " & t.OldFolderID = Sanitize(g("Parent")))
-            d("Parent") = "a " & If(f Is Nothing, rootID, f.NewFolderID)
-            insertRow("Reports", tableCols, "ReportID", d)
+            Dim folder = tree.Find(Function(treeFolder) "a " & treeFolder.OldFolderID = Sanitize(columnValue("Parent")))
+            rowValues("Parent") = "a " & If(folder Is Nothing, rootID, folder.NewFolderID)
+            insertRow("Reports", tableCols, "ReportID", rowValues)
         Loop
         reader.Close()
 

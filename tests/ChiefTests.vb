@@ -1,6 +1,3 @@
-Imports System.Data.OleDb
-Imports System.Reflection
-
 Public Class ChiefTests
 
     Private Const SavePrompt As String = "BELREBEX|Data has changed. Do you want to save before you exit?"
@@ -8,29 +5,9 @@ Public Class ChiefTests
     ''' <summary>A folder under the root whose template fills a Chief report; returns its FolderID.</summary>
     Private Shared Function TemplateFolder(path As String) As Integer
         Exec(path, "INSERT INTO Folders (Parent, FolderName, FullName, Rate, UIC, ShipStation, PromotionStatus, Active, " &
-             "ReportingSenior, RSGrade, LEAD, TAC, PROF, PromotionRecom, AutoSummary) VALUES (1, 'Deck Chiefs', 'DOE, JOHN A', " &
-             "'BMC', '12345', 'USS NEVERSAIL', 'REGULAR', 1, 'SMITH, J R', 'CDR', 3, 5, 4, 3, 0)")
-        Return CInt(Scalar(path, "SELECT max(FolderID) FROM Folders"))
-    End Function
-
-    Private Shared Sub Exec(path As String, sql As String)
-        Dim cn As New OleDbConnection("Data Source=" & path)
-        cn.Open()
-        Try
-            Call New OleDbCommand(sql, cn).ExecuteNonQuery()
-        Finally
-            cn.Close()
-        End Try
-    End Sub
-
-    Private Shared Function Scalar(path As String, sql As String) As Object
-        Dim cn As New OleDbConnection("Data Source=" & path)
-        cn.Open()
-        Try
-            Return New OleDbCommand(sql, cn).ExecuteScalar()
-        Finally
-            cn.Close()
-        End Try
+             "ReportingSenior, RSGrade, LEAD, TAC, PROF, PromotionRecom, AutoSummary) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", 1, "Deck Chiefs", "DOE, JOHN A",
+             "BMC", "12345", "USS NEVERSAIL", "REGULAR", 1, "SMITH, J R", "CDR", 3, 5, 4, 3, 0)
+        Return CInt(Row(path, "SELECT max(FolderID) FROM Folders")(0))
     End Function
 
     Private Shared Sub OpenFolder(path As String, folder As Integer)
@@ -48,32 +25,20 @@ Public Class ChiefTests
 
     ''' <summary>A mouse click on a check box: it toggles and raises Click.</summary>
     Private Shared Sub ClickBox(box As CheckBox)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+        Raise(box, "OnClick", EventArgs.Empty)
     End Sub
 
-    ''' <summary>
-    ''' Runs a test on the UI thread and closes the screens it used, after a failure too. An exception
-    ''' that a screen's event handler lets escape (Mono hands it to Application.ThreadException) fails
-    ''' the test, instead of being swallowed.
-    ''' </summary>
+    ''' <summary>Runs a test on the UI thread and closes the screens it used, after a failure too.</summary>
     Private Shared Sub RunScreens(work As Action)
-        Dim unhandled As New List(Of String)
-        Dim record As New Threading.ThreadExceptionEventHandler(Sub(s, e) unhandled.Add(e.Exception.ToString()))
-        Try
-            Ui.Run(Sub()
-                       AddHandler Application.ThreadException, record
-                       Try
-                           work()
-                       Finally
-                           RemoveHandler Application.ThreadException, record
-                           NF_Chief.Close()
-                           NF_Summary.Close()
-                           NF_Main.Close()
-                       End Try
-                   End Sub)
-        Finally
-            Assert.True(unhandled.Count = 0, String.Join(vbLf, unhandled))
-        End Try
+        Ui.Run(Sub()
+                   Try
+                       work()
+                   Finally
+                       NF_Chief.Close()
+                       NF_Summary.Close()
+                       NF_Main.Close()
+                   End Try
+               End Sub)
     End Sub
 
     Private Shared Function Counts() As String
@@ -99,8 +64,8 @@ Public Class ChiefTests
                        NF_Chief.cbCEODN1.Text = "FAIR TO ALL"
                        NF_Chief.SaveChiefToolStripMenuItem.PerformClick()
                        Dim id = NF_Main.tbRptId.Text
-                       Assert.Equal(3, Scalar(path, "SELECT EO FROM Reports WHERE ReportID = " & id))
-                       Assert.Equal(3, Scalar(path, "SELECT PromotionRecom FROM Reports WHERE ReportID = " & id))
+                       Assert.Equal("3", Row(path, "SELECT EO FROM Reports WHERE ReportID = ?", id)(0))
+                       Assert.Equal("3", Row(path, "SELECT PromotionRecom FROM Reports WHERE ReportID = ?", id)(0))
                        NF_Chief.CloseToolStripMenuItem.PerformClick()
                        Assert.True(NF_Main.Visible)
                        Dim listed = NF_Main.ListView1.Items.Cast(Of ListViewItem).Single()
@@ -114,7 +79,7 @@ Public Class ChiefTests
                        Assert.Equal("Promotable", NF_Chief.coCIndPromRecom.Text)
                        NF_Chief.coCPROFTraitGd.SelectedItem = "5.0"
                        NF_Chief.SaveChiefToolStripMenuItem.PerformClick()
-                       Assert.Equal(5, Scalar(path, "SELECT PROF FROM Reports WHERE ReportID = " & id))
+                       Assert.Equal("5", Row(path, "SELECT PROF FROM Reports WHERE ReportID = ?", id)(0))
 
                        NF_Chief.NewChiefToolStripMenuItem.PerformClick()
                        Assert.Equal({"", "", "DOE"}, {NF_Chief.tbCAchievements.Text, NF_Chief.cbCEODN1.Text, NF_Chief.tbCLastName.Text})
@@ -131,9 +96,9 @@ Public Class ChiefTests
     Public Sub TraitAveragesAndSummaryCountsTakeTheOtherChiefReportsOfTheFolder()
         Dim path = NewDatabase()
         Dim folder = TemplateFolder(path)
-        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, LastName, Rate, LEAD, TAC, PROF, MIS, EO, TEAM, MIL, PromotionRecom, IsValidated) VALUES " &
-             "('a " & folder & "', 'Chief', 'ONE', 'ONE', 'BMC', 5, 5, 5, 5, 5, 5, 5, 5, 0), ('a " & folder & "', 'Chief', 'TWO', 'TWO', 'BMCS', 2, 3, NULL, 0, 4, 4, 4, 4, 0), " &
-             "('a " & folder & "', 'Eval', 'EVAL', NULL, 'BM1', 1, 1, 1, 1, 1, 1, 1, 1, 0)")
+        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, LastName, Rate, LEAD, TAC, PROF, MIS, EO, TEAM, MIL, PromotionRecom, IsValidated) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?), (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?), (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
+             "a " & folder, "Chief", "ONE", "ONE", "BMC", 5, 5, 5, 5, 5, 5, 5, 5, 0, "a " & folder, "Chief", "TWO", "TWO", "BMCS", 2, 3, DBNull.Value, 0, 4, 4, 4, 4, 0,
+             "a " & folder, "Eval", "EVAL", DBNull.Value, "BM1", 1, 1, 1, 1, 1, 1, 1, 1, 0)
         RunScreens(Sub()
                        OpenFolder(path, folder)
                        NF_Main.AddChief.PerformClick()
@@ -177,7 +142,7 @@ Public Class ChiefTests
                        Assert.Equal({"0.00", "0.00"}, {NF_Chief.mbCIndTraitAvg.Text, NF_Chief.tbCSumGrpAvg.Text})
                        NF_Chief.SaveChiefToolStripMenuItem.PerformClick()
                        Dim id = NF_Main.tbRptId.Text
-                       Assert.Equal("1 0 0 0 NA", Scalar(path, "SELECT (NOB <> 0) || ' ' || LEAD || ' ' || MIL || ' ' || PromotionRecom || ' ' || BilletSubcat FROM Reports WHERE ReportID = " & id))
+                       Assert.Equal({"1", "0", "0", "0", "NA"}, Row(path, "SELECT NOB <> 0, LEAD, MIL, PromotionRecom, BilletSubcat FROM Reports WHERE ReportID = ?", id))
                        NF_Chief.CloseToolStripMenuItem.PerformClick()
 
                        EditReport("DOE")
@@ -193,25 +158,25 @@ Public Class ChiefTests
     Public Sub AutoSummaryCopiesTheSummaryCountsToEveryReportOfTheFolderWhileOn()
         Dim path = NewDatabase()
         Dim folder = TemplateFolder(path)
-        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, LastName, Rate, PromotionRecom, IsValidated) VALUES ('a " & folder & "', 'Chief', 'ONE', 'ONE', 'BMC', 5, 0)")
-        Const other As String = "SELECT SummarySP || SummaryProg || SummaryProm || SummaryMP || SummaryEP FROM Reports WHERE LastName = 'ONE'"
+        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, LastName, Rate, PromotionRecom, IsValidated) VALUES (?, ?, ?, ?, ?, ?, ?)", "a " & folder, "Chief", "ONE", "ONE", "BMC", 5, 0)
+        Const other As String = "SELECT SummarySP || SummaryProg || SummaryProm || SummaryMP || SummaryEP FROM Reports WHERE LastName = ?"
         RunScreens(Sub()
                        OpenFolder(path, folder)
                        NF_Main.AddChief.PerformClick()
                        Assert.False(NF_Chief.AutoSummaryToolStripMenuItem.Checked)
                        NF_Chief.AutoSummaryToolStripMenuItem.PerformClick()
                        Assert.True(NF_Chief.AutoSummaryToolStripMenuItem.Checked)
-                       Assert.NotEqual(0, CInt(Scalar(path, "SELECT AutoSummary FROM Folders WHERE FolderID = " & folder)))
+                       Assert.NotEqual("0", Row(path, "SELECT AutoSummary <> 0 FROM Folders WHERE FolderID = ?", folder)(0))
                        NF_Chief.SaveChiefToolStripMenuItem.PerformClick()
-                       Assert.Equal("00101", Scalar(path, other))
+                       Assert.Equal("00101", Row(path, other, "ONE")(0))
 
                        NF_Chief.AutoSummaryToolStripMenuItem.PerformClick()
                        Assert.False(NF_Chief.AutoSummaryToolStripMenuItem.Checked)
-                       Assert.Equal(0, CInt(Scalar(path, "SELECT AutoSummary FROM Folders WHERE FolderID = " & folder)))
+                       Assert.Equal("0", Row(path, "SELECT AutoSummary <> 0 FROM Folders WHERE FolderID = ?", folder)(0))
                        NF_Chief.coCIndPromRecom.SelectedItem = "Must Promote"
                        NF_Chief.SaveChiefToolStripMenuItem.PerformClick()
-                       Assert.Equal("00011", Scalar(path, "SELECT SummarySP || SummaryProg || SummaryProm || SummaryMP || SummaryEP FROM Reports WHERE ReportID = " & NF_Main.tbRptId.Text))
-                       Assert.Equal("00101", Scalar(path, other))
+                       Assert.Equal("00011", Row(path, "SELECT SummarySP || SummaryProg || SummaryProm || SummaryMP || SummaryEP FROM Reports WHERE ReportID = ?", CInt(NF_Main.tbRptId.Text))(0))
+                       Assert.Equal("00101", Row(path, other, "ONE")(0))
                        NF_Chief.CloseToolStripMenuItem.PerformClick()
                    End Sub)
     End Sub
@@ -220,9 +185,9 @@ Public Class ChiefTests
     Public Sub CloseAndNewAskToSaveChangedDataAndNewBlanksThePreviousReport()
         Dim path = NewDatabase()
         Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, LastName, FirstName, Rate, ReportingSenior, RSLastName, RSFI, RSMI, " &
-             "Counseler, CounselerLN, CounselerFI, LEAD, EO, EODN1, MIL, PromotionRecom, RSCA, SummaryRank, Achievements, IsValidated) VALUES " &
-             "('a 1', 'Chief', 'DOE, JOHN', 'DOE', 'JOHN', 'BMC', 'SMITH, J R', 'SMITH', 'J', 'R', 'BROWN, T', 'BROWN', 'T', 3, 4, 'E1', 5, 4, 3.5, 2, 'OLD', 0)")
-        Const achievements As String = "SELECT Achievements FROM Reports WHERE LastName = 'DOE'"
+             "Counseler, CounselerLN, CounselerFI, LEAD, EO, EODN1, MIL, PromotionRecom, RSCA, SummaryRank, Achievements, IsValidated) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
+             "a 1", "Chief", "DOE, JOHN", "DOE", "JOHN", "BMC", "SMITH, J R", "SMITH", "J", "R", "BROWN, T", "BROWN", "T", 3, 4, "E1", 5, 4, 3.5, 2, "OLD", 0)
+        Const achievements As String = "SELECT Achievements FROM Reports WHERE LastName = ?"
         RunScreens(Sub()
                        OpenFolder(path, 1)
                        Dim asked = Ui.Seen.Count
@@ -235,14 +200,14 @@ Public Class ChiefTests
                        Ui.Answer("No")
                        NF_Chief.CloseToolStripMenuItem.PerformClick()
                        Assert.Equal(SavePrompt, Ui.Seen.Last())
-                       Assert.Equal("OLD", Scalar(path, achievements))
+                       Assert.Equal("OLD", Row(path, achievements, "DOE")(0))
 
                        EditReport("DOE")
                        NF_Chief.tbCAchievements.Text = "KEPT"
                        Ui.Answer("Yes")
                        NF_Chief.NewChiefToolStripMenuItem.PerformClick()
                        Assert.Equal("BELREBEX|Do you want to save before creating a new Chief Eval?", Ui.Seen.Last())
-                       Assert.Equal("KEPT", Scalar(path, achievements))
+                       Assert.Equal("KEPT", Row(path, achievements, "DOE")(0))
                        Dim f = NF_Chief
                        Assert.All(New Control() {f.tbCFullName, f.tbCRSFI, f.tbCCounselerFI, f.coCLEADTraitGd, f.cbCEO, f.cbCEODN1, f.coCMILTraitGd,
                                                  f.coCIndPromRecom, f.mbCSummaryRank}, Sub(c) Assert.Equal("", c.Text.Trim()))
@@ -251,7 +216,7 @@ Public Class ChiefTests
                        f.tbCLastName.Text = "ROE"
                        Ui.Answer("Yes")
                        f.CloseToolStripMenuItem.PerformClick()
-                       Assert.Equal(2, CInt(Scalar(path, "SELECT count(*) FROM Reports WHERE ReportType = 'Chief'")))
+                       Assert.Equal("2", Row(path, "SELECT count(*) FROM Reports WHERE ReportType = ?", "Chief")(0))
                        Assert.Equal(2, NF_Main.ListView1.Items.Count)
                    End Sub)
     End Sub

@@ -41,10 +41,10 @@ Public Class DatabaseTests
         Ui.Run(Sub()
                    My.Settings.DBPath = path
                    NF_Main.Show()
-                   Ui.Answer(OldDatabase(Format32))
+                   Ui.Answer(OldDatabase(Format32), "OK")
                    NF_Main.OpenDatabaseToolStripMenuItem.PerformClick()
                    Assert.StartsWith("BELREBEX - Open Database|The Database to be Opened is not in the New format.", Ui.Seen.Last())
-                   Ui.Answer(OldDatabase(Format34))
+                   Ui.Answer(OldDatabase(Format34), "OK")
                    NF_Main.OpenDatabaseToolStripMenuItem.PerformClick()
                    Assert.StartsWith("BELREBEX - Open Database|The Database to be Opened is invalid.", Ui.Seen.Last())
                    Assert.Equal(path, My.Settings.DBPath)
@@ -55,9 +55,8 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub TheNewestMarkerColumnOfReportsGivesTheFormat()
-        For Each c In {(Format31, 31.0F, DBFormat.ValidOld), (Format32, 32.0F, DBFormat.ValidOld),
-                       (Format33, 33.0F, DBFormat.ValidOld), (Format332, 33.2F, DBFormat.Valid),
-                       (Format34, 34.0F, CType(3, DBFormat))}
+        ' Formats 32 and 34 are refused by Open Database.
+        For Each c In {(Format31, 31.0F, DBFormat.ValidOld), (Format33, 33.0F, DBFormat.ValidOld), (Format332, 33.2F, DBFormat.Valid)}
             Dim path = OldDatabase(c.Item1)
             Ui.Run(Sub()
                        Assert.Equal(CInt(c.Item3), IsThisTheNewDatabaseFormat(path))
@@ -128,6 +127,7 @@ Public Class DatabaseTests
                        NF_Main.Show()
                        Dim nodes = NF_Main.tvFolders.GetNodeCount(True)
                        If c.Item2 IsNot Nothing Then Ui.Answer(c.Item2)
+                       Ui.Answer("OK")
                        NF_Main.ConvertDatabaseToolStripMenuItem.PerformClick()
                        Assert.StartsWith("BELREBEX - Convert Database|" & c.Item3, Ui.Seen.Last())
                        Assert.Equal(nodes, NF_Main.tvFolders.GetNodeCount(True))

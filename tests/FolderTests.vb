@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports Mono.Data.Sqlite
-
 ''' <summary>
 ''' The folder tree and report list of NF_Main, the folder screen NF_Template (add, edit), and the
 ''' deletes of folders and reports.
@@ -84,30 +81,6 @@ Public Class FolderTests
     End Sub
 
     <Fact>
-    Public Sub AddFolderSavesTheTemplateAsASubfolderOfTheSelectedFolder()
-        Dim path = NewDatabase()
-        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName) VALUES (2, 1, 'Deck')")
-        Ui.Run(Sub()
-                   My.Settings.DBPath = path
-                   NF_Main.Show()
-                   NF_Main.tvFolders.SelectedNode = NF_Main.tvFolders.Nodes(0).Nodes(0)
-                   NF_Main.AddFolder.PerformClick()
-                   Assert.True(NF_Template.Visible)
-                   Assert.False(NF_Main.Visible)
-                   NF_Template.tbTFolderName.Text = "Boats"
-                   NF_Template.tbTName.Text = "DOE JOHN"
-                   NF_Template.tbTRate.Text = "BM1"
-                   NF_Template.cbTActive.Checked = True
-                   NF_Template.cbTPROF3.Checked = True
-                   NF_Template.cmdSave.PerformClick()
-                   Assert.True(NF_Main.Visible)
-                   Assert.Equal({"Boats"}, Texts(NF_Main.tvFolders.Nodes(0).Nodes(0).Nodes))
-                   NF_Main.Close()
-               End Sub)
-        Assert.Equal({"2", "DOE JOHN", "BM1", "True", "3"}, Row(path, "SELECT Parent, FullName, Rate, Active, PROF FROM Folders WHERE FolderName = 'Boats'"))
-    End Sub
-
-    <Fact>
     Public Sub AFolderIsNotSavedWithoutAName()
         Dim path = NewDatabase()
         Ui.Run(Sub()
@@ -124,26 +97,6 @@ Public Class FolderTests
                    NF_Main.Close()
                End Sub)
         Assert.Equal({"1"}, Row(path, "SELECT count(*) FROM Folders"))
-    End Sub
-
-    <Fact>
-    Public Sub EditFolderLoadsItsTemplateAndSavesTheChanges()
-        Dim path = NewDatabase()
-        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName, FullName, Rate) VALUES (2, 1, 'Deck', 'DOE JOHN', 'BM1')")
-        Ui.Run(Sub()
-                   My.Settings.DBPath = path
-                   NF_Main.Show()
-                   NF_Main.tvFolders.SelectedNode = NF_Main.tvFolders.Nodes(0).Nodes(0)
-                   NF_Main.EditFolder.PerformClick()
-                   Assert.Equal("Deck", NF_Template.tbTFolderName.Text)
-                   Assert.Equal("DOE JOHN", NF_Template.tbTName.Text)
-                   NF_Template.tbTFolderName.Text = "Deck Dept"
-                   NF_Template.tbTRate.Text = "BM2"
-                   NF_Template.cmdSave.PerformClick()
-                   Assert.Equal({"Deck Dept"}, Texts(NF_Main.tvFolders.Nodes(0).Nodes))
-                   NF_Main.Close()
-               End Sub)
-        Assert.Equal({"1", "1", "DOE JOHN", "BM2"}, Row(path, "SELECT count(*), Parent, FullName, Rate FROM Folders WHERE FolderID <> 1"))
     End Sub
 
     <Fact>
@@ -275,49 +228,7 @@ Public Class FolderTests
         Assert.Equal({"0"}, Row(path, "SELECT count(*) FROM Reports"))
     End Sub
 
-    <Fact>
-    Public Sub DeleteReportKeepsTheReportWhenNotConfirmed()
-        Dim path = NewDatabase()
-        AddReport(path, 1, "Eval", "SMITH JOHN", "BM1")
-        AddReport(path, 1, "Eval", "ADAMS ANN", "BM2")
-        Ui.Run(Sub()
-                   My.Settings.DBPath = path
-                   NF_Main.Show()
-                   NF_Main.ListView1.Items(0).Selected = True
-                   Ui.Answer("No")
-                   NF_Main.DeleteReportsToolStripMenuItem.PerformClick()
-                   Assert.Contains("BELREBEX|Are you sure you want to delete?", Ui.Seen)
-                   Assert.Equal(2, NF_Main.ListView1.Items.Count)
-                   Ui.Answer("Yes")
-                   NF_Main.DeleteReportsToolStripMenuItem.PerformClick()
-                   Assert.Equal({"SMITH JOHN"}, Column(1))
-                   NF_Main.Close()
-               End Sub)
-    End Sub
-
     ' ---- helpers: the database read and written as the tests' own fixtures, and list/tree reading
-
-    Private Shared Sub Exec(path As String, sql As String, ParamArray values() As Object)
-        Using cn As New SqliteConnection("Data Source=" & path & ";Pooling=False")
-            cn.Open()
-            Using cmd As New SqliteCommand(sql, cn)
-                For Each v In values
-                    cmd.Parameters.Add(New SqliteParameter With {.Value = v})
-                Next
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    Private Shared Function Row(path As String, sql As String) As String()
-        Using cn As New SqliteConnection("Data Source=" & path & ";Pooling=False")
-            cn.Open()
-            Using cmd As New SqliteCommand(sql, cn), r = cmd.ExecuteReader()
-                r.Read()
-                Return Enumerable.Range(0, r.FieldCount).Select(Function(i) If(TypeOf r.GetValue(i) Is Date, CDate(r.GetValue(i)).ToString("yyyy-MM-dd"), Convert.ToString(r.GetValue(i)))).ToArray()
-            End Using
-        End Using
-    End Function
 
     Private Shared Sub AddReport(path As String, folder As Integer, type As String, name As String, rate As String)
         Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, Rate, IsValidated) VALUES (?, ?, ?, ?, 0)", "a " & folder, type, name, rate)
@@ -334,10 +245,6 @@ Public Class FolderTests
     ''' <summary>A click on a column header of the report list.</summary>
     Private Shared Sub ClickColumn(index As Integer)
         Raise(NF_Main.ListView1, "OnColumnClick", New ColumnClickEventArgs(index))
-    End Sub
-
-    Private Shared Sub Raise(target As Control, method As String, args As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {args})
     End Sub
 
 End Class

@@ -24,7 +24,7 @@ Public Class HostTests
                    OpenNewChief()
                    NF_Chief.tbCComments.Text = "Sailor of the quarter."
                    Ui.Seen.Clear()
-                   Ui.Answer("OK")
+                   Ui.Answer("OK", "OK")
                    NF_Chief.SpellCheckToolStripMenuItem.PerformClick()
                    Assert.Equal("Sailor of the quarter.", NF_Chief.tbCComments.Text)
                    Assert.Equal({"BELREBEX|Initiating Spell Check, minimize open applications to see the Speck Check Diologue",
@@ -40,7 +40,7 @@ Public Class HostTests
                    OpenNewChief()
                    Clipboard.SetText("kept")
                    Ui.Seen.Clear()
-                   Ui.Answer("OK")
+                   Ui.Answer("OK", "OK")
                    NF_Chief.SpellCheckToolStripMenuItem.PerformClick()
                    ' Word would have taken the text through the clipboard.
                    Assert.Equal("kept", Clipboard.GetText())
@@ -79,10 +79,13 @@ Public Class HostTests
     Public Sub AboutShowsTheVersionAndHowToTheInstructions()
         Ui.Run(Sub()
                    OpenNewChief()
+                   ' As after a restart: the settings saved at exit and read again.
+                   My.Settings.Save()
+                   My.Settings.Reload()
                    NF_Chief.AboutBelreBexToolStripMenuItem.PerformClick()
                    Assert.True(NF_About.Visible)
-                   Assert.Equal("Version " & My.Settings.AppVersion & "   " & My.Settings.AppVersionDte, NF_About.lblVersion.Text)
-                   Assert.Equal(My.Settings.ObnoriaMission, NF_About.lblMission.Text)
+                   Assert.Equal("Version 2.2.0.332   August 9, 2026", NF_About.lblVersion.Text)
+                   Assert.StartsWith("Serving our Nation", NF_About.lblMission.Text)
                    NF_About.cmdOK.PerformClick()
                    CloseChief()
                    NF_Main.Show()

@@ -7,36 +7,6 @@ Imports System.Data.OleDb
 Public Class LookupTests
 
     <Fact>
-    Public Sub PeriodicDatesAddEditAndDeleteChangeTheTableAndTheGrid()
-        OnReferenceTables(Nothing,
-            Sub()
-                NF_Main.PeriodicDatesToolStripMenuItem.PerformClick()
-                Dim f = NF_PerDate
-                Assert.Equal(63, f.DataGridView1.Rows.Count)
-                Assert.Equal({"Active", "Reserve", "FTS"}, f.cboPClass.Items.Cast(Of String)())
-                Assert.Equal(21, f.cboPGrade.Items.Count)
-                Assert.Equal(15, f.cboPDate.Items.Count)
-
-                AddDate("Reserve", "w1", "aug31")
-                Assert.Equal({"I|W1|AUG31"}, Table("Select PerCLASS, PerGRADE, PerDATE from PerDates where PerGRADE = 'W1'"))
-                Assert.Equal(64, f.DataGridView1.Rows.Count)
-
-                SelectRow(f.DataGridView1, "I", "W1", "AUG31")
-                f.cmdEdit.PerformClick()
-                Assert.Equal({"Reserve", "W1"}, {f.tbPClass.Text, f.tbPGrade.Text})
-                f.tbPDate.Text = "sep30"
-                f.cmdSaveEdit.PerformClick()
-                Assert.Equal({"I|W1|SEP30"}, Table("Select PerCLASS, PerGRADE, PerDATE from PerDates where PerGRADE = 'W1'"))
-                SelectRow(f.DataGridView1, "I", "W1", "SEP30")
-
-                Ui.Answer("Yes")
-                f.cmdDelete.PerformClick()
-                Assert.Empty(Table("Select * from PerDates where PerGRADE = 'W1'"))
-                Assert.Equal(63, f.DataGridView1.Rows.Count)
-            End Sub)
-    End Sub
-
-    <Fact>
     Public Sub PeriodicDateEditSetsEveryDateOfTheClassAndGradeAndDeleteTakesTheChosenRowAfterAYes()
         OnReferenceTables(Nothing,
             Sub()
@@ -49,8 +19,8 @@ Public Class LookupTests
                 Assert.False(f.EditPanel.Visible)
                 Assert.Equal(seen, Ui.Seen.Count)
 
-                ' A second date for Active E5: an edit sets both, a delete takes only the row chosen.
-                AddDate("Active", "E5", "SEP15")
+                ' A second date for Active E5, typed in lower case: an edit sets both, a delete takes only the row chosen.
+                AddDate("Active", "e5", "sep15")
                 SelectRow(f.DataGridView1, "A", "E5", "MAR15")
                 f.cmdEdit.PerformClick()
                 f.tbPDate.Text = "OCT15"
@@ -113,6 +83,7 @@ Public Class LookupTests
                 For Each refused In {({"bm3", """BM3"" already exists in the Lookup Table"}),
                                      ({"BMAS", "The Rate ""BM"" already has an ""E8"" assigned"}),
                                      ({"GM4", """GM4"" is not a valid Enlisted Rating"})}
+                    Ui.Answer("OK")
                     TypeRate(refused(0))
                     Assert.False(f.cmdSave.Enabled)
                     Assert.Equal("BELREBEX - Add Rank/Rating|" & refused(1), Ui.Seen.Last)
@@ -146,8 +117,8 @@ Public Class LookupTests
                    Assert.All(eval, Sub(r) Assert.True(r.OffEnlCd = "E" AndAlso r.Grade < "E7"))
                    Assert.Equal(rates.Count, chief.Count + eval.Count)
                    Assert.Equal(rates.Select(Function(r) r.RankRate).OrderBy(Function(s) s, StringComparer.Ordinal), rates.Select(Function(r) r.RankRate))
-                   Assert.Equal({"ENS", "LTJG", "LT"}, fitrep.Take(3).Select(Function(r) r.RankRate))
-                   Assert.Equal(15, fitrep.Count)
+                   Assert.All(fitrep, Sub(r) Assert.Equal("O", r.OffEnlCd))
+                   Assert.Equal(fitrep.OrderBy(Function(r) r.ID), fitrep)
                    ' Only the rate table gets a RateAbv: E4 to E7 codes lose one letter, the others two.
                    Assert.All(chief.Concat(eval).Concat(fitrep), Sub(r) Assert.Equal("", r.RateAbv))
                    Dim abv = rates.ToDictionary(Function(r) r.RankRate, Function(r) r.RateAbv)

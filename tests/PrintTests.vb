@@ -91,7 +91,9 @@ Public Class PrintTests
                                NF_Eval.PrintFrontPageToolStripMenuItem.PerformClick()
                                NF_Eval.PrintBackPageToolStripMenuItem.PerformClick()
                                ' Print Setup only shows the printer dialog; it prints nothing.
+                               Dim setup = Ui.Seen.Count
                                NF_Eval.PrintSetupToolStripMenuItem.PerformClick()
+                               Assert.Equal({"Print|"}, Ui.Seen.Skip(setup))
                                NF_Eval.CloseToolStripMenuItem.PerformClick()
                                Screens.AddFitRep()
                                NF_FitRep.PrintToolStripMenuItem.PerformClick()
@@ -120,6 +122,7 @@ Public Class PrintTests
                    My.Settings.DBPath = path
                    NF_Main.Show()
                    NF_Main.tvFolders.SelectedNode = NF_Main.tvFolders.Nodes(0)
+                   Ui.Answer("OK")
                    NF_Main.PrintFolder.PerformClick()
                    Screens.AddChief(Nothing)
                    Screens.CloseChief()

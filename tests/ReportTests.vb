@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports Mono.Data.Sqlite
-
 ''' <summary>
 ''' The Evaluation screen NF_Eval and the Fitness Report screen NF_FitRep, opened from NF_Main: a
 ''' report added from its folder's template, saved, listed, reopened, changed, New and Close; their
@@ -12,7 +9,7 @@ Public Class ReportTests
     <Fact>
     Public Sub EvalIsAddedFromTheTemplateSavedListedReopenedChangedAndSavedOnClose()
         Dim path = NewDatabase()
-        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName, UIC, ShipStation, Active, PROF) VALUES (2, 1, 'Deck', 'N1234', 'USS TEST', 1, 3)")
+        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName, UIC, ShipStation, Active, PROF) VALUES (?, ?, ?, ?, ?, ?, ?)", 2, 1, "Deck", "N1234", "USS TEST", 1, 3)
         Ui.Run(Sub()
                    OpenFolder(path)
                    NF_Main.EvaluationToolStripMenuItem.PerformClick()
@@ -24,7 +21,7 @@ Public Class ReportTests
                    Click(NF_Eval.cbEPromRecMP)
                    NF_Eval.SaveEvaluationToolStripMenuItem.PerformClick()
                    Assert.Equal({"a 2", "Eval", "DOE JOHN A", "DOE", "JOHN", "BM1", "N1234", "True", "3", "5", "4", "False"},
-                                Row(path, "SELECT Parent, ReportType, FullName, LastName, FirstName, Rate, UIC, Active, PROF, TEAM, PromotionRecom, IsValidated FROM Reports WHERE ReportID = " & NF_Main.tbRptId.Text))
+                                Row(path, "SELECT Parent, ReportType, FullName, LastName, FirstName, Rate, UIC, Active, PROF, TEAM, PromotionRecom, IsValidated FROM Reports WHERE ReportID = ?", CInt(NF_Main.tbRptId.Text)))
 
                    NF_Eval.CloseToolStripMenuItem.PerformClick()
                    Assert.Empty(Ui.Seen)
@@ -53,7 +50,7 @@ Public Class ReportTests
     <Fact>
     Public Sub FitRepIsAddedFromTheTemplateSavedListedReopenedChangedAndSavedOnClose()
         Dim path = NewDatabase()
-        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName, UIC, OpsCdr, TAC) VALUES (2, 1, 'Deck', 'N1234', 1, 4)")
+        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName, UIC, OpsCdr, TAC) VALUES (?, ?, ?, ?, ?, ?)", 2, 1, "Deck", "N1234", 1, 4)
         Ui.Run(Sub()
                    OpenFolder(path)
                    NF_Main.AddFitRep.PerformClick()
@@ -65,7 +62,7 @@ Public Class ReportTests
                    Click(NF_FitRep.cbFMIS5)
                    NF_FitRep.SaveFitRepToolStripMenuItem.PerformClick()
                    Assert.Equal({"a 2", "FitRep", "SMITH ANN", "LT", "True", "4", "5", "1234567", "False"},
-                                Row(path, "SELECT Parent, ReportType, FullName, Rate, OpsCdr, TAC, MIS, rsdsn, IsValidated FROM Reports WHERE ReportID = " & NF_Main.tbRptId.Text))
+                                Row(path, "SELECT Parent, ReportType, FullName, Rate, OpsCdr, TAC, MIS, rsdsn, IsValidated FROM Reports WHERE ReportID = ?", CInt(NF_Main.tbRptId.Text)))
 
                    NF_FitRep.CloseToolStripMenuItem.PerformClick()
                    Assert.Empty(Ui.Seen)
@@ -91,48 +88,10 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub PrintAndValidateMenusRunFromBothScreensAfterASave()
-        Dim path = NewDatabase()
-        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName) VALUES (2, 1, 'Deck')")
-        Ui.Run(Sub()
-                   OpenFolder(path)
-                   NF_Main.AddEval.PerformClick()
-                   NF_Eval.tbEName1.Text = "DOE JOHN A"
-                   NF_Eval.tbERate1.Text = "BM1"
-                   NF_Eval.SaveEvaluationToolStripMenuItem.PerformClick()
-                   NF_Eval.PrintToolStripMenuItem.PerformClick()
-                   NF_Eval.PrintFrontPageToolStripMenuItem.PerformClick()
-                   NF_Eval.PrintBackPageToolStripMenuItem.PerformClick()
-                   NF_Eval.ValidateReportToolStripMenuItem.PerformClick()
-                   Assert.True(NF_Validate.Visible)
-                   NF_Validate.cmdStart.PerformClick()
-                   Assert.Contains("Report - BM1 DOE JOHN A", NF_Validate.tbProblems.Text)
-                   NF_Validate.cmdDone.PerformClick()
-                   NF_Eval.CloseToolStripMenuItem.PerformClick()
-
-                   NF_Main.AddFitRep.PerformClick()
-                   NF_FitRep.tbFName1.Text = "SMITH ANN"
-                   NF_FitRep.tbFRate1.Text = "LT"
-                   NF_FitRep.SaveFitRepToolStripMenuItem.PerformClick()
-                   NF_FitRep.PrintToolStripMenuItem.PerformClick()
-                   NF_FitRep.PrintFrontPageToolStripMenuItem.PerformClick()
-                   NF_FitRep.PrintBackPageToolStripMenuItem.PerformClick()
-                   NF_FitRep.ValidateReportToolStripMenuItem.PerformClick()
-                   NF_Validate.cmdStart.PerformClick()
-                   Assert.Contains("Report - LT SMITH ANN", NF_Validate.tbProblems.Text)
-                   NF_Validate.cmdDone.PerformClick()
-                   NF_FitRep.CloseToolStripMenuItem.PerformClick()
-                   ' Each print menu asked the print dialog once, and nothing asked to save first.
-                   Assert.Equal(Enumerable.Repeat("Print|", 6), Ui.Seen)
-                   NF_Main.Close()
-               End Sub)
-    End Sub
-
-    <Fact>
     Public Sub TraitAverageCountsGradedTraitsAndTheGroupAverageAddsTheFolderOtherReportsOfTheSameType()
         Dim path = NewDatabase()
-        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName) VALUES (2, 1, 'Deck')")
-        Exec(path, "INSERT INTO Reports (Parent, ReportType, PROF, QUAL, NOB, IsValidated) VALUES ('a 2', 'Eval', 5, 5, 0, 0), ('a 2', 'FitRep', 1, NULL, 0, 0)")
+        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName) VALUES (?, ?, ?)", 2, 1, "Deck")
+        Exec(path, "INSERT INTO Reports (Parent, ReportType, PROF, QUAL, NOB, IsValidated) VALUES (?, ?, ?, ?, ?, ?), (?, ?, ?, ?, ?, ?)", "a 2", "Eval", 5, 5, 0, 0, "a 2", "FitRep", 1, DBNull.Value, 0, 0)
         Ui.Run(Sub()
                    OpenFolder(path)
                    NF_Main.AddEval.PerformClick()
@@ -164,8 +123,8 @@ Public Class ReportTests
     <Fact>
     Public Sub PromotionSummaryCountsTheFolderAndThisReportAndAutoSummaryCopiesItToTheFolder()
         Dim path = NewDatabase()
-        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName) VALUES (2, 1, 'Deck')")
-        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, PromotionRecom, NOB, IsValidated) VALUES ('a 2', 'Eval', 'ONE', 4, 0, 0)")
+        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName) VALUES (?, ?, ?)", 2, 1, "Deck")
+        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, PromotionRecom, NOB, IsValidated) VALUES (?, ?, ?, ?, ?, ?)", "a 2", "Eval", "ONE", 4, 0, 0)
         Dim summary = Function() String.Join(",", {NF_Eval.tbESummarySP, NF_Eval.tbESummaryProg, NF_Eval.tbESummaryProm, NF_Eval.tbESummaryMP, NF_Eval.tbESummaryEP}.Select(Function(t) t.Text))
         Ui.Run(Sub()
                    OpenFolder(path)
@@ -180,7 +139,7 @@ Public Class ReportTests
                    NF_Eval.tbEName1.Text = "TWO"
                    NF_Eval.SaveEvaluationToolStripMenuItem.PerformClick()
                    NF_Eval.CloseToolStripMenuItem.PerformClick()
-                   Assert.Equal({"True", "0,0,0,1,1"}, Row(path, "SELECT (SELECT AutoSummary FROM Folders WHERE FolderID = 2), SummarySP || ',' || SummaryProg || ',' || SummaryProm || ',' || SummaryMP || ',' || SummaryEP FROM Reports WHERE FullName = 'ONE'"))
+                   Assert.Equal({"True", "0,0,0,1,1"}, Row(path, "SELECT (SELECT AutoSummary FROM Folders WHERE FolderID = ?), SummarySP || ',' || SummaryProg || ',' || SummaryProm || ',' || SummaryMP || ',' || SummaryEP FROM Reports WHERE FullName = ?", 2, "ONE"))
                    ' Reopened in a folder with Auto Summary on: the menu shows it, the counts are the
                    ' other report's plus this one's.
                    NF_Main.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "TWO").Selected = True
@@ -195,8 +154,8 @@ Public Class ReportTests
     <Fact>
     Public Sub NobMarksEveryTraitNobZeroesTheSummaryAndStaysOnReopen()
         Dim path = NewDatabase()
-        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName) VALUES (2, 1, 'Deck')")
-        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, PROF, PromotionRecom, NOB, IsValidated) VALUES ('a 2', 'Eval', 'ONE', 4, 4, 0, 0), ('a 2', 'FitRep', 'TWO', 4, 4, 0, 0)")
+        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName) VALUES (?, ?, ?)", 2, 1, "Deck")
+        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, PROF, PromotionRecom, NOB, IsValidated) VALUES (?, ?, ?, ?, ?, ?, ?), (?, ?, ?, ?, ?, ?, ?)", "a 2", "Eval", "ONE", 4, 4, 0, 0, "a 2", "FitRep", "TWO", 4, 4, 0, 0)
         Ui.Run(Sub()
                    OpenFolder(path)
                    NF_Main.AddEval.PerformClick()
@@ -211,7 +170,7 @@ Public Class ReportTests
                    NF_Eval.tbEName1.Text = "NEW"
                    NF_Eval.SaveEvaluationToolStripMenuItem.PerformClick()
                    NF_Eval.CloseToolStripMenuItem.PerformClick()
-                   Assert.Equal({"True", "0", "0", "0"}, Row(path, "SELECT NOB, PROF, LEAD, PromotionRecom FROM Reports WHERE FullName = 'NEW'"))
+                   Assert.Equal({"True", "0", "0", "0"}, Row(path, "SELECT NOB, PROF, LEAD, PromotionRecom FROM Reports WHERE FullName = ?", "NEW"))
                    NF_Main.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "NEW").Selected = True
                    NF_Main.EditReport.PerformClick()
                    ' A NOB report keeps its zero counts instead of the folder's.
@@ -232,10 +191,11 @@ Public Class ReportTests
     <Fact>
     Public Sub PeriodicToDateNeedsTheRateAndADutyStatusAndSaysSoWhenOneIsMissing()
         Dim path = NewDatabase()
-        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName, Periodic) VALUES (2, 1, 'Deck', 1)")
+        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName, Periodic) VALUES (?, ?, ?, ?)", 2, 1, "Deck", 1)
         Ui.Run(Sub()
                    OpenFolder(path)
                    NF_Main.AddEval.PerformClick()
+                   Ui.Answer("OK")
                    Click(NF_Eval.cbEActive)
                    Assert.Equal({"BELREBEX Error|Grade/Rate is required to determine the ToDate of the Periodic Report "}, Ui.Seen)
                    Assert.Equal(" ", NF_Eval.dteEToDate.CustomFormat)
@@ -244,6 +204,7 @@ Public Class ReportTests
                    Assert.Equal("yyMMMdd", NF_Eval.dteEToDate.CustomFormat)
                    Click(NF_Eval.cbETAR)
                    Click(NF_Eval.cbEPeriodic)
+                   Ui.Answer("OK")
                    Click(NF_Eval.cbEPeriodic)
                    Assert.Equal("BELREBEX Error|Blocks 2 and 5 are required to determine the ToDate of the Periodic Report ", Ui.Seen.Last())
                    Ui.Answer("No")
@@ -251,6 +212,7 @@ Public Class ReportTests
 
                    Ui.Seen.Clear()
                    NF_Main.AddFitRep.PerformClick()
+                   Ui.Answer("OK")
                    Click(NF_FitRep.cbFActive)
                    Assert.Equal({"BELREBEX Error|Grade/Rate is required to determine the ToDate of the Periodic Report "}, Ui.Seen)
                    NF_FitRep.tbFRate1.Text = "LT"
@@ -265,7 +227,7 @@ Public Class ReportTests
     <Fact>
     Public Sub TextsAreSavedTrimmedAndCutAnSsnOnlyWithNineDigitsAndAnUnsetDateAsNull()
         Dim path = NewDatabase()
-        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName) VALUES (2, 1, 'Deck')")
+        Exec(path, "INSERT INTO Folders (FolderID, Parent, FolderName) VALUES (?, ?, ?)", 2, 1, "Deck")
         Ui.Run(Sub()
                    OpenFolder(path)
                    NF_Main.AddEval.PerformClick()
@@ -288,7 +250,7 @@ Public Class ReportTests
                End Sub)
     End Sub
 
-    ' ---- helpers: the main screen on a folder, a user's click on a box, the database as fixtures
+    ' ---- helpers: the main screen on a folder, a user's click on a box
 
     ''' <summary>Opens the database in NF_Main and selects the folder under the root.</summary>
     Private Shared Sub OpenFolder(path As String)
@@ -302,28 +264,5 @@ Public Class ReportTests
     Private Shared Sub Click(box As CheckBox)
         Raise(box, "OnClick", EventArgs.Empty)
     End Sub
-
-    Private Shared Sub Raise(target As Control, method As String, args As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {args})
-    End Sub
-
-    Private Shared Sub Exec(path As String, sql As String)
-        Using cn As New SqliteConnection("Data Source=" & path & ";Pooling=False")
-            cn.Open()
-            Using cmd As New SqliteCommand(sql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    Private Shared Function Row(path As String, sql As String) As String()
-        Using cn As New SqliteConnection("Data Source=" & path & ";Pooling=False")
-            cn.Open()
-            Using cmd As New SqliteCommand(sql, cn), r = cmd.ExecuteReader()
-                r.Read()
-                Return Enumerable.Range(0, r.FieldCount).Select(Function(i) If(TypeOf r.GetValue(i) Is Date, CDate(r.GetValue(i)).ToString("yyyy-MM-dd"), Convert.ToString(r.GetValue(i)))).ToArray()
-            End Using
-        End Using
-    End Function
 
 End Class

@@ -4,7 +4,10 @@ Public Class StartTests
     Public Sub StartReopensTheLastDatabaseOrStartsEmpty()
         Dim path = NewDatabase()
         Ui.Run(Sub()
+                   ' The program saves its settings at exit and reads them at the next start.
                    My.Settings.DBPath = path
+                   My.Settings.Save()
+                   My.Settings.Reload()
                    NF_Main.Show()
                    Assert.Equal(path, NF_Main.tbxDBPath.Text)
                    Assert.Equal(1, NF_Main.tvFolders.Nodes.Count)

@@ -130,6 +130,11 @@ Public Class TransferTests
                    NF_Search.cmdSFind.PerformClick()
                    Assert.Equal("Ops", NF_Main.tvFolders.SelectedNode.Text)
                    Assert.Equal("SMITHERS, ANN", Selected())
+                   ' Past the last hit: not found, and the next search starts over.
+                   Ui.Answer("OK")
+                   NF_Search.cmdSFind.PerformClick()
+                   Assert.Equal("Search Results|SMITH Not Found", Ui.Seen.Last())
+                   Assert.Equal("Find", NF_Search.cmdSFind.Text)
                    NF_Search.cbSName.Checked = False
                    NF_Search.cbSSSN.Checked = True
                    NF_Search.tbSCriteria.Text = "987654321"
@@ -239,31 +244,6 @@ Public Class TransferTests
                    NF_Import.cmdImport.PerformClick()
                    Assert.Equal("BELREBEX|Action not allowed; see User Manual for guidance.", Ui.Seen.Last())
                    Assert.DoesNotContain("Deck", All(NF_Main.tvFolders.Nodes).Select(Function(n) n.Text))
-                   NF_Main.Close()
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub FindNextPastTheLastHitSaysNotFoundAndStartsOver()
-        Dim path = NewDatabase()
-        Ui.Run(Sub()
-                   My.Settings.DBPath = path
-                   NF_Main.Show()
-                   NF_Main.tvFolders.SelectedNode = NF_Main.tvFolders.Nodes(0)
-                   AddChief("SMITH", "JOHN", "123456789")
-                   NF_Main.FindReportToolStripMenuItem.PerformClick()
-                   NF_Search.cbSName.Checked = True
-                   NF_Search.tbSCriteria.Text = "Smith"
-                   NF_Search.cmdSFind.PerformClick()
-                   Assert.Equal("Find Next", NF_Search.cmdSFind.Text)
-                   Ui.Seen.Clear()
-                   NF_Search.cmdSFind.PerformClick()
-                   Assert.Equal({"Search Results|SMITH Not Found"}, Ui.Seen)
-                   Assert.Equal("Find", NF_Search.cmdSFind.Text)
-                   NF_Main.ListView1.SelectedItems.Clear()
-                   NF_Search.cmdSFind.PerformClick()
-                   Assert.Equal("SMITH, JOHN", Selected())
-                   NF_Search.Close()
                    NF_Main.Close()
                End Sub)
     End Sub

@@ -6,6 +6,7 @@ Imports System.Threading
 ''' <summary>
 ''' Runs the program's screens for the tests on one thread with a message loop, as the program runs
 ''' them, and answers the framework's dialogs (message boxes, file and print dialogs) that they open.
+''' A message box that a test did not queue an answer for fails the test.
 ''' </summary>
 Public Module Ui
     Private invoker As Control
@@ -74,7 +75,10 @@ Public Module Ui
                 If answers.Count > 0 Then reply = answers.Dequeue()
             End SyncLock
             Dim message = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            Seen.Add(f.Text & "|" & If(message Is Nothing, "", CStr(message.GetValue(f))))
+            Dim shown = f.Text & "|" & If(message Is Nothing, "", CStr(message.GetValue(f)))
+            Seen.Add(shown)
+            ' A message box that the test queued no answer for fails it.
+            If reply Is Nothing AndAlso message IsNot Nothing Then unhandled = If(unhandled, New Exception("Unexpected message box: " & shown))
             Dim buttons = AllControls(f).OfType(Of Button)().ToList()
             If reply IsNot Nothing AndAlso reply.Contains("/") Then
                 ' A file dialog: the path goes in its file name box, then Open or Save.

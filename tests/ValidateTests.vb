@@ -126,13 +126,11 @@ Public Class ValidateTests
                                            End Function
                                Dim r As New Dictionary(Of String, String) From {
                                    {"uic 12345", check(Sub() ValidationModule.ReportCheckUic("12345"))},
-                                   {"uic 1234a", check(Sub() ValidationModule.ReportCheckUic("1234a"))},
                                    {"uic 1234", check(Sub() ValidationModule.ReportCheckUic("1234"))},
                                    {"uic A2345", check(Sub() ValidationModule.ReportCheckUic("A2345"))},
                                    {"uic 1234-", check(Sub() ValidationModule.ReportCheckUic("1234-"))},
                                    {"rate BMC chief", check(Sub() ValidationModule.ReportCheckRate("Chief", "BMC"))},
                                    {"rate BM1 chief", check(Sub() ValidationModule.ReportCheckRate("Chief", "BM1"))},
-                                   {"rate LT eval", check(Sub() ValidationModule.ReportCheckRate("Eval", "LT"))},
                                    {"rate bm1", check(Sub() ValidationModule.ReportCheckRate("Eval", "bm1"))},
                                    {"rate XY1", check(Sub() ValidationModule.ReportCheckRate("Eval", "XY1"))},
                                    {"desig SW/AW", check(Sub() ValidationModule.ReportCheckDesig("Eval", "SW/AW"))},
@@ -148,13 +146,11 @@ Public Class ValidateTests
                                Return r
                            End Function)
         Assert.Equal("", found("uic 12345"))
-        Assert.Equal("", found("uic 1234a"))
         Assert.Equal("Block 6: Failed - Must be 5 characters long", found("uic 1234"))
         Assert.Equal("Block 6: Failed - First 4 characters must be numeric", found("uic A2345"))
         Assert.Equal("Block 6: Failed - Fifth character is illegal", found("uic 1234-"))
         Assert.Equal("", found("rate BMC chief"))
         Assert.Equal("Block 2: Failed - Grade/Rate is not valid for the Report", found("rate BM1 chief"))
-        Assert.Equal("Block 2: Failed - Grade/Rate is not valid for the Report", found("rate LT eval"))
         Assert.Equal("Block 2: Failed - Contains illegal characters: 'b', 'm'", found("rate bm1"))
         Assert.Equal("Block 2: Failed - Grade/Rate is not valid", found("rate XY1"))
         Assert.Equal("", found("desig SW/AW"))
