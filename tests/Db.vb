@@ -29,16 +29,9 @@ Public Module Db
         Return IO.Path.Combine(IO.Path.GetTempPath(), "belrebex-" & Guid.NewGuid().ToString("N") & ".accdb")
     End Function
 
+    ''' <summary>Runs a statement for what it writes.</summary>
     Public Sub Exec(path As String, sql As String, ParamArray values() As Object)
-        Using cn As New SqliteConnection("Data Source=" & path & ";Pooling=False")
-            cn.Open()
-            Using cmd As New SqliteCommand(sql, cn)
-                For Each v In values
-                    cmd.Parameters.Add(New SqliteParameter With {.Value = v})
-                Next
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        Row(path, sql, values)
     End Sub
 
     ''' <summary>The first row of a query, each value as text and a date as yyyy-MM-dd.</summary>
