@@ -166,6 +166,7 @@ Partial Public Module PrintModule
         thePrintDialog.Document = theDoc
         ' Shown as the job name in the print queue.
         theDoc.DocumentName = "BELREBEX Evaluation Page 1"
+        AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler theDoc.PrintPage, AddressOf NF_PrtEvalPg1
         ' Cancelling or closing the dialog prints nothing. Print is reached only on OK.
         If thePrintDialog.ShowDialog() = DialogResult.OK Then
@@ -183,6 +184,7 @@ Partial Public Module PrintModule
         Dim thePrintDialog As New PrintDialog
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Evaluation Page 2"
+        AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler theDoc.PrintPage, AddressOf NF_PrtEvalPg2
         If thePrintDialog.ShowDialog() = DialogResult.OK Then
             theDoc.Print()
@@ -196,6 +198,7 @@ Partial Public Module PrintModule
         Dim thePrintDialog As New PrintDialog
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Chief Evaluation Report Page 1"
+        AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler theDoc.PrintPage, AddressOf NF_PrtChiefPg1
         If thePrintDialog.ShowDialog() = DialogResult.OK Then
             theDoc.Print()
@@ -209,6 +212,7 @@ Partial Public Module PrintModule
         Dim thePrintDialog As New PrintDialog
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Chief Evaluation Report Page 2"
+        AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler theDoc.PrintPage, AddressOf NF_PrtChiefPg2
         If thePrintDialog.ShowDialog() = DialogResult.OK Then
             theDoc.Print()
@@ -222,6 +226,7 @@ Partial Public Module PrintModule
         Dim thePrintDialog As New PrintDialog
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Fitness Report Page 1"
+        AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler theDoc.PrintPage, AddressOf NF_PrtFitRepPg1
         If thePrintDialog.ShowDialog() = DialogResult.OK Then
             theDoc.Print()
@@ -235,6 +240,7 @@ Partial Public Module PrintModule
         Dim thePrintDialog As New PrintDialog
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Fitness Report Page 2"
+        AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler theDoc.PrintPage, AddressOf NF_PrtFitRepPg2
         If thePrintDialog.ShowDialog() = DialogResult.OK Then
             theDoc.Print()
@@ -251,6 +257,7 @@ Partial Public Module PrintModule
         Dim thePrintDialog As New PrintDialog
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Blank Fitness Report"
+        AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler theDoc.PrintPage, AddressOf NF_PrtBlankFitRep
         If thePrintDialog.ShowDialog() = DialogResult.OK Then
             theDoc.Print()
@@ -299,6 +306,7 @@ Partial Public Module PrintModule
         Dim thePrintDialog As New PrintDialog
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Chief Evaluation Report"
+        AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler theDoc.PrintPage, AddressOf NF_PrtChief
         If thePrintDialog.ShowDialog() = DialogResult.OK Then
             theDoc.Print()
@@ -311,6 +319,7 @@ Partial Public Module PrintModule
         Dim thePrintDialog As New PrintDialog
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Fitness Report"
+        AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler theDoc.PrintPage, AddressOf NF_PrtFitRep
         If thePrintDialog.ShowDialog() = DialogResult.OK Then
             theDoc.Print()
@@ -356,6 +365,7 @@ Partial Public Module PrintModule
         Dim thePrintDialog As New PrintDialog
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Evaluation"
+        AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler theDoc.PrintPage, AddressOf NF_PrtEval
         If thePrintDialog.ShowDialog() = DialogResult.OK Then
             theDoc.Print()

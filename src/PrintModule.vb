@@ -82,6 +82,7 @@ Partial Public Module PrintModule
         PrintDoc.DefaultPageSettings.Margins.Bottom = 25
         PrintDoc.DefaultPageSettings.Margins.Right = 25
         PrintDoc.DocumentName = "BELREBEX Validation Results"
+        AddHandler PrintDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler PrintDoc.PrintPage, AddressOf NF_PrtValidation
         If PrintDlg.ShowDialog() = DialogResult.OK Then PrintDoc.Print()
     End Sub
@@ -123,6 +124,7 @@ Partial Public Module PrintModule
         Dim PrintDoc As New PrintDocument()
         Dim PrintDlg As New PrintDialog() With {.Document = PrintDoc}
         PrintDoc.DocumentName = "BELREBEX Blank Evaluation"
+        AddHandler PrintDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler PrintDoc.PrintPage, AddressOf NF_PrtBlankEval
         If PrintDlg.ShowDialog() = DialogResult.OK Then PrintDoc.Print()
     End Sub
@@ -154,6 +156,7 @@ Partial Public Module PrintModule
             iFolderCur = 1
             PrintDlg.Document = PrintDoc
             PrintDoc.DocumentName = "Printing BELREBEX Folder"
+            AddHandler PrintDoc.PrintPage, AddressOf PrintScale.Hundredths
             AddHandler PrintDoc.PrintPage, AddressOf NF_PrtFolder
             If PrintDlg.ShowDialog() = DialogResult.OK Then PrintDoc.Print()
         End If
@@ -240,6 +243,7 @@ Partial Public Module PrintModule
         Dim PrintDoc As New PrintDocument()
         Dim PrintDlg As New PrintDialog() With {.Document = PrintDoc}
         PrintDoc.DocumentName = "BELREBEX Blank Chief Evaluation"
+        AddHandler PrintDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler PrintDoc.PrintPage, AddressOf NF_PrtBlankChief
         If PrintDlg.ShowDialog() = DialogResult.OK Then PrintDoc.Print()
     End Sub
@@ -282,6 +286,7 @@ Partial Public Module PrintModule
         PrintDoc = New PrintDocument()
         PrintDlg = New PrintDialog() With {.Document = PrintDoc}
         PrintDoc.DocumentName = "BELREBEX Summary Letter"
+        AddHandler PrintDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler PrintDoc.PrintPage, AddressOf NF_PrtSummary
         If PrintDlg.ShowDialog() = DialogResult.OK Then PrintDoc.Print()
     End Sub
@@ -368,6 +373,7 @@ Partial Public Module PrintModule
         Dim PrintDoc As New PrintDocument()
         Dim PrintDlg As New PrintDialog() With {.Document = PrintDoc}
         PrintDoc.DocumentName = "BELREBEX Blank Summary Letter"
+        AddHandler PrintDoc.PrintPage, AddressOf PrintScale.Hundredths
         AddHandler PrintDoc.PrintPage, AddressOf NF_PrtBlankSumLtr
         If PrintDlg.ShowDialog() = DialogResult.OK Then PrintDoc.Print()
     End Sub

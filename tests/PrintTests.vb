@@ -175,6 +175,27 @@ Public Class PrintTests
         Assert.Contains("SMITH", Printed.Text(pdf, 1))
     End Sub
 
+    <Fact>
+    Public Sub PrintedLabelsSitInTheirBoxes()
+        Dim path = NewDatabase()
+        Dim before = Printed.Snapshot()
+        Ui.Run(Sub()
+                   My.Settings.DBPath = path
+                   NF_Main.Show()
+                   NF_Main.PrintBlankEvaluationToolStripMenuItem.PerformClick()
+                   NF_Main.Close()
+               End Sub)
+        Dim pdf = Printed.NewFiles(before, 1).Single()
+        ' A label's word against the box the frame draws round it, in the code's hundredths of an
+        ' inch: "4. SSN" at the top right of page 1, "Reporting Senior on Concurrent Report" at the
+        ' foot of page 2 (so the second page is scaled as the first).
+        For Each label In {(1, "SSN", New RectangleF(633, 31, 152, 32)), (2, "Concurrent", New RectangleF(425, 954, 360, 81))}
+            Dim word = Regex.Match(Printed.Text(pdf, label.Item1, "-bbox"), $"xMin=""(.+?)"" yMin=""(.+?)"" xMax=""(.+?)"" yMax=""(.+?)"">{label.Item2}<")
+            Dim at = word.Groups.Cast(Of Group).Skip(1).Select(Function(g) CSng(Val(g.Value)) / 0.72F).ToArray()
+            Assert.True(word.Success AndAlso label.Item3.Contains(RectangleF.FromLTRB(at(0), at(1), at(2), at(3))), $"{label.Item2} at {String.Join(", ", at)}")
+        Next
+    End Sub
+
 End Class
 
 ''' <summary>The PDF files the cups-pdf printer writes.</summary>
@@ -217,9 +238,9 @@ Public Module Printed
         Return Regex.Matches(IO.File.ReadAllText(pdf, System.Text.Encoding.GetEncoding(28591)), "/Type\s*/Page(?!s)").Count
     End Function
 
-    ''' <summary>The text on one page, as pdftotext reads it.</summary>
-    Public Function Text(pdf As String, page As Integer) As String
-        Dim p = Process.Start(New ProcessStartInfo("pdftotext", $"-f {page} -l {page} ""{pdf}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+    ''' <summary>The text on one page, as pdftotext reads it (with "-bbox", each word with its place in points).</summary>
+    Public Function Text(pdf As String, page As Integer, Optional options As String = "") As String
+        Dim p = Process.Start(New ProcessStartInfo("pdftotext", $"{options} -f {page} -l {page} ""{pdf}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim t = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
         Return t
