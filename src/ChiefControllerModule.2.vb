@@ -613,11 +613,10 @@ Partial Module ChiefControllerModule
                         myCommand.Parameters.AddWithValue("RSCA", NF_Chief.mbCRSCA.Text)
                     End If
                 End If
-                ' Summary rank is written only when SelectedText, the highlighted part of the
-                ' box, is non-empty at save time. The value stored is the whole Text converted
-                ' by CInt, so non-numeric text throws here.
-                If NF_Chief.mbCSummaryRank.SelectedText IsNot Nothing Then
-                    If Len(NF_Chief.mbCSummaryRank.SelectedText) > 0 Then
+                ' Summary rank is written only when the box's Text is non-empty at save time.
+                ' The value stored is the Text converted by CInt, so non-numeric text throws here.
+                If NF_Chief.mbCSummaryRank.Text IsNot Nothing Then
+                    If Len(NF_Chief.mbCSummaryRank.Text) > 0 Then
                         myCommand.CommandText += ", SummaryRank"
                         valuesCmd += ", ?"
                         myCommand.Parameters.AddWithValue("SummaryRank", CInt(NF_Chief.mbCSummaryRank.Text))

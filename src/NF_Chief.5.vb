@@ -19,6 +19,8 @@ Partial Public Class NF_Chief
         ' The selection is removed from a copy of the text, and the whole text is then assigned
         ' back, which resets the caret.
         s = s.Remove(selStart, selLen)
+        ' Mono throws replacing the text under a selection over scrolled lines, so the selection goes first.
+        DirectCast(ActiveControl, TextBox).SelectionLength = 0
         ActiveControl.Text = s
     End Sub
 
@@ -49,6 +51,8 @@ Partial Public Class NF_Chief
         Dim selStart = DirectCast(ActiveControl, TextBox).SelectionStart
         Dim selLen = DirectCast(ActiveControl, TextBox).SelectedText.Length
         s = s.Remove(selStart, selLen)
+        ' Mono throws replacing the text under a selection over scrolled lines, so the selection goes first.
+        DirectCast(ActiveControl, TextBox).SelectionLength = 0
         ActiveControl.Text = s
     End Sub
 

@@ -503,6 +503,8 @@ Partial Public Class NF_Eval
         Dim tempPos = CType(ActiveControl, TextBox).SelectionStart
         Dim tempLength = CType(ActiveControl, TextBox).SelectedText.Length
         tempLine = tempLine.Remove(tempPos, tempLength)
+        ' Mono throws replacing the text under a selection over scrolled lines, so the selection goes first.
+        CType(ActiveControl, TextBox).SelectionLength = 0
         ActiveControl.Text = tempLine
     End Sub
 
@@ -529,6 +531,8 @@ Partial Public Class NF_Eval
         Dim tempPos = CType(ActiveControl, TextBox).SelectionStart
         Dim tempLength = CType(ActiveControl, TextBox).SelectedText.Length
         tempLine = tempLine.Remove(tempPos, tempLength)
+        ' Mono throws replacing the text under a selection over scrolled lines, so the selection goes first.
+        CType(ActiveControl, TextBox).SelectionLength = 0
         ActiveControl.Text = tempLine
     End Sub
 

@@ -276,6 +276,8 @@ Partial Public Class NF_FitRep
         Dim tnStart As Integer = CType(ActiveControl, TextBox).SelectionStart
         Dim tnLength As Integer = CType(ActiveControl, TextBox).SelectedText.Length
         tsString = tsString.Remove(tnStart, tnLength)
+        ' Mono throws replacing the text under a selection over scrolled lines, so the selection goes first.
+        CType(ActiveControl, TextBox).SelectionLength = 0
         ActiveControl.Text = tsString
     End Sub
 
@@ -299,6 +301,8 @@ Partial Public Class NF_FitRep
         Dim tnStart As Integer = CType(ActiveControl, TextBox).SelectionStart
         Dim tnLength As Integer = CType(ActiveControl, TextBox).SelectedText.Length
         tsString = tsString.Remove(tnStart, tnLength)
+        ' Mono throws replacing the text under a selection over scrolled lines, so the selection goes first.
+        CType(ActiveControl, TextBox).SelectionLength = 0
         ActiveControl.Text = tsString
     End Sub
 

@@ -235,7 +235,7 @@ Partial Module ProceduresModule
         myCommand.Parameters.AddWithValue("PerCLASS", mbrStatus)
         myCommand.Parameters.AddWithValue("PerGRADE", payGrade)
         subLookUpdateCaseData = myCommand.ExecuteReader
-        Dim sDate As String = Nothing
+        Dim sDate As String = ""
         ' Only the first PerDates row for the status and grade is used.
         If subLookUpdateCaseData.HasRows Then
             subLookUpdateCaseData.Read()

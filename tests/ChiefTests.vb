@@ -256,4 +256,35 @@ Public Class ChiefTests
                    End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SummaryRankIsStoredOnTheFirstSave()
+        Dim path = NewDatabase()
+        Dim folder = TemplateFolder(path)
+        RunScreens(Sub()
+                       OpenFolder(path, folder)
+                       NF_Main.AddChief.PerformClick()
+                       NF_Chief.mbCSummaryRank.Text = "1"
+                       NF_Chief.SaveChiefToolStripMenuItem.PerformClick()
+                       Assert.Equal(1, Scalar(path, "SELECT SummaryRank FROM Reports WHERE ReportID = " & NF_Main.tbRptId.Text))
+                       NF_Chief.CloseToolStripMenuItem.PerformClick()
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReopenedCommentIsCountedByItsBoxWidthForTheLineLimitWarning()
+        Dim path = NewDatabase()
+        Dim over = String.Join(vbCrLf, Enumerable.Range(1, 7).Select(Function(i) "LINE " & i))
+        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, LastName, Rate, Comments, IsValidated) VALUES " &
+             "('a 1', 'Chief', 'ONE', 'ONE', 'BMC', 'SAILOR OF THE QUARTER. RECOMMENDED FOR ADVANCEMENT.', 0), ('a 1', 'Chief', 'TWO', 'TWO', 'BMC', '" & over & "', 0)")
+        RunScreens(Sub()
+                       OpenFolder(path, 1)
+                       For Each name In {"ONE", "TWO"}
+                           EditReport(name)
+                           NF_Chief.tabChief.SelectedTab = NF_Chief.tabCBack
+                           Assert.Equal(name = "TWO", NF_Chief.lblBlock40LineLimit.Visible)
+                           NF_Chief.CloseToolStripMenuItem.PerformClick()
+                       Next
+                   End Sub)
+    End Sub
+
 End Class

@@ -154,4 +154,30 @@ Public Class HostTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EditMenuCutAndDeleteEmptyAScrolledLongComment()
+        Ui.Run(Sub()
+                   My.Settings.DBPath = NewDatabase()
+                   NF_Main.Show()
+                   NF_Main.tvFolders.SelectedNode = NF_Main.tvFolders.Nodes(0)
+                   NF_Main.AddEval.PerformClick()
+                   NF_Eval.tabEval.SelectedTab = NF_Eval.tabEBack
+                   Dim box = NF_Eval.tbEComments
+                   box.Focus()
+                   Dim lines = String.Join(vbCrLf, Enumerable.Range(1, 20).Select(Function(i) "LINE " & i))
+                   For Each item In {NF_Eval.CutToolStripMenuItem, NF_Eval.DeleteToolStripMenuItem}
+                       box.Text = lines
+                       box.Select(box.TextLength, 0)
+                       box.ScrollToCaret()
+                       box.SelectAll()
+                       item.PerformClick()
+                       Assert.Equal("", box.Text)
+                       Application.DoEvents()
+                   Next
+                   Assert.Equal(lines, Clipboard.GetText())
+                   NF_Eval.Close()
+                   NF_Main.Close()
+               End Sub)
+    End Sub
+
 End Class

@@ -81,17 +81,18 @@ Public Class LookupTests
                 Assert.Equal(enlisted, Shown(f.DataGridView1))
 
                 f.cmdAdd.PerformClick()
-                TypeRate("gm3")
+                ' PH (Photographer's Mate) is a rating no longer, so the table lacks it.
+                TypeRate("ph3")
                 Assert.True(f.cmdSave.Enabled)
                 f.cmdSave.PerformClick()
-                Assert.Equal({"E|GM3|E4"}, Table("Select OffEnlCd, RankRate, Grade from RankRating where RankRate = 'GM3'"))
-                Assert.Contains("E|GM3|E4", Shown(f.DataGridView1))
+                Assert.Equal({"E|PH3|E4"}, Table("Select OffEnlCd, RankRate, Grade from RankRating where RankRate = 'PH3'"))
+                Assert.Contains("E|PH3|E4", Shown(f.DataGridView1))
                 Assert.False(f.AddPanel.Visible)
 
-                SelectRow(f.DataGridView1, "E", "GM3")
+                SelectRow(f.DataGridView1, "E", "PH3")
                 Ui.Answer("Yes")
                 f.cmdDelete.PerformClick()
-                Assert.Empty(Table("Select * from RankRating where RankRate = 'GM3'"))
+                Assert.Empty(Table("Select * from RankRating where RankRate = 'PH3'"))
                 Assert.Equal(enlisted, Shown(f.DataGridView1))
             End Sub)
     End Sub
@@ -118,7 +119,7 @@ Public Class LookupTests
                     Assert.Equal("BELREBEX - Add Rank/Rating|" & refused(1), Ui.Seen.Last)
                 Next
                 ' The MID codes count down from E4; others take the grade of their last letter.
-                For Each graded In {({"MIDN1", "E1"}), ({"MIDN4", "E4"}), ({"GM1", "E6"})}
+                For Each graded In {({"MIDN1", "E1"}), ({"MIDN4", "E4"}), ({"PH1", "E6"})}
                     TypeRate(graded(0))
                     Assert.True(f.cmdSave.Enabled)
                     Assert.Equal(graded(1), f.tbRRGrade.Text)
@@ -153,6 +154,31 @@ Public Class LookupTests
                    Dim abv = rates.ToDictionary(Function(r) r.RankRate, Function(r) r.RateAbv)
                    Assert.Equal({"BM", "BM", "BM", "BM", "CMD", ""}, {abv("BM3"), abv("BMC"), abv("BMCS"), abv("BMCM"), abv("CMDCS"), abv("SN")})
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PeriodicToDateTakesTheRatesGradeAndAGradeWithoutADateIsInvalid()
+        OnReferenceTables(NewDatabase(),
+            Sub()
+                NF_Main.PeriodicDatesToolStripMenuItem.PerformClick()
+                SelectRow(NF_PerDate.DataGridView1, "A", "E4")
+                Ui.Answer("Yes")
+                NF_PerDate.cmdDelete.PerformClick()
+                NF_PerDate.Close()
+                NF_Main.tvFolders.SelectedNode = NF_Main.tvFolders.Nodes(0)
+                NF_Main.AddEval.PerformClick()
+                NF_Eval.cbEPeriodic.Checked = True
+                For Each code In {"ABH2", "BM3"}
+                    NF_Eval.tbERate1.Text = code
+                    NF_Eval.cbEActive.Checked = False
+                    Ui.Seen.Clear()
+                    ' A mouse click on Active: it checks the box, then its Click handler runs.
+                    GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(NF_Eval.cbEActive, {EventArgs.Empty})
+                    If code = "ABH2" Then Assert.Equal({3, 15}, {NF_Eval.dteEToDate.Value.Month, NF_Eval.dteEToDate.Value.Day})
+                Next
+                Assert.Equal({"BELREBEX Error|Grade/Rate invalid"}, Ui.Seen)
+                NF_Eval.Close()
+            End Sub)
     End Sub
 
     ''' <summary>Opens NF_Main on dbPath (Nothing for none), runs work, then closes the screens and puts the reference tables back.</summary>

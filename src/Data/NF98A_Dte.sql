@@ -6,7 +6,13 @@ INSERT INTO RankRating (OffEnlCd, RankRate, Grade) VALUES ('O','ENS','O1'),('O',
  ('E','SR','E1'),('E','SA','E2'),('E','SN','E3'),('E','FR','E1'),('E','FA','E2'),('E','FN','E3'),
  ('E','AR','E1'),('E','AA','E2'),('E','AN','E3'),('E','CMDCS','E8'),('E','CMDCM','E9');
 INSERT INTO RankRating (OffEnlCd, RankRate, Grade) SELECT 'E', r.column1 || g.column1, g.column2
- FROM (VALUES ('BM'),('CS'),('ET'),('HM'),('IT'),('LS'),('MA'),('YN')) r,
+ FROM (VALUES ('ABE'),('ABF'),('ABH'),('AC'),('AD'),('AE'),('AG'),('AM'),('AME'),('AO'),('AS'),
+  ('AT'),('AWF'),('AWO'),('AWR'),('AWS'),('AWV'),('AZ'),('BM'),('BU'),('CE'),('CM'),('CS'),('CSS'),
+  ('CTI'),('CTM'),('CTN'),('CTR'),('CWT'),('DC'),('EA'),('EM'),('EMN'),('EN'),('EO'),('EOD'),('ET'),
+  ('ETN'),('ETR'),('ETV'),('EW'),('FC'),('FCA'),('FT'),('GM'),('GSE'),('GSM'),('HM'),('HT'),('IC'),
+  ('IS'),('IT'),('ITS'),('LN'),('LS'),('LSS'),('MA'),('MC'),('MM'),('MMA'),('MMN'),('MMW'),('MN'),
+  ('MR'),('MT'),('MU'),('NC'),('ND'),('OS'),('PR'),('PS'),('QM'),('RP'),('RS'),('SB'),('SO'),
+  ('STG'),('STS'),('SW'),('UT'),('YN'),('YNS')) r,
  (VALUES ('3','E4'),('2','E5'),('1','E6'),('C','E7'),('CS','E8'),('CM','E9')) g;
 CREATE TABLE OtherRanks (OthRnkID INTEGER PRIMARY KEY AUTOINCREMENT, OffEnlCd TEXT COLLATE NOCASE, OthRank TEXT COLLATE NOCASE, Grade TEXT COLLATE NOCASE);
 INSERT INTO OtherRanks (OffEnlCd, OthRank, Grade) VALUES ('O','2LT','O1'),('O','1LT','O2'),('O','CPT','O3'),('O','MAJ','O4'),
