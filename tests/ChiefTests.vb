@@ -230,7 +230,7 @@ Public Class ChiefTests
                        NF_Main.AddChief.PerformClick()
                        NF_Chief.mbCSummaryRank.Text = "1"
                        NF_Chief.SaveChiefToolStripMenuItem.PerformClick()
-                       Assert.Equal(1, Scalar(path, "SELECT SummaryRank FROM Reports WHERE ReportID = " & NF_Main.tbRptId.Text))
+                       Assert.Equal("1", Row(path, "SELECT SummaryRank FROM Reports WHERE ReportID = ?", CInt(NF_Main.tbRptId.Text))(0))
                        NF_Chief.CloseToolStripMenuItem.PerformClick()
                    End Sub)
     End Sub
@@ -239,14 +239,16 @@ Public Class ChiefTests
     Public Sub ReopenedCommentIsCountedByItsBoxWidthForTheLineLimitWarning()
         Dim path = NewDatabase()
         Dim over = String.Join(vbCrLf, Enumerable.Range(1, 7).Select(Function(i) "LINE " & i))
-        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, LastName, Rate, Comments, IsValidated) VALUES " &
-             "('a 1', 'Chief', 'ONE', 'ONE', 'BMC', 'SAILOR OF THE QUARTER. RECOMMENDED FOR ADVANCEMENT.', 0), ('a 1', 'Chief', 'TWO', 'TWO', 'BMC', '" & over & "', 0)")
+        Exec(path, "INSERT INTO Reports (Parent, ReportType, FullName, LastName, Rate, Comments, IsValidated) VALUES (?, ?, ?, ?, ?, ?, ?), (?, ?, ?, ?, ?, ?, ?)",
+             "a 1", "Chief", "ONE", "ONE", "BMC", "SAILOR OF THE QUARTER. RECOMMENDED FOR ADVANCEMENT.", 0, "a 1", "Chief", "TWO", "TWO", "BMC", over, 0)
         RunScreens(Sub()
                        OpenFolder(path, 1)
                        For Each name In {"ONE", "TWO"}
                            EditReport(name)
                            NF_Chief.tabChief.SelectedTab = NF_Chief.tabCBack
                            Assert.Equal(name = "TWO", NF_Chief.lblBlock40LineLimit.Visible)
+                           ' Leaving the name box on the front page rebuilds the full name from its parts.
+                           Ui.Answer("No")
                            NF_Chief.CloseToolStripMenuItem.PerformClick()
                        Next
                    End Sub)

@@ -143,8 +143,9 @@ Public Class LookupTests
                     NF_Eval.tbERate1.Text = code
                     NF_Eval.cbEActive.Checked = False
                     Ui.Seen.Clear()
+                    If code = "BM3" Then Ui.Answer("OK")
                     ' A mouse click on Active: it checks the box, then its Click handler runs.
-                    GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(NF_Eval.cbEActive, {EventArgs.Empty})
+                    Raise(NF_Eval.cbEActive, "OnClick", EventArgs.Empty)
                     If code = "ABH2" Then Assert.Equal({3, 15}, {NF_Eval.dteEToDate.Value.Month, NF_Eval.dteEToDate.Value.Day})
                 Next
                 Assert.Equal({"BELREBEX Error|Grade/Rate invalid"}, Ui.Seen)
