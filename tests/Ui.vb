@@ -52,6 +52,10 @@ Public Module Ui
         Dim ready As New ManualResetEvent(False)
         Dim loopThread As New Thread(Sub()
                                          Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+                                         ' Mono's file dialog falls back to the Desktop folder when its starting folder is not
+                                         ' one (the program starts it at the database file) and stops on a message box if a new
+                                         ' machine has no Desktop folder.
+                                         IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
                                          invoker = New Control
                                          invoker.CreateControl()
                                          Dim poll As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
