@@ -148,6 +148,7 @@ Partial Public Module PrintModule
                             strRSAddress2 = Reader("RSAddress2")
                         End If
 
+                        strRSAddress3 = ""
                         If Not IsDBNull(Reader("RSCity")) Then
                             strRSAddress3 = strRSAddress3 & Reader("RSCity")
                         End If

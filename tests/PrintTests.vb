@@ -167,15 +167,20 @@ Public Class PrintTests
                                 Ui.Answer("OK")
                                 NF_Summary.cmdSSave.PerformClick()
                                 NF_Summary.CmdSPrint.PerformClick()
+                                NF_Main.PrintSummary.PerformClick()
+                                NF_Summary.CmdSPrint.PerformClick()
                                 NF_Main.Close()
                                 Return shown
                             End Function)
         Assert.Equal("COMMANDER NAVAL SURFACE FORCE|ISIC@NAVY.MIL|True", loaded)
         Assert.Contains("BELREBEX - Summary Letter Profile|Record already exists. Replace?", Ui.Seen.Skip(seen))
         Assert.Equal({"FIRST DIVISION|N1@NAVY.MIL"}, Screens.Query(path, "SELECT ProfileName || '|' || EMail FROM Summary"))
-        Dim pdf = Printed.NewFiles(before, 1).Single()
-        Assert.Equal(1, Printed.Pages(pdf))
-        Assert.Contains("SMITH", Printed.Text(pdf, 1))
+        ' Printed twice, each letter holds its reporting senior's city once.
+        For Each pdf In Printed.NewFiles(before, 2)
+            Assert.Equal(1, Printed.Pages(pdf))
+            Assert.Contains("SMITH", Printed.Text(pdf, 1))
+            Assert.Single(Regex.Matches(Printed.Text(pdf, 1), "NORFOLK VA 23511"))
+        Next
     End Sub
 
     <Fact>
@@ -186,16 +191,19 @@ Public Class PrintTests
                    My.Settings.DBPath = path
                    NF_Main.Show()
                    NF_Main.PrintBlankEvaluationToolStripMenuItem.PerformClick()
+                   NF_Main.PrintBlankChiefEvaluationToolStripMenuItem.PerformClick()
                    NF_Main.Close()
                End Sub)
-        Dim pdf = Printed.NewFiles(before, 1).Single()
+        Dim pdfs = Printed.NewFiles(before, 2)
         ' A label's word against the box the frame draws round it, in the code's hundredths of an
         ' inch: "4. SSN" at the top right of page 1, "Reporting Senior on Concurrent Report" at the
-        ' foot of page 2 (so the second page is scaled as the first).
-        For Each label In {(1, "SSN", New RectangleF(633, 31, 152, 32)), (2, "Concurrent", New RectangleF(425, 954, 360, 81))}
-            Dim word = Regex.Match(Printed.Text(pdf, label.Item1, "-bbox"), $"xMin=""(.+?)"" yMin=""(.+?)"" xMax=""(.+?)"" yMax=""(.+?)"">{label.Item2}<")
+        ' foot of page 2 (so the second page is scaled as the first); on the Chief form, the last
+        ' word of a trait description inside the trait column, left of its line at x 175, on each page.
+        For Each label In {(pdfs(0), 1, "SSN", New RectangleF(633, 31, 152, 32)), (pdfs(0), 2, "Concurrent", New RectangleF(425, 954, 360, 81)),
+                           (pdfs(1), 1, "example.", RectangleF.FromLTRB(50, 417, 175, 1035)), (pdfs(1), 2, "respect.", RectangleF.FromLTRB(50, 97, 175, 713))}
+            Dim word = Regex.Match(Printed.Text(label.Item1, label.Item2, "-bbox"), $"xMin=""(.+?)"" yMin=""(.+?)"" xMax=""(.+?)"" yMax=""(.+?)"">{label.Item3}<")
             Dim at = word.Groups.Cast(Of Group).Skip(1).Select(Function(g) CSng(Val(g.Value)) / 0.72F).ToArray()
-            Assert.True(word.Success AndAlso label.Item3.Contains(RectangleF.FromLTRB(at(0), at(1), at(2), at(3))), $"{label.Item2} at {String.Join(", ", at)}")
+            Assert.True(word.Success AndAlso label.Item4.Contains(RectangleF.FromLTRB(at(0), at(1), at(2), at(3))), $"{label.Item3} at {String.Join(", ", at)}")
         Next
     End Sub
 
@@ -274,9 +282,9 @@ Public Module Screens
             .tbCShipStation.Text = "USS NEVERSAIL"
             .coCPromotionStatus.SelectedItem = "REGULAR"
             .dteCDateReported.Value = New Date(2020, 1, 10)
-            .cbCPeriodic.Checked = True
-            .dteCFromDate.Value = New Date(2023, 2, 16)
-            .dteCToDate.Value = New Date(2024, 2, 15)
+            ' Ticked as a user does: the To Date is the rate's periodic date, a year after the From Date.
+            Raise(.cbCPeriodic, "OnClick", EventArgs.Empty)
+            .dteCFromDate.Value = .dteCToDate.Value.AddYears(-1).AddDays(1)
             .cbCRegular.Checked = True
             .coCPhysicalReadiness2.SelectedItem = "P"
             .dteCPhysicalReadiness.Value = New Date(2023, 10, 1)

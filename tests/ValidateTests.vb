@@ -94,7 +94,7 @@ Public Class ValidateTests
                                My.Settings.DBPath = path
                                NF_Main.Show()
                                Screens.AddChief(Sub(c)
-                                                    c.dteCFromDate.Value = New Date(2024, 2, 16)
+                                                    c.dteCFromDate.Value = c.dteCToDate.Value.AddDays(1)
                                                     c.coCTACTraitGd.SelectedItem = "1.0"
                                                     c.tbCComments.Text = ""
                                                 End Sub)

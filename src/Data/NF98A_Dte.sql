@@ -23,19 +23,19 @@ INSERT INTO OtherRanks (OffEnlCd, OthRank, Grade) VALUES ('O','2LT','O1'),('O','
 CREATE TABLE PerDates (PerDateID INTEGER PRIMARY KEY AUTOINCREMENT, PerCLASS TEXT COLLATE NOCASE, PerGRADE TEXT COLLATE NOCASE, PerDATE TEXT COLLATE NOCASE);
 INSERT INTO PerDates (PerCLASS, PerGRADE, PerDATE) SELECT c.column1, g.column1, g.column2
  FROM (VALUES ('A'),('I'),('T')) c,
- (VALUES ('E1','NOV15'),('E2','NOV15'),('E3','NOV15'),('E4','JUN15'),('E5','MAR15'),('E6','NOV15'),('E7','FEB15'),
+ (VALUES ('E1','NOV15'),('E2','NOV15'),('E3','NOV15'),('E4','JUN15'),('E5','MAR15'),('E6','NOV15'),('E7','SEP15'),
  ('E8','SEP15'),('E9','APR15'),('O1','FEB28'),('O2','FEB28'),('O3','JAN31'),('O4','OCT31'),('O5','APR30'),('O6','JUL31'),
  ('O7','MAR31'),('O8','MAR31'),('W2','SEP30'),('W3','MAR31'),('W4','MAY31'),('W5','JUN30')) g;
 CREATE TABLE PerformanceTraits (TraitID INTEGER PRIMARY KEY AUTOINCREMENT, ReportType TEXT COLLATE NOCASE, TraitBlockNum INT,
  TraitName TEXT COLLATE NOCASE, TraitBlockTitle TEXT COLLATE NOCASE, TraitBlockDn TEXT COLLATE NOCASE);
 INSERT INTO PerformanceTraits (ReportType, TraitBlockNum, TraitName, TraitBlockTitle, TraitBlockDn) VALUES
- ('Chief',33,'Lead','Leadership','Guides, develops and holds Sailors accountable. Sets the example.'),
- ('Chief',34,'TAC','Technical Expertise','Knows the work and the systems. Applies skill to solve problems.'),
- ('Chief',35,'PROF','Professionalism','Keeps Navy standards of conduct, appearance and loyalty.'),
- ('Chief',36,'MIS','Mission Accomplishment','Plans the work and uses people and resources to get results.'),
- ('Chief',37,'EO','Character','Acts with integrity. Treats everyone with dignity and respect.'),
- ('Chief',38,'TEAM','Teamwork','Builds cohesive teams and communicates clearly.'),
- ('Chief',39,'MIL','Heritage','Honors and passes on Navy customs, traditions and heritage.'),
+ ('Chief',33,'Lead','Leadership','Guides, develops and holds'||char(13,10)||'Sailors accountable.'||char(13,10)||'Sets the example.'),
+ ('Chief',34,'TAC','Technical Expertise','Knows the work and the systems.'||char(13,10)||'Applies skill to solve problems.'),
+ ('Chief',35,'PROF','Professionalism','Keeps Navy standards of conduct,'||char(13,10)||'appearance and loyalty.'),
+ ('Chief',36,'MIS','Mission Accomplishment','Plans the work and uses people'||char(13,10)||'and resources to get results.'),
+ ('Chief',37,'EO','Character','Acts with integrity. Treats'||char(13,10)||'everyone with dignity and respect.'),
+ ('Chief',38,'TEAM','Teamwork','Builds cohesive teams and'||char(13,10)||'communicates clearly.'),
+ ('Chief',39,'MIL','Heritage','Honors and passes on Navy'||char(13,10)||'customs, traditions and heritage.'),
  ('Eval',33,'PROF','Professional Knowledge','Knowledge of the rating, the job and the equipment.'),
  ('Eval',34,'QUAL','Quality of Work','Thoroughness, accuracy and care in the work.'),
  ('Eval',35,'EO','Command Climate/Equal Opportunity','Fair and respectful treatment of all.'),
