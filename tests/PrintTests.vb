@@ -25,6 +25,16 @@ Public Class PrintTests
         Assert.Contains("FITNESS REPORT & COUNSELING RECORD", Printed.Text(pdfs(1), 1))
         Assert.Contains("EVALUATION & COUNSELING RECORD (E7-E9)", Printed.Text(pdfs(2), 1))
         Assert.Contains("SUMMARY LETTER", Printed.Text(pdfs(3), 1))
+        ' A label's word against the box the frame draws round it, in the code's hundredths of an
+        ' inch: "4. SSN" at the top right of page 1, "Reporting Senior on Concurrent Report" at the
+        ' foot of page 2 (so the second page is scaled as the first); on the Chief form, the last
+        ' word of a trait description inside the trait column, left of its line at x 175, on each page.
+        For Each label In {(pdfs(0), 1, "SSN", New RectangleF(633, 31, 152, 32)), (pdfs(0), 2, "Concurrent", New RectangleF(425, 954, 360, 81)),
+                           (pdfs(2), 1, "example.", RectangleF.FromLTRB(50, 417, 175, 1035)), (pdfs(2), 2, "respect.", RectangleF.FromLTRB(50, 97, 175, 713))}
+            Dim word = Regex.Match(Printed.Text(label.Item1, label.Item2, "-bbox"), $"xMin=""(.+?)"" yMin=""(.+?)"" xMax=""(.+?)"" yMax=""(.+?)"">{label.Item3}<")
+            Dim at = word.Groups.Cast(Of Group).Skip(1).Select(Function(g) CSng(Val(g.Value)) / 0.72F).ToArray()
+            Assert.True(word.Success AndAlso label.Item4.Contains(RectangleF.FromLTRB(at(0), at(1), at(2), at(3))), $"{label.Item3} at {String.Join(", ", at)}")
+        Next
     End Sub
 
     <Fact>
@@ -180,30 +190,6 @@ Public Class PrintTests
             Assert.Equal(1, Printed.Pages(pdf))
             Assert.Contains("SMITH", Printed.Text(pdf, 1))
             Assert.Single(Regex.Matches(Printed.Text(pdf, 1), "NORFOLK VA 23511"))
-        Next
-    End Sub
-
-    <Fact>
-    Public Sub PrintedLabelsSitInTheirBoxes()
-        Dim path = NewDatabase()
-        Dim before = Printed.Snapshot()
-        Ui.Run(Sub()
-                   My.Settings.DBPath = path
-                   NF_Main.Show()
-                   NF_Main.PrintBlankEvaluationToolStripMenuItem.PerformClick()
-                   NF_Main.PrintBlankChiefEvaluationToolStripMenuItem.PerformClick()
-                   NF_Main.Close()
-               End Sub)
-        Dim pdfs = Printed.NewFiles(before, 2)
-        ' A label's word against the box the frame draws round it, in the code's hundredths of an
-        ' inch: "4. SSN" at the top right of page 1, "Reporting Senior on Concurrent Report" at the
-        ' foot of page 2 (so the second page is scaled as the first); on the Chief form, the last
-        ' word of a trait description inside the trait column, left of its line at x 175, on each page.
-        For Each label In {(pdfs(0), 1, "SSN", New RectangleF(633, 31, 152, 32)), (pdfs(0), 2, "Concurrent", New RectangleF(425, 954, 360, 81)),
-                           (pdfs(1), 1, "example.", RectangleF.FromLTRB(50, 417, 175, 1035)), (pdfs(1), 2, "respect.", RectangleF.FromLTRB(50, 97, 175, 713))}
-            Dim word = Regex.Match(Printed.Text(label.Item1, label.Item2, "-bbox"), $"xMin=""(.+?)"" yMin=""(.+?)"" xMax=""(.+?)"" yMax=""(.+?)"">{label.Item3}<")
-            Dim at = word.Groups.Cast(Of Group).Skip(1).Select(Function(g) CSng(Val(g.Value)) / 0.72F).ToArray()
-            Assert.True(word.Success AndAlso label.Item4.Contains(RectangleF.FromLTRB(at(0), at(1), at(2), at(3))), $"{label.Item3} at {String.Join(", ", at)}")
         Next
     End Sub
 
