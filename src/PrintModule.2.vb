@@ -140,6 +140,8 @@ Partial Public Module PrintModule
                         ' because CInt on a null or non-numeric value throws.
                         strBreakOut = Str(CInt(Reader("SummarySP")) + CInt(Reader("SummaryProg")) + CInt(Reader("SummaryProm")) + CInt(Reader("SummaryMP")) + CInt(Reader("SummaryEP")))
 
+                        strRSAddress1 = ""
+                        strRSAddress2 = ""
                         If Not IsDBNull(Reader("RSAddress1")) Then
                             strRSAddress1 = Reader("rsaddress1")
                         End If

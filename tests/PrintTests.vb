@@ -160,7 +160,7 @@ Public Class PrintTests
         Dim loaded = Ui.Run(Function()
                                 My.Settings.DBPath = path
                                 NF_Main.Show()
-                                Screens.AddChief(Nothing)
+                                Screens.AddChief(Sub(c) c.tbCRSAddress2.Text = "USS TESTSHIP")
                                 Screens.CloseChief()
                                 NF_Main.PrintSummary.PerformClick()
                                 NF_Summary.CboSProfile.Text = "FIRST DIVISION"
@@ -177,6 +177,7 @@ Public Class PrintTests
                                 Ui.Answer("OK")
                                 NF_Summary.cmdSSave.PerformClick()
                                 NF_Summary.CmdSPrint.PerformClick()
+                                Exec(path, "UPDATE Reports SET rsaddress2 = NULL")
                                 NF_Main.PrintSummary.PerformClick()
                                 NF_Summary.CmdSPrint.PerformClick()
                                 NF_Main.Close()
@@ -185,12 +186,16 @@ Public Class PrintTests
         Assert.Equal("COMMANDER NAVAL SURFACE FORCE|ISIC@NAVY.MIL|True", loaded)
         Assert.Contains("BELREBEX - Summary Letter Profile|Record already exists. Replace?", Ui.Seen.Skip(seen))
         Assert.Equal({"FIRST DIVISION|N1@NAVY.MIL"}, Screens.Query(path, "SELECT ProfileName || '|' || EMail FROM Summary"))
-        ' Printed twice, each letter holds its reporting senior's city once.
-        For Each pdf In Printed.NewFiles(before, 2)
+        ' Printed twice, each letter holds its reporting senior's city once; the second after the
+        ' report's address line 2 was cleared, so it lacks that line.
+        Dim pdfs = Printed.NewFiles(before, 2)
+        For Each pdf In pdfs
             Assert.Equal(1, Printed.Pages(pdf))
             Assert.Contains("SMITH", Printed.Text(pdf, 1))
             Assert.Single(Regex.Matches(Printed.Text(pdf, 1), "NORFOLK VA 23511"))
         Next
+        Assert.Contains("USS TESTSHIP", Printed.Text(pdfs(0), 1))
+        Assert.DoesNotContain("USS TESTSHIP", Printed.Text(pdfs(1), 1))
     End Sub
 
 End Class
