@@ -59,10 +59,11 @@ Public Class AddressParserCRLF
 
         ' ZIP is removed before the line split so it doesn't stay on the city/state line;
         ' "23511-1234" is kept whole.
-        Dim codeMatch = zipCodeRegex.Match(processingString)
+        Dim zipMatches As MatchCollection = zipCodeRegex.Matches(processingString)
+        Dim codeMatch As Match = If(zipMatches.Count > 0, zipMatches(zipMatches.Count - 1), Match.Empty)
         If codeMatch.Success Then
             ZipCd = codeMatch.Value.Trim()
-            processingString = processingString.Replace(codeMatch.Value, "")
+            processingString = processingString.Remove(codeMatch.Index, codeMatch.Length)
         End If
 
         ' Split the remaining string by possible CRLF variations, check for overlaps, and set publi variables.
