@@ -174,7 +174,7 @@ Module CalculationFunctions
             ' report's row, so the open form's traits are added exactly once here. The average
             ' pools traits, not reports. For example, folder sum 56 over 14 traits plus this
             ' form's 28 over 7 traits gives 84 / 21 = 4.00.
-            If (Len(Trim(NF_Main.tbFolderTraitCnt.Text)) > 0) Then
+            If (Len(Trim(NF_Main.tbFolderTraitCnt.Text)) > 0) AndAlso (CInt(NF_Main.tbFolderTraitCnt.Text) + TCounter) > 0 Then
                 'SUM      # -  Sum of series of numbers    (Series being the Trait Sum value)
                 'Average
                 Dim myAvg As Double = (CInt(NF_Main.tbFolderTraitSum.Text) + TSum) / (CInt(NF_Main.tbFolderTraitCnt.Text) + TCounter)
@@ -353,7 +353,7 @@ Module CalculationFunctions
             ' FitRep, Eval and Chief folder routines all write the same two NF_Main boxes.
             ' CalcFitRepFolderTraits must therefore be the last of them to run before this one, or
             ' the pooled average mixes in another report type's totals.
-            If (Len(Trim(NF_Main.tbFolderTraitCnt.Text)) > 0) Then
+            If (Len(Trim(NF_Main.tbFolderTraitCnt.Text)) > 0) AndAlso (CInt(NF_Main.tbFolderTraitCnt.Text) + TCounter) > 0 Then
                 'SUM      # -  Sum of series of numbers    (Series being the Trait Sum value)
                 'Average
                 Dim myAvg As Double = (CInt(NF_Main.tbFolderTraitSum.Text) + TSum) / (CInt(NF_Main.tbFolderTraitCnt.Text) + TCounter)
@@ -1279,7 +1279,7 @@ Module CalculationFunctions
             NF_Chief.tbCSumGrpAvg.Text = (0).ToString("f")
         Else
             'Set the value in the NF_MAIN window
-            If Len(Trim(NF_Main.tbFolderTraitCnt.Text)) > 0 Then
+            If Len(Trim(NF_Main.tbFolderTraitCnt.Text)) > 0 AndAlso (CInt(NF_Main.tbFolderTraitCnt.Text) + TCounter) > 0 Then
                 ' Sum of Traits formula
                 Dim myAvg As Double = (CInt(NF_Main.tbFolderTraitSum.Text) + TSum) / (CInt(NF_Main.tbFolderTraitCnt.Text) + TCounter)
                 ' This relies on CalcChiefFolderTraits having filled the NF_Main boxes last, since
