@@ -30,6 +30,7 @@ Partial Module ChiefControllerModule
         AddDBProvider(DBConnection)
 
         Dim ChiefDBConnection As OleDbConnection = New OleDbConnection(DBConnection.ConnectionString)
+        Try
         ChiefDBConnection.Open()
 
         Dim ChiefDBCommand As OleDbCommand = New OleDbCommand(
@@ -435,9 +436,11 @@ Partial Module ChiefControllerModule
 
         End If
 
-        ' Reached only when both updates succeed.
+        Finally
+        ' Reached whether or not both updates succeed.
         ChiefDBConnection.Close()
         ChiefDBConnection.Dispose()
+        End Try
 
     End Sub
 
