@@ -16,7 +16,7 @@ Partial Module ChiefControllerModule
     Public Sub LoadChiefForm(rptId As String)
 
         Dim cnSq3Cmd As OleDbCommand
-        Dim reader As OleDbDataReader
+        Dim reader As OleDbDataReader = Nothing
         Dim dbName As String
 
         ' With no database path configured the whole load is skipped, including the ScreenAction
@@ -28,6 +28,7 @@ Partial Module ChiefControllerModule
             IdentifySettings.AddDBProvider(connBuilder)
             dbName = connBuilder.ConnectionString
             Dim cnSq3 As New OleDbConnection(dbName)
+            Try
             cnSq3.Open()
             ' OLE DB binds "?" placeholders by position, not by name, so the parameter added below
             ' must stay the only one and stay first.
@@ -419,9 +420,11 @@ Partial Module ChiefControllerModule
             End If
             ' The reader is closed before its connection, since the connection cannot be reused
             ' while the reader is open.
-            reader.Close()
-            cnSq3.Close()
-            cnSq3.Dispose()
+            Finally
+                If reader IsNot Nothing Then reader.Close()
+                cnSq3.Close()
+                cnSq3.Dispose()
+            End Try
             ' Marks the form as editing an existing report. This happens on every load that
             ' reaches the database, even when no row was found.
             My.Settings.ScreenAction = "Update"
