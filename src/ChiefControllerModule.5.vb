@@ -5,6 +5,7 @@ Partial Module ChiefControllerModule
 		Dim connStr = AddDataSourceDBPath()
 		AddDBProvider(connStr)
 		Dim cnnOLEDB As New OleDbConnection(connStr.ConnectionString)
+		Try
 		cnnOLEDB.Open()
 		Dim cmd As OleDbCommand = New OleDbCommand("Select * from Folders where FolderID = ? ", cnnOLEDB)
 		cmd.Parameters.Clear()
@@ -145,7 +146,7 @@ Partial Module ChiefControllerModule
 															   Return performs.PerformVal = CStr(rdr("lead")) & ".0" AndAlso
 						  performs.PerformTrt = "Lead"
 														   End Function)
-				NF_Chief.tbCLeadTraitDn.Text = thisPerformBlocks.PerformDn
+				If Not IsNothing(thisPerformBlocks) Then NF_Chief.tbCLeadTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
 			If Not IsDBNull(rdr("tac")) Then
 				NF_Chief.cbCTac.Text = rdr("tac") & ".0"
@@ -156,7 +157,7 @@ Partial Module ChiefControllerModule
 															   Return performs.PerformVal = rdr("tac") & ".0" AndAlso
 			performs.PerformTrt = "TAC"
 														   End Function)
-				NF_Chief.tbCTacTraitDn.Text = thisPerformBlocks.PerformDn
+				If Not IsNothing(thisPerformBlocks) Then NF_Chief.tbCTacTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
 			If Not IsDBNull(rdr("prof")) Then
 				NF_Chief.cbCProf.Text = rdr("prof")
@@ -167,7 +168,7 @@ Partial Module ChiefControllerModule
 															   Return performs.PerformVal = rdr("prof") & ".0" AndAlso
 					  performs.PerformTrt = "PROF"
 														   End Function)
-				NF_Chief.tbCProfTraitDn.Text = thisPerformBlocks.PerformDn
+				If Not IsNothing(thisPerformBlocks) Then NF_Chief.tbCProfTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
 			If Not IsDBNull(rdr("mis")) Then
 				NF_Chief.cbCMis.Text = rdr("mis") & ".0"
@@ -178,7 +179,7 @@ Partial Module ChiefControllerModule
 															   Return performs.PerformVal = rdr("mis") & ".0" AndAlso
 					  performs.PerformTrt = "MIS"
 														   End Function)
-				NF_Chief.tbCMisTraitDn.Text = thisPerformBlocks.PerformDn
+				If Not IsNothing(thisPerformBlocks) Then NF_Chief.tbCMisTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
 			If Not IsDBNull(rdr("eo")) Then
 				NF_Chief.cbCEO.Text = rdr("eo") & ".0"
@@ -189,7 +190,7 @@ Partial Module ChiefControllerModule
 															   Return performs.PerformVal = rdr("eo") & ".0" AndAlso
 					  performs.PerformTrt = "EO"
 														   End Function)
-				NF_Chief.tbCEOTraitDn.Text = thisPerformBlocks.PerformDn
+				If Not IsNothing(thisPerformBlocks) Then NF_Chief.tbCEOTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
 			If Not IsDBNull(rdr("team")) Then
 				NF_Chief.cbCTeam.Text = rdr("team") & ".0"
@@ -200,7 +201,7 @@ Partial Module ChiefControllerModule
 															   Return performs.PerformVal = rdr("team") & ".0" AndAlso
 					  performs.PerformTrt = "TEAM"
 														   End Function)
-				NF_Chief.tbCTeamTraitDn.Text = thisPerformBlocks.PerformDn
+				If Not IsNothing(thisPerformBlocks) Then NF_Chief.tbCTeamTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
 			If Not IsDBNull(rdr("mil")) Then
 				NF_Chief.cbCMil.Text = rdr("mil") & ".0"
@@ -211,7 +212,7 @@ Partial Module ChiefControllerModule
 															   Return performs.PerformVal = rdr("mil") & ".0" AndAlso
 					  performs.PerformTrt = "MIL"
 														   End Function)
-				NF_Chief.tbCMilTraitDn.Text = thisPerformBlocks.PerformDn
+				If Not IsNothing(thisPerformBlocks) Then NF_Chief.tbCMilTraitDn.Text = thisPerformBlocks.PerformDn
 			End If
 			If Not IsDBNull(rdr("recommenda")) Then
 				NF_Chief.tbCRecommendA.Text = rdr("recommenda")
@@ -241,7 +242,7 @@ Partial Module ChiefControllerModule
 				' The stored recommendation is matched on PromotionVal, and the combo is then
 				' selected by the description text, not by index.
 				Dim thispromrecom As PromRecomClass = promRecomArray.Find(Function(promrecom) promrecom.PromotionVal = CStr(rdr("promotionrecom")))
-				If thispromrecom.PromotionDn Is Nothing Then
+				If IsNothing(thispromrecom) OrElse thispromrecom.PromotionDn Is Nothing Then
 					' With no description, the selection is cleared, so no earlier choice is left
 					' showing.
 					NF_Chief.coCIndPromRecom.SelectedIndex = -1
@@ -254,7 +255,7 @@ Partial Module ChiefControllerModule
 
 			NF_Chief.cbCStatementYes.Checked = rdr("statementyes")
 			NF_Chief.cbCStatementNo.Checked = rdr("statementno")
-			If Not IsDBNull(rdr("rsinfo")) AndAlso Len(Trim("rsinfo")) > 0 Then
+			If Not IsDBNull(rdr("rsinfo")) AndAlso Len(Trim(CStr(rdr("rsinfo")))) > 0 Then
 				NF_Chief.tbCRSInfo.Text = rdr("rsinfo")
 
 				NF_Chief.tbCRRSLastName.Text = GetNameField("RRSLastName", rdr("rsinfo"))
@@ -306,8 +307,10 @@ Partial Module ChiefControllerModule
 		' unchanged and still releases the connection.
 		rdr.Close()
 
+		Finally
 		cnnOLEDB.Close()
 		cnnOLEDB.Dispose()
+		End Try
 	End Sub
 
 End Module
