@@ -26,7 +26,7 @@ Module IdentifySettings
                     ' Overwrite is true, so a newer copy from the executable folder replaces the
                     ' local file.
                     IO.File.Copy(DBPath, DBPath_Ref, True)  ''--- Path to the Local app drive
-                    IO.File.SetAttributes(DBPath_Ref, IO.File.GetAttributes(DBPath_Ref) And IO.FileAttributes.ReadOnly)
+                    IO.File.SetAttributes(DBPath_Ref, IO.File.GetAttributes(DBPath_Ref) And Not IO.FileAttributes.ReadOnly)
                 Catch access As UnauthorizedAccessException
                     MsgBox("No Access to write to Folder", MsgBoxStyle.Exclamation, "Error Copying Reference Tables")
                 Catch longerr As IO.PathTooLongException
