@@ -167,6 +167,8 @@ Module LoadDropDownListsModule
             If Not rdr("RankRate").Equals(DBNull.Value) Then _
                 lst.Add(CStr(rdr.Item("RankRate")))
         End While
+        rdr.Close()
+        rdr.Dispose()
 
         Return lst
 
