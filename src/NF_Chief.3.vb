@@ -17,6 +17,7 @@ Partial Public Class NF_Chief
             conn.Close()
             conn.Dispose()
             dbType = Nothing
+            Exit Sub
         End Try
 
         Dim physicalReadiness As String
@@ -362,7 +363,7 @@ Partial Public Class NF_Chief
 
         If cbCATADSW.Checked = True AndAlso cbCPeriodic.Checked = True Then
             Dim toDate As String
-            toDate = PopulateToDate(coCRate.Text, cbCActive.CheckState, cbCInactive.CheckState, cbCATADSW.CheckState, cbCATADSW.CheckState)
+            toDate = PopulateToDate(coCRate.Text, cbCActive.CheckState, cbCInactive.CheckState, cbCTAR.CheckState, cbCATADSW.CheckState)
             If Len(toDate.Trim) > 0 Then
                 dteCToDate.Value = CDate(toDate)
                 dteCToDate.Visible = True
@@ -425,9 +426,9 @@ Partial Public Class NF_Chief
             If Len(tbCUIC.Text) <> 5 Then
                 MsgBox("UIC Must be 5 characters long ", MsgBoxStyle.Critical, "BELREBEX Error")
             ElseIf Regex.IsMatch(Trim(tbCUIC.Text), "^[0-9]{4}", RegexOptions.None, TimeSpan.FromMilliseconds(100)) Then
-                If Not Regex.IsMatch(Trim(tbCUIC.Text), "[0-9,A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) Then
+                If Not Regex.IsMatch(Trim(tbCUIC.Text), "[0-9A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) Then
                     MsgBox("5th character of UIC must be alphanumeric", MsgBoxStyle.Critical, "BELREBEX Error")
-                ElseIf Not Regex.IsMatch(Trim(tbCUIC.Text), "^[0-9]{4}[0-9,A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) Then
+                ElseIf Not Regex.IsMatch(Trim(tbCUIC.Text), "^[0-9]{4}[0-9A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) Then
                     MsgBox("UIC is invald", MsgBoxStyle.Critical, "BELREBEX Error")
                 End If
             Else
@@ -575,6 +576,8 @@ Partial Public Class NF_Chief
 
                 cbCNOB.Checked = False
                 cbCNOB.Focus()
+            Else
+                cbCNOB.Checked = True
             End If
         End If
     End Sub
