@@ -22,12 +22,12 @@ Partial Public Class NF_Chief
                     If tbCRSMI.Text <> "NMN" Then
                         tbCRSMI.Text = Mid(tbCRSMI.Text, 1, 1)
                     Else
-                        If tbCRSFI.Text = "" And tbCRSLastName.Text = "" Then
+                        If tbCRSFI.Text = "" Or tbCRSLastName.Text = "" Then
                             tbCRSMI.Text = ""
                         End If
                     End If
                 Case 0
-                    If tbCRSFI.Text IsNot "" Or tbCRSLastName.Text IsNot "" Then
+                    If tbCRSFI.Text IsNot "" And tbCRSLastName.Text IsNot "" Then
                         tbCRSMI.Text = "NMN"
                     End If
                 Case Else
@@ -90,12 +90,12 @@ Partial Public Class NF_Chief
                            MsgBoxStyle.OkOnly + MsgBoxStyle.Critical,
                            "BELREBEX Error")
                 Else
-                    If Not Regex.IsMatch(Trim(tbCRSUIC.Text), "[0-9,A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) Then
+                    If Not Regex.IsMatch(Trim(tbCRSUIC.Text), "[0-9A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) Then
                         MsgBox("5th character of UIC must be alphanumeric",
                                MsgBoxStyle.OkOnly + MsgBoxStyle.Critical,
                                "BELREBEX Error")
                     Else
-                        If Not Regex.IsMatch(Trim(tbCRSUIC.Text), "^[0-9]{4}[0-9,A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) Then
+                        If Not Regex.IsMatch(Trim(tbCRSUIC.Text), "^[0-9]{4}[0-9A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) Then
                             MsgBox("UIC is invald",
                                    MsgBoxStyle.OkOnly + MsgBoxStyle.Critical,
                                    "BELREBEX Error")
@@ -312,7 +312,7 @@ Partial Public Class NF_Chief
         DataHasChanged = True
     End Sub
     Private Sub TbCComments_Leave(sender As Object, e As EventArgs) Handles tbCComments.Leave
-        ' Six-line limit. The warning label below uses the line count taken before the cut.
+        ' Six-line limit. The warning label below uses the line count taken after the cut.
         Const lineLimit As Integer = 6
         Dim charLimit As Integer
         charLimit = Len(tbCComments.Text)
@@ -328,7 +328,7 @@ Partial Public Class NF_Chief
                 tbCComments.SelectedText = Nothing
             End If
         End If
-        lblBlock40LineLimit.Visible = cnt > 6
+        lblBlock40LineLimit.Visible = CLng(SendMessage(tbCComments.Handle, EM_GETLINECOUNT, 0, 0)) > 6
     End Sub
     Private Sub TbCComments_TextChanged(sender As Object, e As EventArgs) Handles tbCComments.TextChanged
         DataHasChanged = True
