@@ -6,10 +6,10 @@ Partial Public Class NF_Chief
 
 
     ''' <summary>
-    ''' ActiveControl must be a TextBox. DirectCast throws InvalidCastException for any other
-    ''' control.
+    ''' Acts only when ActiveControl is a TextBox. Any other control is left untouched.
     ''' </summary>
     Private Sub CutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CutToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         Clipboard.SetDataObject(DirectCast(ActiveControl, TextBox).SelectedText)
         Dim s As String = ActiveControl.Text
         Dim selStart = DirectCast(ActiveControl, TextBox).SelectionStart
@@ -25,11 +25,13 @@ Partial Public Class NF_Chief
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
 
         Clipboard.SetDataObject(DirectCast(ActiveControl, TextBox).SelectedText)
     End Sub
 
     Private Sub PasteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PasteToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         Dim iData As IDataObject
         iData = Clipboard.GetDataObject()
 
@@ -47,6 +49,7 @@ Partial Public Class NF_Chief
     ''' unchanged.
     ''' </summary>
     Private Sub DeleteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         Dim s As String = ActiveControl.Text
         Dim selStart = DirectCast(ActiveControl, TextBox).SelectionStart
         Dim selLen = DirectCast(ActiveControl, TextBox).SelectedText.Length
@@ -793,13 +796,14 @@ Partial Public Class NF_Chief
                 End If
             Case 0
                 ' Reached only when the middle initial box is empty after trimming.
-                If tbCRRSFI.Text IsNot "" OrElse Not tbCRRSLastName.Text Is "" Then
+                If tbCRRSFI.Text <> "" OrElse tbCRRSLastName.Text <> "" Then
                     tbCRRSMI.Text = "NMN"
                 End If
             Case Else
                 'Initial given has illegal length -- use only first Initial given
                 tbCRRSMI.Text = Mid(Trim(tbCRRSMI.Text), 1, 1)
         End Select
+        tbCRSInfo.Text = CombineRSInfoStr(tbCRRSFI.Text, tbCRRSMI.Text, tbCRRSLastName.Text, Trim(CStr(coCRRSGrade.SelectedItem)), tbCRRSCommand.Text, Trim(tbCRRSUIC.Text))
     End Sub
 
     Private Sub CoCRRSGrade_SelectedIndexChanged(sender As Object, e As EventArgs) Handles coCRRSGrade.SelectedIndexChanged
@@ -813,6 +817,7 @@ Partial Public Class NF_Chief
     Private Sub CoCRRSGrade_Leave(sender As Object, e As EventArgs) Handles coCRRSGrade.Leave
         'Updates the RS Name when the Grade textbox is exited
         coCRRSGrade.SelectedItem = If(coCRRSGrade.SelectedIndex = -1, "", UCase(Trim(coCRRSGrade.SelectedItem.ToString)))
+        tbCRSInfo.Text = CombineRSInfoStr(tbCRRSFI.Text, tbCRRSMI.Text, tbCRRSLastName.Text, Trim(CStr(coCRRSGrade.SelectedItem)), tbCRRSCommand.Text, Trim(tbCRRSUIC.Text))
 
     End Sub
 
@@ -852,9 +857,9 @@ Partial Public Class NF_Chief
                 MsgBox("UIC Must be 5 characters long ", vbCritical, "BELREBEX Error")
             ElseIf Regex.IsMatch(Trim(tbCRRSUIC.Text), "^[0-9]{4}", RegexOptions.None, TimeSpan.FromMilliseconds(100)) = False Then
                 MsgBox("First 4 characters of UIC must be numeric", vbCritical, "BELREBEX Error")
-            ElseIf Regex.IsMatch(Trim(tbCRRSUIC.Text), "[0-9,A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) = False Then
+            ElseIf Regex.IsMatch(Trim(tbCRRSUIC.Text), "[0-9A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) = False Then
                 MsgBox("5th character of UIC must be alphanumeric", vbCritical, "BELREBEX Error")
-            ElseIf Regex.IsMatch(Trim(tbCRRSUIC.Text), "^[0-9]{4}[0-9,A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) = False Then
+            ElseIf Regex.IsMatch(Trim(tbCRRSUIC.Text), "^[0-9]{4}[0-9A-Z]$", RegexOptions.None, TimeSpan.FromMilliseconds(100)) = False Then
                 MsgBox("UIC is invald", vbCritical, "BELREBEX Error")
             Else
                 'Update the CRSInfo string
