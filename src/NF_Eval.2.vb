@@ -89,29 +89,31 @@ Partial Public Class NF_Eval
             dbType = Nothing
         End Try
 
-        coEPromotionStatus.Items.Clear()
-        For Each strCat As String In LoadPromotionStatus(dBConn)
+        If dBConn.State = System.Data.ConnectionState.Open Then
+            coEPromotionStatus.Items.Clear()
+            For Each strCat As String In LoadPromotionStatus(dBConn)
 
-            coEPromotionStatus.Items.Add(strCat)
-        Next strCat
+                coEPromotionStatus.Items.Add(strCat)
+            Next strCat
 
-        coEBilletSubcat.Items.Clear()
-        For Each strCat As String In LoadBilletSubCat("Eval", dBConn)
-            ' SCREENED is left out of the billet subcategories on this form.
-            If strCat <> "SCREENED" Then coEBilletSubcat.Items.Add(strCat)
-        Next strCat
+            coEBilletSubcat.Items.Clear()
+            For Each strCat As String In LoadBilletSubCat("Eval", dBConn)
+                ' SCREENED is left out of the billet subcategories on this form.
+                If strCat <> "SCREENED" Then coEBilletSubcat.Items.Add(strCat)
+            Next strCat
 
-        coERSState.Items.Clear()
-        For Each strCat As String In LoadRSState(dBConn)
+            coERSState.Items.Clear()
+            For Each strCat As String In LoadRSState(dBConn)
 
-            coERSState.Items.Add(strCat)
-        Next strCat
+                coERSState.Items.Add(strCat)
+            Next strCat
 
-        WfDevicesArray = LoadWarfareDevices(dBConn)
+            WfDevicesArray = LoadWarfareDevices(dBConn)
 
-        ' All database lists are loaded before this point. The counseling and pitch lists below
-        ' are fixed values.
-        dBConn.Close()
+            ' All database lists are loaded before this point. The counseling and pitch lists below
+            ' are fixed values.
+            dBConn.Close()
+        End If
 
         coEDateCounseled.Items.Clear()
         coEDateCounseled.Items.Add("NOT REQ")
@@ -196,7 +198,7 @@ Partial Public Class NF_Eval
 
         ' An empty or all-space entry stays valid, so leaving the rate box blank raises no
         ' message.
-        If Len(enlRate) > 0 Then
+        If Len(Trim(enlRate)) > 0 Then
             ' Trimmed and upper-cased before matching, so "e-2 " is caught as "E-2".
             enlRate = UCase(Trim(enlRate))
 

@@ -73,6 +73,12 @@ Namespace Global.System.Data.OleDb
         Public Sub Dispose()
             Close()
         End Sub
+
+        Public ReadOnly Property State As ConnectionState
+            Get
+                Return If(Db Is Nothing, ConnectionState.Closed, ConnectionState.Open)
+            End Get
+        End Property
     End Class
 
     ''' <summary>Values bound to the placeholders by position, in the order they were added.</summary>
