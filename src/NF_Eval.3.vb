@@ -95,7 +95,7 @@ Partial Public Class NF_Eval
 			End If
 		Else
 			DataHasChanged = True
-			' On Cancel, the box stays unchecked and the trait marks are left as they were.
+			' On Cancel, the box is checked again and the trait marks are left as they were.
 			eventReturn = MsgBox("Unmarking Blk 16/Blk 42 (NOB), will force Blks 33-39 (all traits) to be unmarked, and  Individual Trait Average to be blanked. Is this ok?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Block 16 - NOB")
 			If eventReturn = MsgBoxResult.Ok Then
 				' Only the NOB marks are cleared. No grade is chosen, so each trait stays unmarked
@@ -113,6 +113,9 @@ Partial Public Class NF_Eval
 				tbEIndTraitAvg.Text = ""
 				tbESumGrpAvg.Text = ""
 				cbENOB.Checked = False
+				cbENOB.Focus()
+			Else
+				cbENOB.Checked = True
 				cbENOB.Focus()
 			End If
 		End If
