@@ -76,31 +76,33 @@ Partial Public Class NF_FitRep
             dbType = Nothing
         End Try
 
-        'Filling Promotion Status Combobox
-        coFPromotionStatus.Items.Clear()
-        coFPromotionStatus.Items.Clear()
-        For Each strstatus As String In LoadPromotionStatus(connection)
-            coFPromotionStatus.Items.Add(strstatus)
-        Next
+        If connection.State = System.Data.ConnectionState.Open Then
+            'Filling Promotion Status Combobox
+            coFPromotionStatus.Items.Clear()
+            coFPromotionStatus.Items.Clear()
+            For Each strstatus As String In LoadPromotionStatus(connection)
+                coFPromotionStatus.Items.Add(strstatus)
+            Next
 
-        'Filling Billet Sub-Category Combobox
-        coFBilletSubcat.Items.Clear()
-        For Each subcat As String In LoadBilletSubCat("FitRep", connection)
-            ' "SCREENED" is left out of this report's sub-category list.
-            If subcat = "SCREENED" Then Continue For
-            coFBilletSubcat.Items.Add(subcat)
-        Next
+            'Filling Billet Sub-Category Combobox
+            coFBilletSubcat.Items.Clear()
+            For Each subcat As String In LoadBilletSubCat("FitRep", connection)
+                ' "SCREENED" is left out of this report's sub-category list.
+                If subcat = "SCREENED" Then Continue For
+                coFBilletSubcat.Items.Add(subcat)
+            Next
 
-        'Filling Reporting Senior State Combobox
-        coFRSState.Items.Clear()
-        For Each state As String In LoadRSState(connection)
-            coFRSState.Items.Add(state)
-        Next
+            'Filling Reporting Senior State Combobox
+            coFRSState.Items.Clear()
+            For Each state As String In LoadRSState(connection)
+                coFRSState.Items.Add(state)
+            Next
 
-        'Filling Warfare Device Array
-        WfDevicesArray = LoadWarfareDevices(connection)
+            'Filling Warfare Device Array
+            WfDevicesArray = LoadWarfareDevices(connection)
 
-        connection.Close()
+            connection.Close()
+        End If
 
         'Fill Counseling Options 
         coFDateCounseled.Items.Clear()
@@ -457,6 +459,9 @@ Partial Public Class NF_FitRep
                 tbFIndTraitAvg.Text = ""
                 tbFSumGrpAvg.Text = ""
                 cbFNOB.Checked = False
+                cbFNOB.Focus()
+            Else
+                cbFNOB.Checked = True
                 cbFNOB.Focus()
             End If
         End If
