@@ -33,8 +33,7 @@ Public Class NF_Import
 
         Me.Cursor = Cursors.WaitCursor
 
-        ' A node must be selected in this tree and in the main folder tree.
-        x = TreeView1.SelectedNode.Name
+        ' A node must be selected in the main folder tree, and in this tree when no reports are selected.
         current_node = NF_Main.tvFolders.SelectedNode.Level
 
         ' this accounts for multiple reports being selected by the user.
@@ -56,6 +55,7 @@ Public Class NF_Import
                 MsgBox("Action not allowed; see User Manual for guidance.", MsgBoxStyle.OkCancel, "BELREBEX")
                 Me.Cursor = Cursors.WaitCursor
             Else
+                x = TreeView1.SelectedNode.Name
                 SubImportFolder(x)
                 SubImportFolderReports(x)
             End If
