@@ -657,7 +657,12 @@ Public Class NF_Main
         ' A double-click on a node would also toggle its expansion. The flag lets BeforeCollapse
         ' cancel the collapse that the double-click triggers, so the node stays open while the
         ' folder editor opens.
-        If e.Clicks = 2 Then DoubleClickMouse = True
+        DoubleClickMouse = (e.Clicks = 2)
+    End Sub
+
+    Private Sub TreeView1_BeforeExpand(sender As Object, e As TreeViewCancelEventArgs) Handles tvFolders.BeforeExpand
+        ' A double-click that expands a node has no collapse to suppress.
+        DoubleClickMouse = False
     End Sub
 
 
