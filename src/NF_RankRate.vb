@@ -39,6 +39,10 @@ Public Class NF_RankRate
 
         Dim RowNum As Integer
 
+        If DataGridView1.SelectedCells.Count = 0 Then
+            Exit Sub
+        End If
+
         RowNum = DataGridView1.SelectedCells(0).RowIndex
 
         ' Column indexes 0, 1 and 2 follow the AddRange order OffEnlCd, RankRate, Grade.
@@ -99,7 +103,7 @@ Public Class NF_RankRate
             DetermineGrade()
 
             ' See if there's a valid grade in the TextBox
-            If Len(Trim(tbRRGrade.Text)) = 0 Then
+            If Len(Trim(tbRRGrade.Text)) = 0 OrElse Len(RR) < 2 Then
                 MsgBox("""" + RR + """ is not a valid Enlisted Rating", MsgBoxStyle.Exclamation, "BELREBEX - Add Rank/Rating")
                 Exit Sub
             End If
