@@ -40,7 +40,7 @@ Public Class NF_Summary
         If Len(My.Settings.DBPath) > 0 Then
             Dim dataSource = AddDataSourceDBPath()
             AddDBProvider(dataSource)
-            Dim connection As New OleDbConnection(dataSource.ConnectionString)
+            Using connection As New OleDbConnection(dataSource.ConnectionString)
             connection.Open()
 
             ' fetch record
@@ -48,7 +48,7 @@ Public Class NF_Summary
             command.Parameters.Clear()
             ' OleDb binds parameters by position, not name, so this must stay the only parameter.
             command.Parameters.AddWithValue("@profileName", CboSProfile.Text)
-            Dim reader As OleDbDataReader = command.ExecuteReader()
+            Using reader As OleDbDataReader = command.ExecuteReader()
             ' If several rows share the profile name, the last row read is the one left on screen.
             While reader.Read
                 If reader("OnTimeYes") Then
@@ -61,18 +61,20 @@ Public Class NF_Summary
                 Else
                     cbSOnTimeNo.CheckState = CheckState.Unchecked
                 End If
-                tbSAddress.Text = reader("ISICAddress")
-                tbSEMail.Text = reader("EMail")
-                tbSPhone.Text = reader("Phone")
+                tbSAddress.Text = reader("ISICAddress").ToString()
+                tbSEMail.Text = reader("EMail").ToString()
+                tbSPhone.Text = reader("Phone").ToString()
                 ' Only reached when a row matched, so a typed name with no saved row leaves the
                 ' save mode unchanged.
                 My.Settings.ScreenAction = "Update"
             End While
             reader.Close()
+            End Using
 
             ' CleanUp
             dataSource.Clear()
             connection.Close()
+            End Using
         End If
     End Sub
 End Class

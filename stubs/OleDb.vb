@@ -35,6 +35,7 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbConnection
+        Implements IDisposable
 
         Public Property ConnectionString As String
         Friend Db As SqliteConnection
@@ -70,7 +71,7 @@ Namespace Global.System.Data.OleDb
             Db = Nothing
         End Sub
 
-        Public Sub Dispose()
+        Public Sub Dispose() Implements IDisposable.Dispose
             Close()
         End Sub
 
@@ -177,6 +178,7 @@ Namespace Global.System.Data.OleDb
     ''' as False), DATETIME as Date, DOUBLE as Double, TEXT as String. Names match regardless of case.
     ''' </summary>
     Public Class OleDbDataReader
+        Implements IDisposable
 
         Private ReadOnly names As New List(Of String)
         Private ReadOnly rows As New List(Of Object())
@@ -234,7 +236,7 @@ Namespace Global.System.Data.OleDb
         Public Sub Close()
         End Sub
 
-        Public Sub Dispose()
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
