@@ -15,13 +15,16 @@ Module PerDateControllerModule
             oledbConn.Close()
             oledbConn.Dispose()
             dbType = Nothing
+            Exit Sub
         End Try
 
         Dim oledbCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
         oledbCmd.Connection = oledbConn
         ' Rows are sorted by grade, then class, then date, though the grid shows class first.
         oledbCmd.CommandText = "Select * from PerDates order by pergrade, perclass, perdate"
-        Dim oledbRdr As OleDb.OleDbDataReader = oledbCmd.ExecuteReader
+        Dim oledbRdr As OleDb.OleDbDataReader = Nothing
+        Try
+        oledbRdr = oledbCmd.ExecuteReader
 
         NF_PerDate.DataGridView1.Rows.Clear()
         Dim sDef() As String
@@ -30,10 +33,15 @@ Module PerDateControllerModule
             NF_PerDate.DataGridView1.Rows.Add(sDef)
         Loop
 
-        oledbRdr.Close()
-        oledbRdr.Dispose()
+        Finally
+            If oledbRdr IsNot Nothing Then
+                oledbRdr.Close()
+                oledbRdr.Dispose()
+            End If
 
-        oledbConn.Close()
+            oledbConn.Close()
+            oledbConn.Dispose()
+        End Try
     End Sub
 
     Public Sub PopulatePDClass()
@@ -50,6 +58,7 @@ Module PerDateControllerModule
         Dim oledbConn As New OleDb.OleDbConnection(MyConnectionBuilder.ConnectionString)
 
         oledbConn.Open()
+        Try
 
         ' Values bind to the "?" placeholders by position, so the AddWithValue order must stay
         ' class, grade, date.
@@ -70,8 +79,10 @@ Module PerDateControllerModule
         oledbCmd.Parameters.AddWithValue("PerDATE", NF_PerDate.cboPDate.Text.ToUpper)
         oledbCmd.ExecuteNonQuery()
 
-        oledbConn.Close()
-        oledbConn.Dispose()
+        Finally
+            oledbConn.Close()
+            oledbConn.Dispose()
+        End Try
     End Sub
 
     Public Sub PopulatePDGrade()
@@ -126,6 +137,7 @@ Module PerDateControllerModule
             oledbConn.Close()
             oledbConn.Dispose()
             dbType = Nothing
+            Exit Sub
         End Try
 
         Dim oledbCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
