@@ -180,6 +180,8 @@ Partial Public Module PrintModule
         AddDBProvider(OleDbConnectionString)                                    'add on the database provider for the type of file
 
         OleDbConnection.ConnectionString = OleDbConnectionString.ConnectionString
+        Dim ThisReader As OleDbDataReader = Nothing
+        Try
         OleDbConnection.Open()
 
         Dim ThisCommand As OleDbCommand
@@ -188,7 +190,7 @@ Partial Public Module PrintModule
         ' The report id box must hold an integer; CInt throws on empty or non-numeric text.
         ThisCommand.Parameters.AddWithValue("ReportId", CInt(NF_Main.tbRptId.Text))
 
-        Dim ThisReader = ThisCommand.ExecuteReader()
+        ThisReader = ThisCommand.ExecuteReader()
 
         ' When no report matches, the page is left blank apart from the frame, and cleanup still
         ' runs.
@@ -359,21 +361,25 @@ Partial Public Module PrintModule
                     Dim increment As Single = lineHeight * 0.82F
 
                     ' hyphens will not be handled for simplicity; manually set line breaks.
-                    Dim words() As String = comments0.Split(CChar(" "))
+                    Dim paragraphs() As String = comments0.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).Split(CChar(vbLf))
                     Dim lines As New List(Of String)
-                    Dim currentLine As String = ""
 
-                    For Each word In words
-                        Dim testLine = If(currentLine = "", word, currentLine & " " & word)
-                        Dim testSize = ev.Graphics.MeasureString(testLine, font)
-                        If testSize.Width > width Then
-                            lines.Add(currentLine)
-                            currentLine = word
-                        Else
-                            currentLine = testLine
-                        End If
+                    For Each paragraph In paragraphs
+                        Dim words() As String = paragraph.Split(CChar(" "))
+                        Dim currentLine As String = ""
+
+                        For Each word In words
+                            Dim testLine = If(currentLine = "", word, currentLine & " " & word)
+                            Dim testSize = ev.Graphics.MeasureString(testLine, font)
+                            If testSize.Width > width Then
+                                lines.Add(currentLine)
+                                currentLine = word
+                            Else
+                                currentLine = testLine
+                            End If
+                        Next
+                        lines.Add(currentLine)
                     Next
-                    If Not String.IsNullOrEmpty(currentLine) Then lines.Add(currentLine)
 
                     Dim y As Single = yPos
                     For Each line In lines
@@ -433,17 +439,16 @@ Partial Public Module PrintModule
                 End Select
             End If
 
-            ' CStr throws on DBNull, so the five summary columns must hold a value, even an empty
-            ' one.
-            ev.Graphics.DrawString(CStr(ThisReader.Item("summarysp")), UseCNFont12, Brushes.Black, 206, 864,
+            ' A null summary column prints nothing.
+            If Not IsDBNull(ThisReader.Item("summarysp")) Then ev.Graphics.DrawString(CStr(ThisReader.Item("summarysp")), UseCNFont12, Brushes.Black, 206, 864,
                                    New StringFormat)
-            ev.Graphics.DrawString(CStr(ThisReader.Item("summaryprog")), UseCNFont12, Brushes.Black, 277, 864,
+            If Not IsDBNull(ThisReader.Item("summaryprog")) Then ev.Graphics.DrawString(CStr(ThisReader.Item("summaryprog")), UseCNFont12, Brushes.Black, 277, 864,
                                    New StringFormat)
-            ev.Graphics.DrawString(CStr(ThisReader.Item("summaryprom")), UseCNFont12, Brushes.Black, 348, 864,
+            If Not IsDBNull(ThisReader.Item("summaryprom")) Then ev.Graphics.DrawString(CStr(ThisReader.Item("summaryprom")), UseCNFont12, Brushes.Black, 348, 864,
                                    New StringFormat)
-            ev.Graphics.DrawString(CStr(ThisReader.Item("summarymp")), UseCNFont12, Brushes.Black, 418, 864,
+            If Not IsDBNull(ThisReader.Item("summarymp")) Then ev.Graphics.DrawString(CStr(ThisReader.Item("summarymp")), UseCNFont12, Brushes.Black, 418, 864,
                                    New StringFormat)
-            ev.Graphics.DrawString(CStr(ThisReader.Item("summaryep")), UseCNFont12, Brushes.Black, 488, 864,
+            If Not IsDBNull(ThisReader.Item("summaryep")) Then ev.Graphics.DrawString(CStr(ThisReader.Item("summaryep")), UseCNFont12, Brushes.Black, 488, 864,
                                    New StringFormat)
 
             ' This reads from the current row, so it has to run while the reader is still open.
@@ -483,10 +488,12 @@ Partial Public Module PrintModule
             End If
         End If
 
+        Finally
         ' The reader is closed before the connection that serves it.
-        ThisReader.Close()
+        If ThisReader IsNot Nothing Then ThisReader.Close()
         OleDbConnection.Close()
         OleDbConnection.Dispose()
+        End Try
 
     End Sub
 
