@@ -16,6 +16,7 @@ Partial Public Module PrintModule
         Dim sConnectionString As OleDbConnectionStringBuilder = IdentifySettings.AddDataSourceDBPathDte
         IdentifySettings.AddDBProvider(sConnectionString)
         Dim DBConn As New OleDbConnection(sConnectionString.ConnectionString)
+        Try
         DBConn.Open()
         ' Trait blocks are loaded only while the list is empty, so later pages and print jobs
         ' reuse the first load. The loop below reads indexes 0 to 3, so the list must end up
@@ -28,8 +29,10 @@ Partial Public Module PrintModule
 
         ' The connection is needed only for the trait load above; all the drawing that follows
         ' uses in-memory data.
+        Finally
         DBConn.Close()
         DBConn.Dispose()
+        End Try
 
         'fixed pitch fonts 10 characters per inch, 6 lines per inch, portrait orientation, 850 pixels wide, 1100 pixels tall.
         ev.Graphics.DrawString("EVALUATION & COUNSELING RECORD (E7-E9)", UseTNRFont12, Brushes.Black, 38, 9, New StringFormat())
