@@ -69,6 +69,7 @@ Partial Public Module PrintModule
             CN_NFEvaluation_Database = IdentifySettings.AddDataSourceDBPath
             IdentifySettings.AddDBProvider(CN_NFEvaluation_Database)
             NavyFitnessConnection = New OleDbConnection(CN_NFEvaluation_Database.ConnectionString)
+            Try
             NavyFitnessConnection.Open()
             'Establish the SQL TEXT string
             NavyFitnessCommand = New OleDbCommand("Select * from Reports where ReportId = ? ", NavyFitnessConnection)
@@ -411,12 +412,14 @@ Partial Public Module PrintModule
 
             End If
 
+            Finally
             'Close and dispose of resources
-            RS_NFRecords.Close()
+            If RS_NFRecords IsNot Nothing Then RS_NFRecords.Close()
             ' The reader is closed before its connection. Both run whether or not a row was found.
             NavyFitnessConnection.Close()
             NavyFitnessConnection.Dispose()
             NavyFitnessConnection = Nothing
+            End Try
         End If
     End Sub
 
