@@ -31,12 +31,13 @@ Partial Public Module PrintModule
 
 		Dim ConnBuilder As OleDbConnectionStringBuilder
 		Dim Conn As OleDbConnection
-		Dim Cmd As OleDbCommand
-		Dim DR As OleDbDataReader
+		Dim Cmd As OleDbCommand = Nothing
+		Dim DR As OleDbDataReader = Nothing
 
 		ConnBuilder = IdentifySettings.AddDataSourceDBPath
 		IdentifySettings.AddDBProvider(ConnBuilder)
 		Conn = New OleDbConnection(ConnBuilder.ConnectionString)
+		Try
 		Conn.Open()
 		' OleDb binds "?" placeholders by position, not by name, so the parameter name added below
 		' is only a label. Adding a second parameter means matching the order of the placeholders.
@@ -226,10 +227,13 @@ Partial Public Module PrintModule
 			End If
 		End If
 
+		Finally
 		' The reader is closed before the connection it reads through.
-		DR.Close()
+		If DR IsNot Nothing Then DR.Close()
+		If Cmd IsNot Nothing Then Cmd.Dispose()
 		Conn.Close()
 		Conn.Dispose()
+		End Try
 
 	End Sub
 

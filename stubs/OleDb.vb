@@ -138,6 +138,9 @@ Namespace Global.System.Data.OleDb
             Return v
         End Function
 
+        Public Sub Dispose()
+        End Sub
+
         Public Function ExecuteNonQuery() As Integer
             Try
                 Using cmd = Build()
