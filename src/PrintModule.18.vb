@@ -32,6 +32,7 @@ Partial Public Module PrintModule
         Dim connection As New OleDbConnection(connectionStringBuilder.ConnectionString)
         connection.Open()
 
+        performBlockArray.Clear()
         Dim performArr As List(Of PerformBlockClass) = LoadPerformanceGrades("Chief", connection)
         For Each performBlockCode As PerformBlockClass In performArr
             performBlockArray.Add(performBlockCode)
@@ -50,6 +51,7 @@ Partial Public Module PrintModule
         AddDBProvider(connectionStringBuilder1)
 
         Dim conn As New OleDbConnection(connectionStringBuilder1.ConnectionString)
+        Try
         conn.Open()
 
         Dim cd As New OleDbCommand("Select * from Reports where ReportId = ? ", conn)
@@ -309,9 +311,11 @@ Partial Public Module PrintModule
         End If
         ' The reader is closed before its connection, since the connection stays busy while a
         ' reader is open.
-        cl.Close()
-        conn.Close()
-        conn.Dispose()
+        Finally
+            If cl IsNot Nothing Then cl.Close()
+            conn.Close()
+            conn.Dispose()
+        End Try
 
     End Sub
 
