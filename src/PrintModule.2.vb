@@ -18,10 +18,11 @@ Partial Public Module PrintModule
             AddDBProvider(TmpConnStr)
 
             Dim GetAdvData As New OleDbConnection(TmpConnStr.ConnectionString)
+            Dim AdvCmd As OleDbCommand
+            Dim Reader As OleDbDataReader = Nothing
+            Try
             GetAdvData.Open()
 
-            Dim AdvCmd As OleDbCommand
-            Dim Reader As OleDbDataReader
             ' OleDb binds "?" by position, so the parameter name added below is not used for
             ' matching.
             AdvCmd = New OleDbCommand("Select * from Reports where parent = ? order by fullname", GetAdvData)
@@ -84,7 +85,7 @@ Partial Public Module PrintModule
                         End If
 
                         ' Only FitRep reports carry a designator. Every other type prints "NA".
-                        If CStr(Reader("reporttype")) = "FitRep" Then
+                        If Not IsDBNull(Reader("reporttype")) AndAlso CStr(Reader("reporttype")) = "FitRep" Then
                             If Not IsDBNull(Reader("Desig")) AndAlso Len(Trim(Reader("Desig"))) > 0 Then
                                 strDesig = Reader("Desig")
                             End If
@@ -303,9 +304,11 @@ Partial Public Module PrintModule
                 iAdvCnt = iAdvCnt + 1
             End While
 
-            Reader.Close()
+            Finally
+            If Reader IsNot Nothing Then Reader.Close()
             GetAdvData.Close()
             GetAdvData.Dispose()
+            End Try
 
         End If
 
