@@ -90,7 +90,7 @@ Partial Public Module PrintModule
         Dim GetDataSource As OleDbConnectionStringBuilder
         Dim cnSelect As OleDbConnection
         Dim cmSelect As OleDbCommand
-        Dim drSelect As OleDbDataReader
+        Dim drSelect As OleDbDataReader = Nothing
 
         Dim strAddress As String
 
@@ -101,6 +101,7 @@ Partial Public Module PrintModule
             Call AddDBProvider(GetDataSource)
             'Open DB connection
             cnSelect = New OleDbConnection(GetDataSource.ConnectionString)
+            Try
             cnSelect.Open()
 
             ' OLE DB binds "?" by position, so the parameter name is ignored and the order of adds
@@ -245,15 +246,15 @@ Partial Public Module PrintModule
                 End If
 
                 'ValueType summarysp
-                ev.Graphics.DrawString(CStr(drSelect("summarysp")), UseCNFont12, Brushes.Black, 206, 864, New StringFormat())
+                If Not IsDBNull(drSelect("summarysp")) Then ev.Graphics.DrawString(CStr(drSelect("summarysp")), UseCNFont12, Brushes.Black, 206, 864, New StringFormat())
                 'ValueType summaryprog
-                ev.Graphics.DrawString(CStr(drSelect("summaryprog")), UseCNFont12, Brushes.Black, 277, 864, New StringFormat())
+                If Not IsDBNull(drSelect("summaryprog")) Then ev.Graphics.DrawString(CStr(drSelect("summaryprog")), UseCNFont12, Brushes.Black, 277, 864, New StringFormat())
                 'ValueType summaryprom
-                ev.Graphics.DrawString(CStr(drSelect("summaryprom")), UseCNFont12, Brushes.Black, 348, 864, New StringFormat())
+                If Not IsDBNull(drSelect("summaryprom")) Then ev.Graphics.DrawString(CStr(drSelect("summaryprom")), UseCNFont12, Brushes.Black, 348, 864, New StringFormat())
                 'ValueType summarymp
-                ev.Graphics.DrawString(CStr(drSelect("summarymp")), UseCNFont12, Brushes.Black, 418, 864, New StringFormat())
+                If Not IsDBNull(drSelect("summarymp")) Then ev.Graphics.DrawString(CStr(drSelect("summarymp")), UseCNFont12, Brushes.Black, 418, 864, New StringFormat())
                 'ValueType summaryep
-                ev.Graphics.DrawString(CStr(drSelect("summaryep")), UseCNFont12, Brushes.Black, 488, 864, New StringFormat())
+                If Not IsDBNull(drSelect("summaryep")) Then ev.Graphics.DrawString(CStr(drSelect("summaryep")), UseCNFont12, Brushes.Black, 488, 864, New StringFormat())
 
                 ' ValueType RSHIPSTINFO
                 strAddress = BuildRSAddressToPrint(drSelect, "FitRep")
@@ -269,14 +270,18 @@ Partial Public Module PrintModule
                 'statementno
                 If CBool(drSelect("statementno")) Then ev.Graphics.DrawString("X", UseCNFont12, Brushes.Black, 757, 911, New StringFormat())
             End If
+            Finally
             ' Close the reader before the connection, because the open reader holds the connection
             ' busy.
+            If drSelect IsNot Nothing Then
             drSelect.Close()
             drSelect.Dispose()
+            End If
             'Close the DB Connection
             cnSelect.Close()
             cnSelect.Dispose()
             cnSelect = Nothing
+            End Try
         End If
     End Sub
 
