@@ -7,7 +7,7 @@ Partial Public Module PrintModule
     Public Sub NF_SumLtrPage6Data(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
 
         Dim cmdDbCommand As OleDb.OleDbCommand
-        Dim dbReader As OleDb.OleDbDataReader
+        Dim dbReader As OleDb.OleDbDataReader = Nothing
         Dim cnDB As OleDb.OleDbConnection
         Dim dbSource As OleDb.OleDbConnectionStringBuilder
 
@@ -18,6 +18,7 @@ Partial Public Module PrintModule
         dbSource = AddDataSourceDBPath()
         AddDBProvider(dbSource)
         cnDB = New OleDb.OleDbConnection(dbSource.ConnectionString)
+        Try
         cnDB.Open()
         ' OLE DB binds "?" placeholders by position, so the parameter's name does not matter, only
         ' the order it is added in.
@@ -119,10 +120,12 @@ Partial Public Module PrintModule
             ' or iCount.
             iAdvCnt += 1
         End While
-        dbReader.Close()
-        cnDB.Close()
+        Finally
+            If dbReader IsNot Nothing Then dbReader.Close()
+            cnDB.Close()
 
-        cnDB.Dispose()
+            cnDB.Dispose()
+        End Try
     End Sub
     'start page 1
     Public Sub NF_SumLtrPage1Text(sender As Object, ev As Printing.PrintPageEventArgs)
