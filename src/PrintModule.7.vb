@@ -119,6 +119,7 @@ Partial Public Module PrintModule
     '========================================================================
     '.   Make Data Connection
     cn.ConnectionString = cnTmp.ConnectionString
+    Try
     cn.Open()
 
     ' OleDb binds "?" placeholders by position, not by name, so the order of parameters must
@@ -372,10 +373,12 @@ Partial Public Module PrintModule
       End If
 
     End If
+    Finally
     ' The reader is closed before the connection that it reads from.
-    dr.Close()
+    If dr IsNot Nothing Then dr.Close()
     cn.Close()
     cn.Dispose()
+    End Try
     '========================================================================
 
   End Sub
