@@ -224,7 +224,7 @@ Partial Public Module PrintModule
     ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 747, New StringFormat())
     ev.Graphics.DrawString("Appreciates contributions of Navy personnel.", UseTNRFont6, Brushes.Black, 359, 747, New StringFormat())
     ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 747, New StringFormat())
-    ev.Graphics.DrawString("Personnel. Positive influence on command climate", UseTNRFont6, Brushes.Black, 359, 757, New StringFormat())
+    ev.Graphics.DrawString("Positive influence on command climate", UseTNRFont6, Brushes.Black, 359, 757, New StringFormat())
     ev.Graphics.DrawString("-", UseTNRFont6d5, Brushes.Black, 355, 767, New StringFormat())
     ev.Graphics.DrawString("Actions contribute to good order and discipline", UseTNRFont6, Brushes.Black, 359, 767, New StringFormat())
     ev.Graphics.DrawString("and positively improves command/", UseTNRFont6, Brushes.Black, 359, 777, New StringFormat())
