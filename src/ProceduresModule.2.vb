@@ -41,6 +41,7 @@ Partial Module ProceduresModule
         reportCmd.Parameters.AddWithValue("ReportID", CInt(Trim(rptId)))
         Dim reportDR As OleDbDataReader
         reportDR = reportCmd.ExecuteReader
+        Try
 
         Dim reportInsertCmd As OleDbCommand
         Dim reportInsertConn As OleDbConnection
@@ -57,6 +58,7 @@ Partial Module ProceduresModule
             reportDR.Read()
             reportInsertConn = New OleDbConnection(tmpConBldr.ConnectionString)
             reportInsertConn.Open()
+            Try
 
             ' The column list is built in CommandText and the placeholder list in Stmt, side by
             ' side. OleDb binds each ? by its position, not by the name given to AddWithValue. So
@@ -1195,12 +1197,16 @@ Partial Module ProceduresModule
             ' the destination table. Nothing here checks whether the same report was exported
             ' before, so each call adds a new record.
             reportInsertCmd.ExecuteNonQuery()
-            reportInsertConn.Close()
+            Finally
+                reportInsertConn.Close()
+            End Try
         End If
+        Finally
         ' The reader stays open through the insert because the values are read from it while the
         ' command is built. It is closed only afterwards, then its connection.
         reportDR.Close()
         reportConn.Close()
+        End Try
     End Sub
 
 #End Region
