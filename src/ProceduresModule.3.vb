@@ -20,6 +20,7 @@ Partial Module ProceduresModule
 
         Dim DBConnection1 As OleDbConnection = New OleDbConnection(tempBuilder.ConnectionString)
         DBConnection1.Open()
+        Try
 
         Dim DBCommand = New OleDbCommand("Select * from Folders where FolderID = ?", DBConnection1)
         DBCommand.Parameters.Clear()
@@ -36,6 +37,7 @@ Partial Module ProceduresModule
             AddDBProvider(tempBuilder2)
             Dim DBConnection4 As OleDbConnection = New OleDbConnection(tempBuilder2.ConnectionString)
             DBConnection4.Open()
+            Try
             ' Only the destination row with FolderID=1 is overwritten, and Parent=0 makes it a
             ' top-level folder there. That row must already exist, or nothing is written.
             Dim DBCommand8 = New OleDbCommand("Update Folders Set " & "FolderName=?, Parent=0, FullName=?, Rate=?, Desig=?, SSN=?, Active=?, TAR=?, Inactive=?, " &
@@ -91,8 +93,8 @@ Partial Module ProceduresModule
             DBCommand8.Parameters.AddWithValue("Duties", DBReader4("Duties"))
             ' These two fields are cut to 8 and 20 characters after trimming, e.g. " 2023010599 "
             ' becomes "20230105".
-            DBCommand8.Parameters.AddWithValue("DateCounseled", Left(Trim(DBReader4("DateCounseled")), 8))
-            DBCommand8.Parameters.AddWithValue("Counseler", Left(Trim(DBReader4("Counseler")), 20))
+            DBCommand8.Parameters.AddWithValue("DateCounseled", If(IsDBNull(DBReader4("DateCounseled")), DBNull.Value, CObj(Left(Trim(CStr(DBReader4("DateCounseled"))), 8))))
+            DBCommand8.Parameters.AddWithValue("Counseler", If(IsDBNull(DBReader4("Counseler")), DBNull.Value, CObj(Left(Trim(CStr(DBReader4("Counseler"))), 20))))
 
             DBCommand8.Parameters.AddWithValue("PROF", DBReader4("PROF"))
             DBCommand8.Parameters.AddWithValue("QUAL", DBReader4("QUAL"))
@@ -129,10 +131,14 @@ Partial Module ProceduresModule
             DBCommand8.Parameters.AddWithValue("AutoSummary", DBReader4("AutoSummary"))
 
             DBCommand8.ExecuteNonQuery()
+            Finally
             DBConnection4.Close()
+            End Try
         End If
         DBReader4.Close()
+        Finally
         DBConnection1.Close()
+        End Try
     End Sub
 
 
@@ -177,6 +183,7 @@ Partial Module ProceduresModule
             Dim sourceFile As String = Application.StartupPath & "\Data" & My.Settings.DBACCDBPathEmpty
             Dim newAccess As New Microsoft.Office.Interop.Access.Dao.DBEngine()
             ' Compacting the empty template into the chosen file produces the new database.
+            If System.IO.File.Exists(dlg.FileName) Then System.IO.File.Delete(dlg.FileName)
             newAccess.CompactDatabase(sourceFile, dlg.FileName)
 
             ' The new path is remembered only when the dialog is confirmed. Cancel returns False
@@ -232,6 +239,9 @@ Partial Module ProceduresModule
 
             tvFolders.ExpandAll()
             tvFolders.EndUpdate()
+            DBReader1.Close()
+            DBConnection1.Close()
+            DBConnection1.Dispose()
 
         End If
 
@@ -282,7 +292,7 @@ Partial Module ProceduresModule
                 }
                 ' Chief reports build the name from its parts as "Last, First MI Suffix", and a
                 ' missing part becomes a single space.
-                If CStr(DBReader1("reporttype")) = reportTypeChief Then
+                If Not IsDBNull(DBReader1("reporttype")) AndAlso CStr(DBReader1("reporttype")) = reportTypeChief Then
                     Dim fullName As String = If(IsDBNull(DBReader1("LastName")), " ", Trim(CStr(DBReader1("LastName")))) & ", " &
                                              If(IsDBNull(DBReader1("FirstName")), " ", Trim(CStr(DBReader1("FirstName")))) & " " &
                                              If(IsDBNull(DBReader1("MI")), " ", Trim(CStr(DBReader1("MI")))) & " " &
