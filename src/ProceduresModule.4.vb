@@ -52,6 +52,7 @@ Partial Module ProceduresModule
 
             ' When no row matches, nothing is inserted and no error is raised. The reader and cn4
             ' are still closed below.
+            Try
             If DTR4.HasRows Then
                 ' Only the first matching row is read and copied.
                 DTR4.Read()
@@ -726,15 +727,20 @@ Partial Module ProceduresModule
                 bAddDBCommand.CommandText &= ", IsValidated) " & SQLString2 & ", 0)"
                 ' Runs the one INSERT with every parameter gathered above. A single new row is
                 ' written per call, even if the same report was imported before.
-                bAddDBCommand.ExecuteNonQuery()
-                ' The destination connection is closed first, while the source reader and cn4 are
-                ' still open. They are closed just after, whether or not a row was found.
-                bcn.Close()
+                Try
+                    bAddDBCommand.ExecuteNonQuery()
+                Finally
+                    ' The destination connection is closed first, while the source reader and cn4 are
+                    ' still open. They are closed just after, whether or not a row was found.
+                    bcn.Close()
+                End Try
 
             End If
+            Finally
             ' The reader is closed before its connection, cn4.
             DTR4.Close()
             cn4.Close()
+            End Try
 
         End If
 
