@@ -31,6 +31,7 @@ Partial Module ProceduresModule
         ' This reader keeps the import connection busy until it is closed at the end, which is why
         ' the insert opens its own connection.
         reader = command.ExecuteReader()
+        Try
 
         ' The import connection string is already fixed in the open connection, so the builder can
         ' be reused for the working database.
@@ -44,6 +45,7 @@ Partial Module ProceduresModule
 
             Dim connection1 As New OleDbConnection(ConnectionStringBuilder.ConnectionString)
             connection1.Open()
+            Try
             ' The column list in CommandText and the placeholder list in values are built side by
             ' side. Every block below appends one column name, one "?" and one parameter, in that
             ' order. Changing one of the three without the others shifts every later value into
@@ -734,15 +736,19 @@ Partial Module ProceduresModule
             ' becomes "57". The If operator turns a Nothing result into "".
             NF_Import.tbImportTag.Text = If(CType(command.ExecuteScalar(), String), "")
 
+            Finally
             ' The working connection closes here, inside the branch, because it is only opened
             ' when a row was found.
             connection1.Close()
+            End Try
         End If
 
+        Finally
         ' The reader is closed before its connection. The import connection is closed whether or
         ' not a row was copied.
         reader.Close()
         connection.Close()
+        End Try
     End Sub
 
 End Module
