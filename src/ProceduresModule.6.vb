@@ -15,12 +15,15 @@ Partial Module ProceduresModule
         ' Stored parent values carry an "a " prefix, so folder " 12 " is queried as "a 12".
         dbCmd.Parameters.AddWithValue("parent", "a " & Trim(folderID))
         Dim RSR0 As OleDbDataReader = dbCmd.ExecuteReader()
-        While RSR0.Read()
-            ' CInt requires tbImportTag to hold a whole number.
-            SubImportReport(CStr(RSR0("ReportID")), CInt(NF_Import.tbImportTag.Text))
-        End While
-        RSR0.Close()
-        isDBConn.Close()
+        Try
+            While RSR0.Read()
+                ' CInt requires tbImportTag to hold a whole number.
+                SubImportReport(CStr(RSR0("ReportID")), CInt(NF_Import.tbImportTag.Text))
+            End While
+        Finally
+            RSR0.Close()
+            isDBConn.Close()
+        End Try
     End Sub
 
     Function ValidSubcat(ByVal rptType As String, ByVal subcat As Object) As Boolean
@@ -124,7 +127,7 @@ Partial Module ProceduresModule
         If Len(Trim(CombineNameFields)) > 0 Then CombineNameFields &= ", "
         CombineNameFields &= If((Not IsDBNull(firstInitStr)) AndAlso Len(Trim(CStr(firstInitStr))) <> 0, Trim(firstInitStr.ToString), "")
         If Len(Trim(CombineNameFields)) > 0 Then CombineNameFields &= " "
-        midInitStr = UCase(Trim(midInitStr.ToString))
+        midInitStr = UCase(Trim(If(midInitStr, "").ToString))
         ' One letter is kept. A three-letter value other than NMN, or any other length, is cut to
         ' its first letter. NMN is kept only when first and last are both non-empty, and an empty
         ' middle becomes NMN under the same condition.
@@ -163,11 +166,11 @@ Partial Module ProceduresModule
             If CombineRSInfoFields = "NMN" Then CombineRSInfoFields = vbNullString Else CombineRSInfoFields &= ", "
         End If
         CombineRSInfoFields &= If((Not IsDBNull(gradeStr)) AndAlso Len(Trim(CStr(gradeStr))) <> 0, Trim(gradeStr.ToString), "")
-        If Len(Trim(CombineRSInfoFields)) > 0 Then CombineRSInfoFields &= ", "
+        If Len(Trim(CombineRSInfoFields)) > 0 AndAlso Not CombineRSInfoFields.EndsWith(", ") Then CombineRSInfoFields &= ", "
         CombineRSInfoFields &= If((Not IsDBNull(commandStr)) AndAlso Len(Trim(CStr(commandStr))) <> 0, Trim(commandStr.ToString), "")
-        If Len(Trim(CombineRSInfoFields)) > 0 Then CombineRSInfoFields &= ", "
+        If Len(Trim(CombineRSInfoFields)) > 0 AndAlso Not CombineRSInfoFields.EndsWith(", ") Then CombineRSInfoFields &= ", "
         CombineRSInfoFields &= If((Not IsDBNull(uicStr)) AndAlso Len(Trim(CStr(uicStr))) <> 0, Trim(uicStr.ToString), "")
-        Return Trim(CombineRSInfoFields)
+        Return Trim(Trim(CombineRSInfoFields).TrimEnd(","c))
     End Function
 
     Function CompareAndCombineRSAddressFields(Optional ByVal address1Str As Object = Nothing, Optional ByVal address2Str As Object = Nothing, Optional ByVal cityStr As Object = Nothing, Optional ByVal stateStr As Object = Nothing, Optional ByVal zipStr As Object = Nothing, Optional ByVal phoneStr As Object = Nothing, Optional ByVal dsnStr As Object = Nothing, Optional ByVal addressStr As Object = Nothing) As String
