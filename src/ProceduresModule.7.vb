@@ -136,7 +136,7 @@ Partial Module ProceduresModule
                         tmpField = Trim(Mid(tmpField, InStr(tmpField, ",") + 2, Len(tmpField)))
 
                         If InStr(tmpField, ",") > 0 Then
-                            theName = Trim(Mid(tmpField, 1, InStr(tmpField, ", ") - 1))
+                            theName = Trim(Mid(tmpField, 1, InStr(tmpField, ",") - 1))
                         Else
                             theName = Trim(tmpField)
                         End If
@@ -216,6 +216,7 @@ Partial Module ProceduresModule
             .Connection = DbAccessConnection,
             .CommandText = "Select * from Reports "
         }
+        Try
 
         ' Only the column names are read here; no rows are fetched.
         Dim dr As OleDb.OleDbDataReader = DbCommand.ExecuteReader(CommandBehavior.KeyInfo)
@@ -251,8 +252,11 @@ Partial Module ProceduresModule
             End If
         Next
 
-        DbAccessConnection.Close()
-        DbAccessConnection.Dispose()
+        Finally
+            DbCommand.Dispose()
+            DbAccessConnection.Close()
+            DbAccessConnection.Dispose()
+        End Try
 
         If fileVersion = oldFileFormat Then
             theResults = 1
