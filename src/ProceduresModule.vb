@@ -30,13 +30,13 @@ Partial Module ProceduresModule
     Public rrRankRateArray As New List(Of RankRateClass)
 
     Public Sub SpellCheck(ByVal yourTextbox As TextBox)
+        Dim msWordApp As Object = Nothing
         Try
             ' Blank text counts as a successful check, so Word is never started for an empty box.
             If Len(Trim(yourTextbox.Text)) = 0 Then
                 spellWorking = True
                 Return
             End If
-            Dim msWordApp As Object
             ' Word is created late-bound from its ProgID, so nothing here depends on a referenced
             ' Word library at compile time.
             msWordApp = CreateObject("Word.Application")
@@ -80,6 +80,7 @@ Partial Module ProceduresModule
                 .Close()
             End With
             msWordApp.Quit()
+            msWordApp = Nothing
             spellWorking = True
         Catch ex As COMException
             spellWorking = False
@@ -87,6 +88,13 @@ Partial Module ProceduresModule
         Catch ex As Exception
             spellWorking = False
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error on Spell Check")
+        Finally
+            If msWordApp IsNot Nothing Then
+                Try
+                    msWordApp.Quit(0)
+                Catch
+                End Try
+            End If
         End Try
     End Sub
 
@@ -101,6 +109,7 @@ Partial Module ProceduresModule
         IdentifySettings.AddDBProvider(connBuilder)
         MyConnection_Search = New OleDbConnection(connBuilder.ConnectionString)
         MyConnection_Search.Open()
+        Try
         ' Searching only rows after the current id, in id order, makes repeated clicks act as
         ' "Find Next" from the last hit.
         MyCommand4 = New OleDbCommand("Select * from Reports where ReportId > ? order by ReportID ", MyConnection_Search)
@@ -150,7 +159,7 @@ Partial Module ProceduresModule
                 Folder = MyDatareader!FolderName
             End If
             ' The folder is selected in the tree before the report row is looked up in the list.
-            Call FindInTreeView(NF_Main.tvFolders.Nodes, Folder)
+            If Folder IsNot Nothing Then Call FindInTreeView(NF_Main.tvFolders.Nodes, Folder)
             Dim listViewItems As System.Windows.Forms.ListView.ListViewItemCollection = NF_Main.ListView1.Items
             For Each thisitem In listViewItems
                 ' Sub-item 5 of each list row holds the report id as text.
@@ -166,12 +175,14 @@ Partial Module ProceduresModule
             Next
         End If
 
+        Finally
         ' The folder-lookup reader is closed here; the first reader was already closed above.
         Try
-            MyDatareader.Close()
+            If MyDatareader IsNot Nothing Then MyDatareader.Close()
         Catch ex As ObjectDisposedException
         End Try
         MyConnection_Search.Close() : MyConnection_Search.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
@@ -229,6 +240,7 @@ Partial Module ProceduresModule
             MyConnection.Close()
             MyConnection.Dispose()
             dbType = Nothing
+            Return Nothing
         End Try
         myCommand = New OleDbCommand("Select * from PerDates where PerCLASS= ? and PerGRADE = ? ", MyConnection)
         myCommand.Parameters.Clear()
@@ -288,6 +300,7 @@ Partial Module ProceduresModule
             MyConnection.Close()
             MyConnection.Dispose()
             dbType = Nothing
+            Return Nothing
         End Try
         myCommand = New OleDbCommand("Select * from RankRating where RankRate= ? ", MyConnection)
         myCommand.Parameters.Clear()

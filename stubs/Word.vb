@@ -8,7 +8,7 @@ Public Class WordApplication
     Public Property Top As Integer
     Public ReadOnly Property Documents As New WordDocuments
 
-    Public Sub Quit()
+    Public Sub Quit(Optional saveChanges As Object = Nothing)
     End Sub
 End Class
 
