@@ -18,6 +18,7 @@ Module RankRatingControllerModule
             openConnection.Close()
             openConnection.Dispose()
             dbType = Nothing
+            Exit Sub
         End Try
         ' Clear datagridview.
         NF_RankRate.DataGridView1.Rows.Clear()
@@ -41,6 +42,7 @@ Module RankRatingControllerModule
         Dim dbSourcePath = AddDataSourceDBPathDte
         AddDBProvider(dbSourcePath)
         addConnection.ConnectionString = dbSourcePath.ConnectionString
+        Try
         addConnection.Open()
         ' OLE DB binds the ? placeholders by position, not by name, so the parameters must be
         ' added in column order.
@@ -53,8 +55,11 @@ Module RankRatingControllerModule
         addCommand.Parameters.AddWithValue("RankRate", Trim(NF_RankRate.tbRRankRate.Text))
         addCommand.Parameters.AddWithValue("Grade", Trim(NF_RankRate.tbRRGrade.Text))
         addCommand.ExecuteNonQuery()
-        addConnection.Close()
-        addConnection.Dispose()
+        Finally
+            If addCommand IsNot Nothing Then addCommand.Dispose()
+            addConnection.Close()
+            addConnection.Dispose()
+        End Try
 
     End Sub
     Public Sub DeleteRateRank(sOffEnlCd As String, sRankRating As String, sGrade As String)
@@ -65,6 +70,7 @@ Module RankRatingControllerModule
         Dim dbSourcePath = AddDataSourceDBPathDte
         AddDBProvider(dbSourcePath)
         deleteConnection.ConnectionString = dbSourcePath.ConnectionString
+        Try
         deleteConnection.Open()
         ' Removes every row that matches all three values, so duplicates are removed together. If
         ' nothing matches, nothing is deleted.
@@ -75,8 +81,10 @@ Module RankRatingControllerModule
         deleteCommand.Parameters.AddWithValue("RankRate", sRankRating)
         deleteCommand.Parameters.AddWithValue("Grade", sGrade)
         deleteCommand.ExecuteNonQuery()
-        deleteConnection.Close()
-        deleteConnection.Dispose()
+        Finally
+            deleteConnection.Close()
+            deleteConnection.Dispose()
+        End Try
 
     End Sub
 
