@@ -27,7 +27,7 @@ Module SummaryControllerModule
                         "VALUES (?, ?, ?, ?, ?, ?) ", addconnection)
 
         addcommand.Parameters.Clear()
-        addcommand.Parameters.AddWithValue("ProfileName", NF_Summary.CboSProfile.Text)
+        addcommand.Parameters.AddWithValue("ProfileName", Trim(NF_Summary.CboSProfile.Text))
         ' -1 stores a checked box as True in the Yes/No field and 0 stores it as False. The two
         ' flags are written independently, so both may be set.
         If NF_Summary.cbSOnTimeYes.Checked = True Then
@@ -111,14 +111,15 @@ Module SummaryControllerModule
         Dim dbSourcePath = AddDataSourceDBPath
         AddDBProvider(dbSourcePath)
         openconnection.ConnectionString = dbSourcePath.ConnectionString
+        ' The folder selection text must convert to an Integer. Empty or non-numeric text raises
+        ' an exception here.
+        Dim intFolderID As Integer = CType(NF_Main.tbFolderSelection.Text, Integer)
         ' Open database.
         openconnection.Open()
         opencommand = New OleDb.OleDbCommand("Select AutoSummary from Folders where " &
                                              "FolderID = ?", openconnection)
         opencommand.Parameters.Clear()
-        ' The folder selection text must convert to an Integer. Empty or non-numeric text raises
-        ' an exception here.
-        opencommand.Parameters.AddWithValue("FolderID", CType(NF_Main.tbFolderSelection.Text, Integer))
+        opencommand.Parameters.AddWithValue("FolderID", intFolderID)
         openreader = opencommand.ExecuteReader
         If openreader.HasRows = True Then
             openreader.Read()
@@ -149,6 +150,7 @@ Module SummaryControllerModule
         Dim dbSourcePath = AddDataSourceDBPath
         AddDBProvider(dbSourcePath)
         updateconnection.ConnectionString = dbSourcePath.ConnectionString
+        Dim intFolderID As Integer = CType(NF_Main.tbFolderSelection.Text, Integer)
         updateconnection.Open()
         updatecommand = New OleDb.OleDbCommand("UPDATE Folders SET " &
                                                "AutoSummary=? " &
@@ -158,7 +160,7 @@ Module SummaryControllerModule
         ' The value comes first and FolderID second, matching the placeholder order in the
         ' statement.
         updatecommand.Parameters.AddWithValue("AutoSummary", intValue)
-        updatecommand.Parameters.AddWithValue("FolderID", CType(NF_Main.tbFolderSelection.Text, Integer))
+        updatecommand.Parameters.AddWithValue("FolderID", intFolderID)
         updatecommand.ExecuteNonQuery()
         updateconnection.Close()
         updateconnection.Dispose()
