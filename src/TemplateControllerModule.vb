@@ -21,6 +21,7 @@ Module TemplateControllerModule
 
             Dim olecn As New OleDbConnection(olecnstr1.ConnectionString)
             olecn.Open()
+            Try
             ' OLE DB binds ? placeholders by position, not by name. The names given to
             ' AddWithValue are only labels. The parameters below must be added in exactly the
             ' order of this 72-column list. Moving or skipping one shifts every later value into
@@ -346,8 +347,10 @@ Module TemplateControllerModule
             olecmd1.ExecuteNonQuery()
             ' ScreenAction changes only after ExecuteNonQuery returns without an exception.
             My.Settings.ScreenAction = "Update"
+            Finally
             olecn.Close()
             olecn.Dispose()
+            End Try
         End If
     End Sub
     ''' <summary>
@@ -361,6 +364,7 @@ Module TemplateControllerModule
 
             Dim olecn As New OleDbConnection(olecnstr1.ConnectionString)
             olecn.Open()
+            Try
             ' Binding is positional here too. The 71 SET values are added first, in this order,
             ' and FolderID is added last for the WHERE placeholder.
             Dim olecmd1 As New OleDbCommand("UPDATE Folders SET FolderName=?, FullName=?, Rate=?, Desig=?, SSN=?, Active=?, TAR=?, Inactive=?, ATADSW=?, UIC=?, ShipStation=?, PromotionStatus=?, DateReported=?, Periodic=?, DetInd=?, Frocking=?, Special=?, FromDate=?, ToDate=?, NOB=?, Regular=?, Concurrent=?, OpsCdr=?, PhysicalReadiness=?, BilletSubcat=?, ReportingSenior=?,  RSGrade=?, RSDesig=?, RSTitle=?, RSUIC=?, RSSSN=?, Achievements=?, PrimaryDuty=?, Duties=?, DateCounseled=?, Counseler=?, PROF=?, QUAL=?, EO=?, MIL=?, PA=?, TEAM=?, LEAD=?, MIS=?, TAC=?, RecommendA=?, RecommendB=?, Rater=?, Comments=?, Qualifications=?, PromotionRecom=?, RetentionYes=?, RetentionNo=?, RSAddress=?, rsaddress1=?, rsaddress2=?, rscity=?, rsstate=?, rszipcd=?, rsphone=?, rsdsn=?, SeniorRater=?, StatementYes=?, StatementNo=?, RSInfo=?, SummarySP=?, SummaryProg=?, SummaryProm=?, SummaryMP=?, SummaryEP=?, AutoSummary=? WHERE FolderID = ? ", olecn)
@@ -639,8 +643,10 @@ Module TemplateControllerModule
             olecmd1.Parameters.AddWithValue("FolderID", CType(NF_Main.tbFolderSelection.Text, Integer))
 
             olecmd1.ExecuteNonQuery()
+            Finally
             olecn.Close()
             olecn.Dispose()
+            End Try
         End If
     End Sub
     ''' <summary>
@@ -654,13 +660,15 @@ Module TemplateControllerModule
             AddDBProvider(olecnstr1)
             Dim olecn As New OleDbConnection(olecnstr1.ConnectionString)
             olecn.Open()
+            Dim olecdr3 As OleDbDataReader = Nothing
+            Try
             Dim olecmd1 As New OleDbCommand("Select * from Folders where FolderID = ? ", olecn)
             olecmd1.Parameters.Clear()
             ' folderID is trimmed and converted to Integer. Text that is not a whole number throws
             ' before the query runs.
             olecmd1.Parameters.AddWithValue("FolderID", CType(Trim(folderID), Integer))
 
-            Dim olecdr3 As OleDbDataReader = olecmd1.ExecuteReader
+            olecdr3 = olecmd1.ExecuteReader
             ' When no row matches, no control is changed.
             If olecdr3.HasRows Then
                 olecdr3.Read()
@@ -1115,11 +1123,13 @@ Module TemplateControllerModule
                 End If
             End If
 
+            Finally
             ' The reader is closed before the connection because the open reader holds the
             ' connection.
-            olecdr3.Close()
+            If olecdr3 IsNot Nothing Then olecdr3.Close()
             olecn.Close()
             olecn.Dispose()
+            End Try
             ' This is set even when no row was found, as long as DBPath is set.
             My.Settings.ScreenAction = "Update"
         End If
