@@ -85,7 +85,7 @@ Partial Module ValidationModule
                             Else
                                 'The trait EO cannot be graded as progressing
                                 If CStr(rs("reporttype")) = "Eval" AndAlso Not IsDBNull(rs("EO")) AndAlso CInt(rs("EO")) = 2 OrElse _
-                                   CStr(rs("reporttype")) = "Chief" AndAlso Not IsDBNull(rs("TAC")) AndAlso CInt(rs("TAC")) = 2 OrElse _
+                                   CStr(rs("reporttype")) = "Chief" AndAlso Not IsDBNull(rs("EO")) AndAlso CInt(rs("EO")) = 2 OrElse _
                                    CStr(rs("reporttype")) = "FitRep" AndAlso Not IsDBNull(rs("EO")) AndAlso CInt(rs("EO")) = 2 Then
                                     LogMsg(vstrTraitCode, "Failed", rs("SSN"), vobjName, "Cannot mark individual as Promotable, Must or Early Promote with the trait EO graded as Significant Problems or Progressing")
                                 Else
@@ -100,7 +100,7 @@ Partial Module ValidationModule
                                             If CInt(rs("PromotionRecom")) > 3 Then
                                                 'If one or two traits are graded as progressing, then the sailor cannot be must or early promote
                                                 If CStr(rs("reporttype")) = "Eval" AndAlso Not IsDBNull(rs("EO")) AndAlso Not CInt(rs("EO")) < 3 OrElse _
-                                                   CStr(rs("reporttype")) = "Chief" AndAlso Not IsDBNull(rs("TAC")) AndAlso Not CInt(rs("TAC")) < 3 OrElse _
+                                                   CStr(rs("reporttype")) = "Chief" AndAlso Not IsDBNull(rs("EO")) AndAlso Not CInt(rs("EO")) < 3 OrElse _
                                                    CStr(rs("reporttype")) = "FitRep" AndAlso Not IsDBNull(rs("EO")) AndAlso Not CInt(rs("EO")) < 3 Then
                                                     LogMsg(vstrTraitCode, "Failed", rs("SSN"), vobjName, "Maximum promotion recommendation allowed is Promotable with up to two traits graded as Progressing")
                                                 End If
@@ -112,7 +112,7 @@ Partial Module ValidationModule
                             ' This runs whether or not a failure was logged above, so one report
                             ' can log two failures.
                             If CInt(rs("PromotionRecom")) > 3 Then
-                                If CStr(rs("reporttype")) = "FitRep" AndAlso _
+                                If CStr(rs("reporttype")) = "FitRep" AndAlso Not IsDBNull(rs("Desig")) AndAlso _
                                     Left(Trim(rs("Desig")), 1) <> "6" AndAlso InStr("O1*O2", RateToPayGrade(rs("Rate"))) > 0 Then
                                     LogMsg(vstrTraitCode, "Failed", rs("SSN"), vobjName, "Cannot mark individual as Must Promote or Early Promote if member is an ENS or LTJG (NON-LDO)")
                                 End If
