@@ -236,7 +236,7 @@ Partial Module ValidationModule
         Do While rs.Read()
             ' The check number logged depends on the report type: "46" for Eval and "43"
             ' otherwise.
-            sTitle = If(CStr(rs("reporttype")) = "Eval", "46", "43")
+            sTitle = If(Not IsDBNull(rs("reporttype")) AndAlso CStr(rs("reporttype")) = "Eval", "46", "43")
             sName = If(Not IsDBNull(rs("ReportType")) AndAlso CStr(rs("ReportType")) = "Chief", CombineNameFields(rs("FirstName"), rs("MI"), rs("LastName"), rs("Suffix")), rs("FullName"))
 
             If Not CBool(rs("NOB")) Then
@@ -258,6 +258,11 @@ Partial Module ValidationModule
                     LogMsg(sTitle, "Failed", rs("SSN"), sName, "Summary total not same as group size")
                 End If
             Else
+                sp = If((Not IsDBNull(rs("SummarySP")) AndAlso Len(Trim(rs("SummarySP"))) <> 0), CInt(rs("SummarySP")), 0)
+                ps = If((Not IsDBNull(rs("SummaryProg")) AndAlso Len(Trim(rs("SummaryProg"))) <> 0), CInt(rs("SummaryProg")), 0)
+                pr = If((Not IsDBNull(rs("SummaryProm")) AndAlso Len(Trim(rs("SummaryProm"))) <> 0), CInt(rs("SummaryProm")), 0)
+                mk = If((Not IsDBNull(rs("SummaryMP")) AndAlso Len(Trim(rs("SummaryMP"))) <> 0), CInt(rs("SummaryMP")), 0)
+                pk = If((Not IsDBNull(rs("SummaryEP")) AndAlso Len(Trim(rs("SummaryEP"))) <> 0), CInt(rs("SummaryEP")), 0)
                 If sp + ps + pr + mk + pk <> 0 Then
                     LogMsg(sTitle, "Failed", rs("SSN"), sName, "Summary total not same as group size")
                 End If
@@ -277,7 +282,7 @@ Partial Module ValidationModule
         Do While rs.Read()
             ' NOB reports are excluded from the quota check.
             If Not CBool(rs("NOB")) Then
-                sTitle = If(CStr(rs("reporttype")) = "Eval", "46", "43")
+                sTitle = If(Not IsDBNull(rs("reporttype")) AndAlso CStr(rs("reporttype")) = "Eval", "46", "43")
 
                 ' A blank or null summary field counts as zero.
                 iTotal = If((Not IsDBNull(rs("SummarySP")) AndAlso Len(Trim(rs("SummarySP"))) <> 0), CInt(rs("SummarySP")), 0) +
