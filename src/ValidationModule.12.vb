@@ -14,7 +14,7 @@ Partial Module ValidationModule
 
         Do While rs.Read
             ' Every report type other than Eval, including Chief, is logged under "43".
-            Dim RecNum As String = If(CStr(rs("reporttype")) = "Eval", "46", "43")
+            Dim RecNum As String = If(Not IsDBNull(rs("reporttype")) AndAlso CStr(rs("reporttype")) = "Eval", "46", "43")
             ' A null or blank summary counts as 0. Val reads only the leading number, so "3x"
             ' gives 3 and "abc" gives 0.
             Dim SummarySP As Integer = If(Not IsDBNull(rs("SummarySP")) AndAlso Len(Trim(rs("SummarySP"))) <> 0, CInt(Val(rs("SummarySP"))), 0)
@@ -46,6 +46,7 @@ Partial Module ValidationModule
             Dim buildStr = IdentifySettings.AddDataSourceDBPath
             IdentifySettings.AddDBProvider(buildStr)
             cn = New OleDb.OleDbConnection(buildStr.ConnectionString)
+            Try
             cn.Open()
 
             sql = "UPDATE Reports SET isValidated=? WHERE ReportID = ? "
@@ -57,8 +58,10 @@ Partial Module ValidationModule
             cmd.Parameters.AddWithValue("ReportID", rs("ReportID"))
             cmd.ExecuteNonQuery()
 
+            Finally
             cn.Close()
             cn.Dispose()
+            End Try
         End If
 
     End Sub
@@ -77,6 +80,7 @@ Partial Module ValidationModule
             Dim buildStr = IdentifySettings.AddDataSourceDBPath
             IdentifySettings.AddDBProvider(buildStr)
             cn = New OleDb.OleDbConnection(buildStr.ConnectionString)
+            Try
             cn.Open()
 
             sql = "Select count(*) from Reports where Rate = ?"
@@ -85,9 +89,11 @@ Partial Module ValidationModule
             cmd.Parameters.AddWithValue("Rate", theRankRate)
             Dim ratingCount = 0 + CInt(cmd.ExecuteScalar)
 
+            Return If(ratingCount > 0, True, False)
+            Finally
             cn.Close()
             cn.Dispose()
-            Return If(ratingCount > 0, True, False)
+            End Try
         Else
             Return False
         End If
