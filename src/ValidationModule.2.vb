@@ -65,7 +65,7 @@ Partial Module ValidationModule
             If InStr(CStr(rs("ReportingSenior")), ", ") = 0 Then LogMsg("22", "Failed", "", "", "A space is required following the comma")
 
             '  Look for two first names
-            ct = Mid(CStr(rs("ReportingSenior")), InStr(CStr(rs("ReportingSenior")), ", ") + 2)
+            ct = LTrim(Mid(CStr(rs("ReportingSenior")), InStr(CStr(rs("ReportingSenior")), ",") + 1))
             ' Example: "Smith, J A" gives "J A", and only "J" is measured; "Smith, John" gives
             ' "John", length 4, which fails.
             If InStr(ct, " ") = 0 Then
