@@ -167,7 +167,7 @@ Partial Module ValidationModule
                             Else
                                 ' Grades not matched above are judged by their second-to-last
                                 ' character, so "XR1" yields "R" and is accepted as a grade.
-                                Select Case Mid(rs!RSGrade, Len(CStr(rs!RSGrade)) - 1, 1) ' Second-to-last character of Grade
+                                Select Case If(Len(CStr(rs!RSGrade)) > 1, Mid(rs!RSGrade, Len(CStr(rs!RSGrade)) - 1, 1), "") ' Second-to-last character of Grade
                                     Case "R", "A", "N", "1", "2", "3", "C", "S", "M"
                                         If Not IsDBNull(rs!RSDesig) Then
                                             If Len(Trim(rs!RSDesig)) > 0 Then
