@@ -150,8 +150,10 @@ Partial Module ValidationModule
 
                 If InStr(rs!Counseler, ", ") = 0 Then
                     Call LogMsg("31", "Failed", "", "", "A space is required following the comma")
+                    Counseler = Mid(rs!Counseler, InStr(rs!Counseler, ",") + 1)
+                Else
+                    Counseler = Mid(rs!Counseler, InStr(rs!Counseler, ", ") + 2)
                 End If
-                Counseler = Mid(rs!Counseler, InStr(rs!Counseler, ", ") + 2)
                 If InStr(Counseler, " ") = 0 Then
                     If Len(Counseler) > 1 Then
                         Call LogMsg("31", "Failed", "", "", "Only the initial of the first and middle name is allowed")
@@ -253,8 +255,8 @@ Partial Module ValidationModule
 
         ' Only one message is logged per report. The branch order decides which one.
         If NOB Then
-            If (Not IsDBNull(RECA) OrElse Not IsDBNull(RECB)) AndAlso
-            (Len(Trim(RECA)) > 0 OrElse Len(Trim(RECB)) > 0) Then
+            If (Not IsDBNull(RECA) AndAlso Len(Trim(RECA)) > 0) OrElse
+            (Not IsDBNull(RECB) AndAlso Len(Trim(RECB)) > 0) Then
                 Msg = "Cannot list career recommendations on NOB report"
             End If
         ElseIf (IsDBNull(RECA) OrElse Len(Trim(RECA)) = 0) AndAlso
