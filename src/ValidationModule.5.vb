@@ -70,15 +70,17 @@ Partial Module ValidationModule
 
             Dim fmname As String
 
-            fmname = Mid(theRater, InStr(theRater, ", ") + 2)
+            fmname = LTrim(Mid(theRater, InStr(theRater, ",") + 1))
 
             ' With no space after the first initial, there is no rate/grade part to split off, so
-            ' only the length of that single token is checked.
+            ' the length of that single token is checked and the missing rate/grade is reported.
             If InStr(fmname, " ") = 0 Then
 
                 If Len(fmname) > 1 Then
                     LogMsg("42", "Failed", "", "", "Only the initial of the first and middle name is allowed")
                 End If
+
+                LogMsg("42", "Failed", "", "", "Rater name must be followed by a comma and the rate/grade of the rater")
 
             Else
 
@@ -226,7 +228,7 @@ Partial Module ValidationModule
 
         End If
 
-        If (rpttype = "Eval" AndAlso mil = 2) OrElse (rpttype = "Chief" AndAlso quals = 2) OrElse (rpttype = "FitRep" AndAlso quals = 2) Then
+        If (rpttype = "Eval" AndAlso mil = 2) OrElse (rpttype = "Chief" AndAlso pa = 2) OrElse (rpttype = "FitRep" AndAlso quals = 2) Then
 
             LogMsg(itemNumber, "Failed", "", "", "Comments are required to justify the trait EO graded as Progressing")
 
