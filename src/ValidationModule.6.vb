@@ -13,7 +13,7 @@ Partial Module ValidationModule
         ' **************************************************************************
         Dim PromotionRecom As Integer = If(IsDBNull(rs("PromotionRecom")), -1, rs("PromotionRecom"))
         ' A null, empty or all-blank entry becomes -1. It then never matches the "= 0" conflict
-        ' checks, and each blank entry lowers the total by 1.
+        ' checks, and counts as 0 in the total.
         Dim SummarySP As Integer = If(Not IsDBNull(rs("SummarySP")) AndAlso Len(Trim(rs("SummarySP"))) <> 0, rs("SummarySP"), -1)
         Dim SummaryProg As Integer = If(Not IsDBNull(rs("SummaryProg")) AndAlso Len(Trim(rs("SummaryProg"))) <> 0, rs("SummaryProg"), -1)
         Dim SummaryProm As Integer = If(Not IsDBNull(rs("SummaryProm")) AndAlso Len(Trim(rs("SummaryProm"))) <> 0, rs("SummaryProm"), -1)
@@ -48,7 +48,7 @@ Partial Module ValidationModule
         End If
 
 
-        Dim total As Integer = SummarySP + SummaryProg + SummaryProm + SummaryMP + SummaryEP
+        Dim total As Integer = Math.Max(SummarySP, 0) + Math.Max(SummaryProg, 0) + Math.Max(SummaryProm, 0) + Math.Max(SummaryMP, 0) + Math.Max(SummaryEP, 0)
         ' Totals under 3 skip every percentage limit. The only small-group rule is that a total of
         ' 2 may not hold 2 early promotions.
         If total < 3 Then
@@ -76,23 +76,23 @@ Partial Module ValidationModule
                 Case "E5", "E6", "O3"
                     ' E5, E6 and O3 get 60%, rounded up. A total of 7 gives Ceiling(4.2) = 5 for
                     ' must plus early promotions.
-                    If SummaryMP + SummaryEP > Math.Ceiling(total * 0.6R) Then
+                    If Math.Max(SummaryMP, 0) + Math.Max(SummaryEP, 0) > Math.Ceiling(total * 0.6R) Then
                         datatoVerify = "Not within NPC guidelines For Must and Early Promotion"
                     End If
                 Case "O5", "O6"
                     ' O5 and O6 get 40%, rounded up. A total of 7 gives Ceiling(2.8) = 3.
-                    If SummaryMP + SummaryEP > Math.Ceiling(total * 0.4R) Then
+                    If Math.Max(SummaryMP, 0) + Math.Max(SummaryEP, 0) > Math.Ceiling(total * 0.4R) Then
                         datatoVerify = "Not within NPC guidelines For Must and Early Promotion"
                     End If
                 Case Else
                     ' Other pay grades get 50%, rounded up. A total of 7 gives Ceiling(3.5) = 4.
-                    If SummaryMP + SummaryEP > Math.Ceiling(total * 0.5R) Then
+                    If Math.Max(SummaryMP, 0) + Math.Max(SummaryEP, 0) > Math.Ceiling(total * 0.5R) Then
                         datatoVerify = "Not within NPC guidelines For Must and Early Promotion"
                     End If
             End Select
         Else
             ' Without a rate, the 50% limit applies.
-            If SummaryMP + SummaryEP > Math.Ceiling(total * 0.5R) Then
+            If Math.Max(SummaryMP, 0) + Math.Max(SummaryEP, 0) > Math.Ceiling(total * 0.5R) Then
                 datatoVerify = "Not within NPC guidelines For Must and Early Promotion"
             End If
         End If
@@ -202,7 +202,7 @@ RET_CheckSummary:
             '
             If InStr(datatoVerify, ", ") = 0 Then LogMsg(ldStrLogType, "Failed", "", "", "A space is required following the comma")
             ' This is the text after the first ", ", here "J A, CDR, USS X, 12345".
-            Dim IntroductorySegment As String = Mid(datatoVerify, InStr(datatoVerify, ", ") + 2)
+            Dim IntroductorySegment As String = LTrim(Mid(datatoVerify, InStr(datatoVerify, ",") + 1))
             ' With no space, the rest must be a single initial.
             If InStr(IntroductorySegment, " ") = 0 Then
                 If Len(IntroductorySegment) > 1 Then LogMsg(ldStrLogType, "Failed", "", "", "Only the initial of the first and middle name is allowed")
