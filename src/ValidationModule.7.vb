@@ -23,7 +23,8 @@ Partial Module ValidationModule
 			' Ordering by reportid fixes which report is the first row, and the group checks
 			' compare every other report against that row.
 			Dim cmdValidate As New OleDbCommand("Select * from Reports where Parent = ? order by reportid", cn)
-			Dim rs As OleDbDataReader
+			Dim rs As OleDbDataReader = Nothing
+			Try
 			
 			cmdValidate.Parameters.Clear()
 			' Parent is matched as "a " followed by the folder number, so a selection of "12"
@@ -155,10 +156,14 @@ Partial Module ValidationModule
 			End If
 			' On the no-rows path this closes the reader from the first query. On the other path
 			' the last check has already closed it.
-			rs.Close()
-			rs.Dispose()
+			Finally
+			If rs IsNot Nothing Then
+				rs.Close()
+				rs.Dispose()
+			End If
 			cn.Close()
 			cn.Dispose()
+			End Try
 		End If
 		LogLine("--------------------------")
 		LogLine("Finished Validation")
