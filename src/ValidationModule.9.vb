@@ -22,7 +22,7 @@ Partial Module ValidationModule
                     If Not IsDBNull(!DateCounseled) AndAlso Len(Trim(!DateCounseled)) > 0 Then
                         Select Case !DateCounseled
                             Case "NOT PERF"
-                                If Not IsDBNull(rcn) AndAlso Len(Trim(rcn)) > 0 Then LogMsg("31", "Failed", !SSN, rsn, "Cannot be blank if Block 30 is 'NOT PERF'")
+                                If IsDBNull(rcn) OrElse Len(Trim(rcn)) = 0 Then LogMsg("31", "Failed", !SSN, rsn, "Cannot be blank if Block 30 is 'NOT PERF'")
                             Case "NOT REQ"
                                 If Not IsDBNull(rcn) AndAlso Len(Trim(rcn)) > 0 Then LogMsg("31", "Failed", !SSN, rsn, "Cannot contain a value if Block 30 is 'NOT REQ'")
                         End Select
@@ -44,7 +44,7 @@ Partial Module ValidationModule
 
         With rs
             While .Read
-                pn = If(IsDBNull(!fullname), vbNull, !fullname)
+                pn = If(IsDBNull(!fullname), Nothing, !fullname)
                 If Not IsDBNull(!reporttype) AndAlso Len(Trim(!reporttype)) > 0 Then
                     Select Case !reporttype
                         Case "Eval"
@@ -82,13 +82,13 @@ Partial Module ValidationModule
 
                         Case Else
                             LogMsg("00", "Failed", !SSN, pn, "Can't determine report type")
-                            Exit Sub
+                            Continue While
 
 
                     End Select
                 Else
                     LogMsg("00", "Failed", !SSN, pn, "Can't determine report type")
-                    Exit Sub
+                    Continue While
                 End If
 
                 ' On an NOB report every grade must be 0. A null grade (-1) also fails this test.
