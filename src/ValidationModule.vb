@@ -38,6 +38,7 @@ Partial Module ValidationModule
 
 		'create the OleDbConnection object
 		Dim dbConnection As New OleDbConnection(connectionString)
+		Try
 
 		'open the database connection
 		dbConnection.Open()
@@ -51,6 +52,7 @@ Partial Module ValidationModule
 		'create the output reader and then read it
 		Dim mbrReader As OleDbDataReader
 		mbrReader = sqlCmd.ExecuteReader
+		Try
 		' If no row matches, nothing is logged and the report's validated state is left unchanged.
 		If mbrReader.HasRows Then
 			mbrReader.Read()
@@ -154,11 +156,15 @@ Partial Module ValidationModule
 			Call LogLine("Finished Validation")
 		End If
 		' The reader is closed before its connection.
-		mbrReader.Close()
+		Finally
+			mbrReader.Close()
+		End Try
 
 		'close the database connection
-		dbConnection.Close()
-		dbConnection.Dispose()
+		Finally
+			dbConnection.Close()
+			dbConnection.Dispose()
+		End Try
 	End Sub
 
 	Public Sub ReportCheckRate(rptType As String, Optional rate As Object = Nothing)
