@@ -81,9 +81,11 @@ Partial Public Class NF_Template
 
         ' The state list is the only one read from the database, so it must come before cn.Close
         ' below.
-        For Each State As String In LoadRSState(cn)
-            coTRSState.Items.Add(State)
-        Next
+        If cn.State = System.Data.ConnectionState.Open Then
+            For Each State As String In LoadRSState(cn)
+                coTRSState.Items.Add(State)
+            Next
+        End If
 
         ' The Date Counseled list below is fixed and needs no connection.
         cn.Close()
@@ -179,8 +181,8 @@ Partial Public Class NF_Template
 
         Dim myInvalid As Boolean = True
 
-        ' An empty box is left as it is, with no message.
-        If Len(tbTRate.Text) > 0 Then
+        ' An empty or all-space box is left as it is, with no message.
+        If Len(Trim(tbTRate.Text)) > 0 Then
 
             'Upper case, left justified
 
