@@ -494,10 +494,11 @@ Partial Public Class NF_Eval
     End Sub
 
     ''' <summary>
-    ''' ActiveControl must be a TextBox, or the cast throws. The selection is copied, then removed
-    ''' by rebuilding the text.
+    ''' Acts only when ActiveControl is a TextBox. The selection is copied, then removed by
+    ''' rebuilding the text.
     ''' </summary>
     Private Sub CutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CutToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         Clipboard.SetDataObject(CType(ActiveControl, TextBox).SelectedText)
         Dim tempLine = CType(ActiveControl, TextBox).Text
         Dim tempPos = CType(ActiveControl, TextBox).SelectionStart
@@ -509,6 +510,7 @@ Partial Public Class NF_Eval
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         Clipboard.SetDataObject(CType(ActiveControl, TextBox).SelectedText)
     End Sub
 
@@ -516,6 +518,7 @@ Partial Public Class NF_Eval
     ''' Only clipboard text is pasted, and it replaces the current selection.
     ''' </summary>
     Private Sub PasteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PasteToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         Dim iData As IDataObject = Clipboard.GetDataObject()
 
         If iData.GetDataPresent(DataFormats.Text) Then
@@ -524,9 +527,10 @@ Partial Public Class NF_Eval
     End Sub
 
     ''' <summary>
-    ''' Removes the selection without touching the clipboard. ActiveControl must be a TextBox.
+    ''' Removes the selection without touching the clipboard, in a TextBox only.
     ''' </summary>
     Private Sub DeleteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         Dim tempLine = CType(ActiveControl, TextBox).Text
         Dim tempPos = CType(ActiveControl, TextBox).SelectionStart
         Dim tempLength = CType(ActiveControl, TextBox).SelectedText.Length
