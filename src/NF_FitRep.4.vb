@@ -268,10 +268,10 @@ Partial Public Class NF_FitRep
     End Sub
 
     Private Sub CutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CutToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         ' Copy the selected text to the clipboard and delete it
         Clipboard.SetDataObject(CType(ActiveControl, TextBox).SelectedText)
-        ' The focused control is cast to TextBox, so CType throws for any other control. With an
-        ' empty selection, Remove leaves the text unchanged.
+        ' With an empty selection, Remove leaves the text unchanged.
         Dim tsString As String = CType(ActiveControl, TextBox).Text
         Dim tnStart As Integer = CType(ActiveControl, TextBox).SelectionStart
         Dim tnLength As Integer = CType(ActiveControl, TextBox).SelectedText.Length
@@ -282,11 +282,13 @@ Partial Public Class NF_FitRep
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         ' Copy the selected text to the clipboard
         Clipboard.SetDataObject(CType(ActiveControl, TextBox).SelectedText)
     End Sub
 
     Private Sub PasteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PasteToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         ' Paste the clipboard text over the selection of the active control
         Dim iData As IDataObject = Clipboard.GetDataObject()
         ' Only plain text on the clipboard is pasted. Other formats are ignored.
@@ -296,6 +298,7 @@ Partial Public Class NF_FitRep
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteToolStripMenuItem.Click
+        If TypeOf ActiveControl IsNot TextBox Then Return
         ' Same as Cut, but the clipboard is not touched.
         Dim tsString As String = CType(ActiveControl, TextBox).Text
         Dim tnStart As Integer = CType(ActiveControl, TextBox).SelectionStart
