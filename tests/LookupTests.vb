@@ -83,7 +83,8 @@ Public Class LookupTests
                 ' BMAS is an E8 of the rate BM, which BMCS already is.
                 For Each refused In {({"bm3", """BM3"" already exists in the Lookup Table"}),
                                      ({"BMAS", "The Rate ""BM"" already has an ""E8"" assigned"}),
-                                     ({"GM4", """GM4"" is not a valid Enlisted Rating"})}
+                                     ({"GM4", """GM4"" is not a valid Enlisted Rating"}),
+                                     ({"R", """R"" is not a valid Enlisted Rating"})}
                     Ui.Answer("OK")
                     TypeRate(refused(0))
                     Assert.False(f.cmdSave.Enabled)

@@ -56,6 +56,7 @@ Public Class TransferTests
     Public Sub ExportFolderMakesADatabaseHoldingTheFolderAndItsReports()
         Dim path = NewDatabase()
         Dim exported = NewPath()
+        Dim root = NewPath()
         Ui.Run(Sub()
                    My.Settings.DBPath = path
                    NF_Main.Show()
@@ -67,11 +68,18 @@ Public Class TransferTests
                    Assert.Equal({"JONES, MARY", "SMITH, JOHN"}, Names(NF_Main.ListView1))
                    Ui.Answer(exported)
                    NF_Main.ExportFolder.PerformClick()
+                   ' The Root folder, made with no counseling date, exports too.
+                   NF_Main.tvFolders.SelectedNode = NF_Main.tvFolders.Nodes(0)
+                   Ui.Answer(root)
+                   NF_Main.ExportFolder.PerformClick()
                    Ui.Answer(exported)
                    NF_Main.OpenDatabaseToolStripMenuItem.PerformClick()
                    Assert.Equal(exported, NF_Main.tbxDBPath.Text)
                    Assert.Equal("Deck", NF_Main.tvFolders.Nodes(0).Text)
                    Assert.Equal({"JONES, MARY", "SMITH, JOHN"}, Names(NF_Main.ListView1))
+                   Ui.Answer(root)
+                   NF_Main.OpenDatabaseToolStripMenuItem.PerformClick()
+                   Assert.Equal("Root", NF_Main.tvFolders.Nodes(0).Text)
                    NF_Main.Close()
                End Sub)
     End Sub

@@ -69,6 +69,7 @@ Public Class ValidateTests
                                                     c.tbCShipStation.Text = ""
                                                     c.dteCFromDate.Value = New Date(2022, 2, 16)
                                                     c.dteCToDate.Value = New Date(2023, 2, 15)
+                                                    c.coCDateCounseled.Text = "NOT PERF"
                                                 End Sub)
                                Screens.CloseChief()
                                NF_Main.ValidateFolderToolStripMenuItem.PerformClick()
@@ -82,6 +83,8 @@ Public Class ValidateTests
         Assert.Contains("No reports in folder", parts(0))
         Assert.Contains("Block 7: ADAMS, JOHN Q (111-22-3333) Failed - Not marked", parts(1))
         Assert.DoesNotContain("Block 7: SMITH", parts(1))
+        Assert.Contains("Block 31: ADAMS, JOHN Q (111-22-3333) Failed - Cannot be blank if Block 30 is 'NOT PERF'", parts(1))
+        Assert.DoesNotContain("Block 31: SMITH", parts(1))
         ' The first report (by id) is the datum of the group checks.
         Assert.Contains("Block 15: ADAMS, JOHN Q (111-22-3333) Failed - Not consistent within group", parts(1))
         Assert.DoesNotContain("Block 15: SMITH", parts(1))
@@ -140,7 +143,8 @@ Public Class ValidateTests
                                    {"desig fitrep blank", check(Sub() ValidationModule.ReportCheckDesig("FitRep", DBNull.Value))},
                                    {"desig chief blank", check(Sub() ValidationModule.ReportCheckDesig("Chief", DBNull.Value))},
                                    {"status SPOT", check(Sub() ValidationModule.ReportCheckPromotionStatus("SPOT"))},
-                                   {"status REG", check(Sub() ValidationModule.ReportCheckPromotionStatus("REG"))}}
+                                   {"status REG", check(Sub() ValidationModule.ReportCheckPromotionStatus("REG"))},
+                                   {"rater no rate", check(Sub() ValidationModule.ReportCheckRater("SMITH, J", "JONES, A, CDR"))}}
                                NF_Validate.Close()
                                NF_Main.Close()
                                Return r
@@ -161,6 +165,7 @@ Public Class ValidateTests
         Assert.Equal("", found("desig chief blank"))
         Assert.Equal("", found("status SPOT"))
         Assert.Equal("Block 8: Failed - Invalid value", found("status REG"))
+        Assert.Equal("Block 42: Failed - Rater name must be followed by a comma and the rate/grade of the rater", found("rater no rate"))
     End Sub
 
     <Fact>
