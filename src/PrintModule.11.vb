@@ -165,9 +165,9 @@ Partial Public Module PrintModule
 
     Public Sub NF_EvalPage2Data(sender As Object, ev As PrintPageEventArgs)
         'Data
-        Dim AveProf As Integer
+        Dim sumProf As Integer
         Dim cntProf As Integer
-        Dim cd As String
+        Dim rsAddress As String
 
         ' Without a database path nothing is filled in, and only the blank frame prints.
         If Len(My.Settings.DBPath) <= 0 Then Exit Sub
@@ -271,59 +271,59 @@ Partial Public Module PrintModule
             ' ungraded. A team or lead of 0 still ticks its first box but adds nothing here. For
             ' example, prof 4, qual 3, eo 0, mil 5 and the rest null give 12 / 3 = 4.00.
             cntProf = 0
-            AveProf = 0
+            sumProf = 0
 
             If IsDBNull(ThisReader.Item("prof")) = False Then
                 If CInt(ThisReader.Item("prof")) > 0 Then
                     cntProf = cntProf + 1
-                    AveProf = AveProf + CInt(ThisReader.Item("prof"))
+                    sumProf = sumProf + CInt(ThisReader.Item("prof"))
                 End If
             End If
 
             If IsDBNull(ThisReader.Item("qual")) = False Then
                 If CInt(ThisReader.Item("qual")) > 0 Then
                     cntProf = cntProf + 1
-                    AveProf = AveProf + CInt(ThisReader.Item("qual"))
+                    sumProf = sumProf + CInt(ThisReader.Item("qual"))
                 End If
             End If
 
             If IsDBNull(ThisReader.Item("eo")) = False Then
                 If CInt(ThisReader.Item("eo")) > 0 Then
                     cntProf = cntProf + 1
-                    AveProf = AveProf + CInt(ThisReader.Item("eo"))
+                    sumProf = sumProf + CInt(ThisReader.Item("eo"))
                 End If
             End If
 
             If IsDBNull(ThisReader.Item("mil")) = False Then
                 If CInt(ThisReader.Item("mil")) > 0 Then
                     cntProf = cntProf + 1
-                    AveProf = AveProf + CInt(ThisReader.Item("mil"))
+                    sumProf = sumProf + CInt(ThisReader.Item("mil"))
                 End If
             End If
 
             If IsDBNull(ThisReader.Item("pa")) = False Then
                 If CInt(ThisReader.Item("pa")) > 0 Then
                     cntProf = cntProf + 1
-                    AveProf = AveProf + CInt(ThisReader.Item("pa"))
+                    sumProf = sumProf + CInt(ThisReader.Item("pa"))
                 End If
             End If
 
             If IsDBNull(ThisReader.Item("team")) = False Then
                 If CInt(ThisReader.Item("team")) > 0 Then
                     cntProf = cntProf + 1
-                    AveProf = AveProf + CInt(ThisReader.Item("team"))
+                    sumProf = sumProf + CInt(ThisReader.Item("team"))
                 End If
             End If
             If IsDBNull(ThisReader.Item("lead")) = False Then
                 If CInt(ThisReader.Item("lead")) > 0 Then
                     cntProf = cntProf + 1
-                    AveProf = AveProf + CInt(ThisReader.Item("lead"))
+                    sumProf = sumProf + CInt(ThisReader.Item("lead"))
                 End If
             End If
 
             Dim avg = 0.0
             ' The average stays 0.00 when no mark counted, which avoids dividing by zero.
-            If cntProf > 0 Then avg = CDbl(AveProf) / CDbl(cntProf)
+            If cntProf > 0 Then avg = CDbl(sumProf) / CDbl(cntProf)
             ev.Graphics.DrawString(avg.ToString("f"), UseCNFont12, Brushes.Black, 63, 408, New StringFormat)
 
             ' strings
@@ -452,9 +452,9 @@ Partial Public Module PrintModule
                                    New StringFormat)
 
             ' This reads from the current row, so it has to run while the reader is still open.
-            cd = BuildRSAddressToPrint(ThisReader, "Eval")
+            rsAddress = BuildRSAddressToPrint(ThisReader, "Eval")
 
-            ev.Graphics.DrawString(cd, UseCNFont9, Brushes.Black, New RectangleF(538, 834, 250, 120))
+            ev.Graphics.DrawString(rsAddress, UseCNFont9, Brushes.Black, New RectangleF(538, 834, 250, 120))
 
             If IsDBNull(ThisReader.Item("seniorrater")) = False Then
                 ev.Graphics.DrawString(CStr(ThisReader.Item("seniorrater")), UseCNFont12, Brushes.Black, 28, 937,
@@ -467,7 +467,7 @@ Partial Public Module PrintModule
                 ' VB "/" divides as Double, so nothing is truncated. For example, a folder sum of
                 ' 40 over 10 plus this report's 12 over 3 gives 52 / 13 = 4.00. With no folder
                 ' traits, this report's own average prints instead.
-                Dim totalAvg = (CInt(NF_Main.tbFolderTraitSum.Text) + AveProf) / (CInt(NF_Main.tbFolderTraitCnt.Text) +
+                Dim totalAvg = (CInt(NF_Main.tbFolderTraitSum.Text) + sumProf) / (CInt(NF_Main.tbFolderTraitCnt.Text) +
                                                                                   cntProf)
                 ev.Graphics.DrawString(totalAvg.ToString("f"), UseCNFont12, Brushes.Black, 570, 932, New StringFormat)
             Else

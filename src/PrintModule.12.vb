@@ -157,9 +157,9 @@ Partial Public Module PrintModule
         Dim blocksY() As Integer = {417, 571, 725, 879, 1035}
         ' Starts at x 50 rather than 24, so the side-label strip stays open across both blocks of
         ' a section. The line at 725 runs from 24 because it separates the two sections.
-        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(50, 571), New Point(785, blocksY(1))}) '571 39
-        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24, 725), New Point(785, blocksY(2))}) '725 41 - blocks Y is 1 based index, this is the bottom of the upper block.
-        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(50, 879), New Point(785, blocksY(3))}) '879 42
+        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(50, blocksY(1)), New Point(785, blocksY(1))}) '571 39
+        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24, blocksY(2)), New Point(785, blocksY(2))}) '725 41 - blocks Y is 1 based index, this is the bottom of the upper block.
+        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(50, blocksY(3)), New Point(785, blocksY(3))}) '879 42
         ' A short top edge at blocksY(i) - 25, from x 305 to 340. Together with the vertical at
         ' 305 and the column line at 340, it closes a 35 by 25 box in the bottom-right corner of
         ' each grade cell. For blocksY(1) = 571, the box spans y 546 to 571.

@@ -29,9 +29,9 @@ Partial Public Module PrintModule
         'Performance Trait
         ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24, ycoord(7)), New Point(785, ycoord(7))})
         ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24, ycoord(7) + 12), New Point(785, ycoord(7) + 12)})
-        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 1 * 281, ycoord(5) - 25), New Point(24 + 1 * 281 + 35, ycoord(5) - 25)})
-        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 1 * 281, ycoord(6) - 25), New Point(24 + 1 * 281 + 35, ycoord(6) - 25)})
-        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 1 * 281, ycoord(7) - 25), New Point(24 + 1 * 281 + 35, ycoord(7) - 25)})
+        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 281, ycoord(5) - 25), New Point(24 + 281 + 35, ycoord(5) - 25)})
+        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 281, ycoord(6) - 25), New Point(24 + 281 + 35, ycoord(6) - 25)})
+        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 281, ycoord(7) - 25), New Point(24 + 281 + 35, ycoord(7) - 25)})
 
         'Middle Lines for OPERATIONAL
         ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24, 715), New Point(785, 715)})
@@ -56,9 +56,9 @@ Partial Public Module PrintModule
         ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(50, ycoord(4)), New Point(50, ycoord(7))}) 'Edge of left box containing Name
         ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(175, ycoord(4) - 34), New Point(175, ycoord(7))})
         ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(340, ycoord(4) - 34), New Point(340, ycoord(7))})
-        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 1 * 281, ycoord(5) - 25), New Point(24 + 1 * 281, ycoord(5))})
-        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 1 * 281, ycoord(6) - 25), New Point(24 + 1 * 281, ycoord(6))})
-        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 1 * 281, ycoord(7) - 25), New Point(24 + 1 * 281, ycoord(7))})
+        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 281, ycoord(5) - 25), New Point(24 + 281, ycoord(5))})
+        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 281, ycoord(6) - 25), New Point(24 + 281, ycoord(6))})
+        ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(24 + 281, ycoord(7) - 25), New Point(24 + 281, ycoord(7))})
 
         ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(277, 715), New Point(277, 795)})
         ev.Graphics.DrawLines(Pens.Black, New Point() {New Point(404, 745), New Point(404, 795)})

@@ -187,7 +187,7 @@ Partial Public Module PrintModule
                 ' Only traits above zero count. A lead or tac of 0 still prints an X in the first
                 ' box but adds nothing here. With prof 4, eo 3 and all others 0, the average is
                 ' 7/2 = 3.50. With no counted traits it stays 0.00.
-                If cnt > 0 Then individualAvg = CDbl(sum / cnt)
+                If cnt > 0 Then individualAvg = sum / cnt
 
                 'ValueType INDIVIDUAL AVERAGE
                 ev.Graphics.DrawString(individualAvg.ToString("f"), UseCNFont12, Brushes.Black, 143, 951, New StringFormat())
@@ -201,7 +201,7 @@ Partial Public Module PrintModule
                     ' each trait weighs the same. For example, folder 30/8 plus this report 25/6
                     ' gives 55/14 = 3.93, not the mean of the two averages. VB "/" divides as
                     ' Double, so nothing is truncated.
-                    Dim folderAvg As Double = CDbl((CInt(NF_Main.tbFolderTraitSum.Text) + sum) / (CInt(NF_Main.tbFolderTraitCnt.Text) + cnt))
+                    Dim folderAvg As Double = (CInt(NF_Main.tbFolderTraitSum.Text) + sum) / (CInt(NF_Main.tbFolderTraitCnt.Text) + cnt)
                     ev.Graphics.DrawString(folderAvg.ToString("f"), UseCNFont12, Brushes.Black, 330, 951, New StringFormat())
                 Else
                     ev.Graphics.DrawString(individualAvg.ToString("f"), UseCNFont12, Brushes.Black, 330, 951, New StringFormat())
@@ -214,21 +214,20 @@ Partial Public Module PrintModule
                 'ValueType COMMENTS
                 If Not IsDBNull(drSelect("comments")) Then
                     Dim myfont As Font = UseCNFont9
-                    Dim cmtsXPos As Integer = 478
-                    Dim cmtsWidth As Integer = 260
+                    Dim cmtsTop As Integer = 478
+                    Dim cmtsHeight As Integer = 260
 
                     ' A pitch starting with "12" selects the 10-point font and a taller box (295
                     ' instead of 260). Any other pitch, including null, keeps 9 point.
                     If Not IsDBNull(drSelect("commentspitch")) AndAlso CStr(drSelect("commentspitch")) IsNot Nothing AndAlso CStr(drSelect("commentspitch")).StartsWith("12") Then
                         myfont = UseCNFont10
-                        cmtsXPos = 478
-                        cmtsWidth = 295
+                        cmtsHeight = 295
                     End If
 
-                    ' cmtsXPos is passed as the rectangle's top (Y) and cmtsWidth as its height.
+                    ' cmtsTop and cmtsHeight are the rectangle's top (Y) and height.
                     ' Text wraps inside the 715-wide box starting at X 35, and whatever overflows
                     ' the height is not drawn.
-                    ev.Graphics.DrawString(CStr(drSelect("comments")), myfont, Brushes.Black, New RectangleF(35, cmtsXPos, 715, cmtsWidth))
+                    ev.Graphics.DrawString(CStr(drSelect("comments")), myfont, Brushes.Black, New RectangleF(35, cmtsTop, 715, cmtsHeight))
                 End If
 
                 'promotionrecom

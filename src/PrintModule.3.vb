@@ -305,8 +305,8 @@ Partial Public Module PrintModule
                         ev.Graphics.DrawString(CalculationFunctions.CalcIndividualChiefTrait(reader), UseCNFont12, Brushes.Black, 713, iPrintRow, New StringFormat)
                     End If
                     If iSummaryRow = 49 Then
-                        ' Moves PrintPage to 6. No page 6 handler appears in this module, so rows
-                        ' beyond the 294th are not drawn by these handlers.
+                        ' Moves PrintPage to 6, so NF_SumLtrPage6Data draws the rows
+                        ' beyond the 294th.
                         PrintPage = 6
                         iColumn = 1
                         iPrintRow = 252

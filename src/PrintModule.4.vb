@@ -130,7 +130,7 @@ Partial Public Module PrintModule
     'start page 1
     Public Sub NF_SumLtrPage1Text(sender As Object, ev As Printing.PrintPageEventArgs)
         ' Draws only the fixed labels of the first page. The member rows are drawn separately by
-        ' NF_SumLtrPage6Data.
+        ' NF_SumLtrPage1Data.
         ev.Graphics.DrawString("FITREP/EVAL SUMMARY LETTER", UseTNRFont12, Brushes.Black, 25, 39, New StringFormat())
         ev.Graphics.DrawString("Filename:", UseTNRFont8, Brushes.Black, 505, 31, New StringFormat())
         ev.Graphics.DrawString("1. Name of Reporting Senior (Blk22)", UseTNRFont8, Brushes.Black, 27, 68, New StringFormat())

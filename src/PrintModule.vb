@@ -139,7 +139,7 @@ Partial Public Module PrintModule
         ' The parent key is "a " followed by the folder name. The count here and the queries in
         ' NF_PrtFolder and PrintSummary must build it the same way or they disagree.
         cmd.Parameters.AddWithValue("parent", "a " & My.Forms.NF_Main.tbFolderSelection.Text)
-        iFolderCnt = 0 + CInt(cmd.ExecuteScalar())
+        iFolderCnt = CInt(cmd.ExecuteScalar())
         conn.Close()
         conn.Dispose()
         conn = Nothing
