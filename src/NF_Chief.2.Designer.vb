@@ -14,7 +14,7 @@ Partial Class NF_Chief
         Me.tbCMilTraitDn.Multiline = True
         Me.tbCMilTraitDn.Name = "tbCMilTraitDn"
         Me.tbCMilTraitDn.ReadOnly = True
-        Me.tbCMilTraitDn.Size = New System.Drawing.Size(170, EM_GETLINECOUNT)
+        Me.tbCMilTraitDn.Size = New System.Drawing.Size(170, 186)
         Me.tbCMilTraitDn.TabIndex = 54
         Me.tbCMilTraitDn.TabStop = False
         '
@@ -140,7 +140,7 @@ Partial Class NF_Chief
         Me.tbCTeamTraitDn.Multiline = True
         Me.tbCTeamTraitDn.Name = "tbCTeamTraitDn"
         Me.tbCTeamTraitDn.ReadOnly = True
-        Me.tbCTeamTraitDn.Size = New System.Drawing.Size(170, EM_GETLINECOUNT)
+        Me.tbCTeamTraitDn.Size = New System.Drawing.Size(170, 186)
         Me.tbCTeamTraitDn.TabIndex = 40
         Me.tbCTeamTraitDn.TabStop = False
         '
@@ -311,7 +311,7 @@ Partial Class NF_Chief
         Me.tbCEOTraitDn.Multiline = True
         Me.tbCEOTraitDn.Name = "tbCEOTraitDn"
         Me.tbCEOTraitDn.ReadOnly = True
-        Me.tbCEOTraitDn.Size = New System.Drawing.Size(170, EM_GETLINECOUNT)
+        Me.tbCEOTraitDn.Size = New System.Drawing.Size(170, 186)
         Me.tbCEOTraitDn.TabIndex = 25
         Me.tbCEOTraitDn.TabStop = False
         '

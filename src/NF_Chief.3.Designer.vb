@@ -642,7 +642,7 @@ Partial Class NF_Chief
         Me.tbCMisTraitDn.Multiline = True
         Me.tbCMisTraitDn.Name = "tbCMisTraitDn"
         Me.tbCMisTraitDn.ReadOnly = True
-        Me.tbCMisTraitDn.Size = New System.Drawing.Size(170, EM_GETLINECOUNT)
+        Me.tbCMisTraitDn.Size = New System.Drawing.Size(170, 186)
         Me.tbCMisTraitDn.TabIndex = 171
         Me.tbCMisTraitDn.TabStop = False
         '
@@ -656,7 +656,7 @@ Partial Class NF_Chief
         Me.tbCProfTraitDn.Multiline = True
         Me.tbCProfTraitDn.Name = "tbCProfTraitDn"
         Me.tbCProfTraitDn.ReadOnly = True
-        Me.tbCProfTraitDn.Size = New System.Drawing.Size(170, EM_GETLINECOUNT)
+        Me.tbCProfTraitDn.Size = New System.Drawing.Size(170, 186)
         Me.tbCProfTraitDn.TabIndex = 158
         Me.tbCProfTraitDn.TabStop = False
         '
@@ -670,7 +670,7 @@ Partial Class NF_Chief
         Me.tbCTacTraitDn.Multiline = True
         Me.tbCTacTraitDn.Name = "tbCTacTraitDn"
         Me.tbCTacTraitDn.ReadOnly = True
-        Me.tbCTacTraitDn.Size = New System.Drawing.Size(170, EM_GETLINECOUNT)
+        Me.tbCTacTraitDn.Size = New System.Drawing.Size(170, 186)
         Me.tbCTacTraitDn.TabIndex = 145
         Me.tbCTacTraitDn.TabStop = False
         '
@@ -684,7 +684,7 @@ Partial Class NF_Chief
         Me.tbCLeadTraitDn.Multiline = True
         Me.tbCLeadTraitDn.Name = "tbCLeadTraitDn"
         Me.tbCLeadTraitDn.ReadOnly = True
-        Me.tbCLeadTraitDn.Size = New System.Drawing.Size(170, EM_GETLINECOUNT)
+        Me.tbCLeadTraitDn.Size = New System.Drawing.Size(170, 186)
         Me.tbCLeadTraitDn.TabIndex = 132
         Me.tbCLeadTraitDn.TabStop = False
         '

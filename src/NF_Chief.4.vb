@@ -114,7 +114,7 @@ Partial Public Class NF_Chief
         DataHasChanged = True
     End Sub
     Private Sub TbCAchievements_Leave(sender As Object, e As EventArgs) Handles tbCAchievements.Leave
-        Const lineLimit As Integer = 3
+        Const lineLimit As Integer = achievementsLineMax
         Dim charLimit As Integer
         ' Total length of the text, taken before anything is removed; it marks the end of the span
         ' cut off below.
@@ -143,7 +143,7 @@ Partial Public Class NF_Chief
     Private Sub TbCAchievements_TextChanged(sender As Object, e As EventArgs) Handles tbCAchievements.TextChanged
         DataHasChanged = True
         Dim cnt As Long = SendMessage(tbCAchievements.Handle, EM_GETLINECOUNT, 0, 0)
-        lblBlock28.Visible = cnt > 3
+        lblBlock28.Visible = cnt > achievementsLineMax
     End Sub
     Private Sub TbCPrimaryDuty_TextChanged(sender As Object, e As EventArgs) Handles tbCPrimaryDuty.TextChanged
         DataHasChanged = True
@@ -162,7 +162,7 @@ Partial Public Class NF_Chief
     Private Sub TbCDuties_Leave(sender As Object, e As EventArgs) Handles tbCDuties.Leave
         Dim lineLimit As Integer
         Dim charLimit As Integer
-        lineLimit = 4
+        lineLimit = dutiesLineMax
         charLimit = Len(tbCDuties.Text)
 
         Dim cnt As Long = SendMessage(tbCDuties.Handle, EM_GETLINECOUNT, 0, 0)
@@ -183,7 +183,7 @@ Partial Public Class NF_Chief
     Private Sub TbCDuties_TextChanged(sender As Object, e As EventArgs) Handles tbCDuties.TextChanged
         DataHasChanged = True
         Dim cnt As Long = SendMessage(tbCDuties.Handle, EM_GETLINECOUNT, 0, 0)
-        lblBlock29.Visible = cnt > 4
+        lblBlock29.Visible = cnt > dutiesLineMax
     End Sub
     Private Sub TbCCounselerLN_TextChanged(sender As Object, e As EventArgs) Handles tbCCounselerLN.TextChanged
         DataHasChanged = True
@@ -266,7 +266,7 @@ Partial Public Class NF_Chief
         End If
     End Sub
     Private Sub TbCRecommendA_Leave(sender As Object, e As EventArgs) Handles tbCRecommendA.Leave
-        Const lineLimit As Integer = 2
+        Const lineLimit As Integer = recommendLineMax
         Dim charLimit As Integer
         charLimit = Len(tbCRecommendA.Text)
 
@@ -290,7 +290,7 @@ Partial Public Class NF_Chief
         DataHasChanged = True
     End Sub
     Private Sub TbCRecommendB_Leave(sender As Object, e As EventArgs) Handles tbCRecommendB.Leave
-        Const lineLimit As Integer = 2
+        Const lineLimit As Integer = recommendLineMax
         Dim charLimit As Integer
         charLimit = Len(tbCRecommendB.Text)
 
@@ -313,7 +313,7 @@ Partial Public Class NF_Chief
     End Sub
     Private Sub TbCComments_Leave(sender As Object, e As EventArgs) Handles tbCComments.Leave
         ' Six-line limit. The warning label below uses the line count taken after the cut.
-        Const lineLimit As Integer = 6
+        Const lineLimit As Integer = chiefCommentLineMax
         Dim charLimit As Integer
         charLimit = Len(tbCComments.Text)
 
@@ -328,12 +328,12 @@ Partial Public Class NF_Chief
                 tbCComments.SelectedText = Nothing
             End If
         End If
-        lblBlock40LineLimit.Visible = CLng(SendMessage(tbCComments.Handle, EM_GETLINECOUNT, 0, 0)) > 6
+        lblBlock40LineLimit.Visible = CLng(SendMessage(tbCComments.Handle, EM_GETLINECOUNT, 0, 0)) > lineLimit
     End Sub
     Private Sub TbCComments_TextChanged(sender As Object, e As EventArgs) Handles tbCComments.TextChanged
         DataHasChanged = True
         Dim cnt As Long = SendMessage(tbCComments.Handle, EM_GETLINECOUNT, 0, 0)
-        lblBlock40LineLimit.Visible = cnt > 6
+        lblBlock40LineLimit.Visible = cnt > chiefCommentLineMax
     End Sub
     Private Sub CoCIndPromRecom_SelectedIndexChanged(sender As Object, e As EventArgs) Handles coCIndPromRecom.SelectedIndexChanged
         DataHasChanged = True

@@ -186,7 +186,7 @@ Partial Public Class NF_Eval
 		' EM_GETLINECOUNT counts wrapped lines as well as hard breaks, so the limit applies to the
 		' lines the box displays, not to paragraphs.
 		i = SendMessage(tbEAchievements.Handle, EM_GETLINECOUNT, 0, 0)
-		If CLng(i) > intLineLimit Then
+		If i > intLineLimit Then
 			j = SendMessage(tbEAchievements.Handle, EM_LINEINDEX, intLineLimit, 0)
 			' EM_LINEINDEX returns -1 for a line that does not exist, so the cut happens only for
 			' a positive offset.
@@ -238,7 +238,7 @@ Partial Public Class NF_Eval
 		Dim numofchars As Integer = 0, i As Long = 0, j As Integer = 0
 		numofchars = Len(tbEDuties.Text)
 		i = SendMessage(tbEDuties.Handle, EM_GETLINECOUNT, 0, 0)
-		If CLng(i) > intLineLimit Then
+		If i > intLineLimit Then
 			j = SendMessage(tbEDuties.Handle, EM_LINEINDEX, intLineLimit, 0)
 			If j > 0 Then
 				tbEDuties.SelectionStart = j
@@ -710,7 +710,7 @@ Partial Public Class NF_Eval
 		Dim numofchars As Integer = 0, i As Long = 0, j As Integer = 0
 		numofchars = Len(tbERecommendA.Text)
 		i = SendMessage(tbERecommendA.Handle, EM_GETLINECOUNT, 0, 0)
-		If CLng(i) > intLineLimit Then
+		If i > intLineLimit Then
 			j = SendMessage(tbERecommendA.Handle, EM_LINEINDEX, intLineLimit, 0)
 			If j > 0 Then
 				tbERecommendA.SelectionStart = j
@@ -732,7 +732,7 @@ Partial Public Class NF_Eval
 		Dim numofchars As Integer = 0, i As Long = 0, j As Integer = 0
 		numofchars = Len(tbERecommendB.Text)
 		i = SendMessage(tbERecommendB.Handle, EM_GETLINECOUNT, 0, 0)
-		If CLng(i) > intLineLimit Then
+		If i > intLineLimit Then
 			j = SendMessage(tbERecommendB.Handle, EM_LINEINDEX, intLineLimit, 0)
 			If j > 0 Then
 				tbERecommendB.SelectionStart = j
@@ -764,7 +764,7 @@ Partial Public Class NF_Eval
 		Dim numofchars As Integer = 0, i As Long = 0, j As Integer = 0
 		numofchars = Len(tbEComments.Text)
 		i = SendMessage(tbEComments.Handle, EM_GETLINECOUNT, 0, 0)
-		If CLng(i) > intLineLimit Then
+		If i > intLineLimit Then
 			j = SendMessage(tbEComments.Handle, EM_LINEINDEX, intLineLimit, 0)
 			If j > 0 Then
 				tbEComments.SelectionStart = j

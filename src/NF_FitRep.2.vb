@@ -208,7 +208,7 @@ Partial Public Class NF_FitRep
             ' The period end date is worked out only for a periodic report. It depends on the rank
             ' and on which component is checked. CheckState converts to 0 for unchecked and 1 for
             ' checked.
-            Dim ptds As String = PopulateToDate(tbFRate1.Text, CUInt(cbFActive.CheckState), CUInt(cbFInactive.CheckState), CUInt(cbFTAR.CheckState), CUInt(cbFATADSW.CheckState))
+            Dim ptds As String = PopulateToDate(tbFRate1.Text, cbFActive.CheckState, cbFInactive.CheckState, cbFTAR.CheckState, cbFATADSW.CheckState)
             If Len(ptds.Trim) > 0 Then
                 dteFToDate.Value = CDate(ptds)
                 dteFToDate.Visible = True
@@ -228,7 +228,7 @@ Partial Public Class NF_FitRep
         cbFTAR.Checked = False
         cbFInactive.Checked = False
         If cbFATADSW.Checked AndAlso cbFPeriodic.Checked Then
-            Dim ptds As String = PopulateToDate(tbFRate1.Text, CUInt(cbFActive.CheckState), CUInt(cbFInactive.CheckState), CUInt(cbFTAR.CheckState), CUInt(cbFATADSW.CheckState))
+            Dim ptds As String = PopulateToDate(tbFRate1.Text, cbFActive.CheckState, cbFInactive.CheckState, cbFTAR.CheckState, cbFATADSW.CheckState)
             If Len(ptds.Trim) > 0 Then
                 dteFToDate.Value = CDate(ptds)
                 dteFToDate.Visible = True
@@ -247,7 +247,7 @@ Partial Public Class NF_FitRep
         cbFTAR.Checked = False
         cbFATADSW.Checked = False
         If cbFInactive.Checked AndAlso cbFPeriodic.Checked Then
-            Dim ptds As String = PopulateToDate(tbFRate1.Text, CUInt(cbFActive.CheckState), CUInt(cbFInactive.CheckState), CUInt(cbFTAR.CheckState), CUInt(cbFATADSW.CheckState))
+            Dim ptds As String = PopulateToDate(tbFRate1.Text, cbFActive.CheckState, cbFInactive.CheckState, cbFTAR.CheckState, cbFATADSW.CheckState)
             If Len(ptds.Trim) > 0 Then
                 dteFToDate.Value = CDate(ptds)
                 dteFToDate.Visible = True
@@ -266,7 +266,7 @@ Partial Public Class NF_FitRep
         cbFInactive.Checked = False
         cbFATADSW.Checked = False
         If cbFTAR.Checked AndAlso cbFPeriodic.Checked Then
-            Dim ptds As String = PopulateToDate(tbFRate1.Text, CUInt(cbFActive.CheckState), CUInt(cbFInactive.CheckState), CUInt(cbFTAR.CheckState), CUInt(cbFATADSW.CheckState))
+            Dim ptds As String = PopulateToDate(tbFRate1.Text, cbFActive.CheckState, cbFInactive.CheckState, cbFTAR.CheckState, cbFATADSW.CheckState)
             If Len(ptds.Trim) > 0 Then
                 dteFToDate.Value = CDate(ptds)
                 dteFToDate.Visible = True
@@ -305,7 +305,7 @@ Partial Public Class NF_FitRep
             ' Without a component checked, no end date can be worked out, so the user is told
             ' instead.
             If cbFActive.Checked OrElse cbFInactive.Checked OrElse cbFTAR.Checked OrElse cbFATADSW.Checked Then
-                Dim ptds As String = PopulateToDate(tbFRate1.Text, CUInt(cbFActive.CheckState), CUInt(cbFInactive.CheckState), CUInt(cbFTAR.CheckState), CUInt(cbFATADSW.CheckState))
+                Dim ptds As String = PopulateToDate(tbFRate1.Text, cbFActive.CheckState, cbFInactive.CheckState, cbFTAR.CheckState, cbFATADSW.CheckState)
                 If ptds IsNot Nothing AndAlso Len(ptds.Trim) > 0 Then
                     ' The date picker shows dates as two-digit year, short month name and
                     ' two-digit day.
@@ -360,9 +360,9 @@ Partial Public Class NF_FitRep
         DataHasChanged = True
         ' Checked already holds the new state when Click fires.
         If cbFNOB.Checked Then
-            Dim dgrslt As MsgBoxResult = MsgBox("By marking Blk 16/Blk 42 (NOB), will force Blks 33-39 (all traits) to be marked NOB " &
+            Dim markAnswer As MsgBoxResult = MsgBox("By marking Blk 16/Blk 42 (NOB), will force Blks 33-39 (all traits) to be marked NOB " &
                                                   "and Blk 40 (Screen Recommendations), and Blk 43 (Summary) to be blanked. Is this ok?", vbOKCancel + vbQuestion, "Block 16 - NOB")
-            If dgrslt = MsgBoxResult.Ok Then
+            If markAnswer = MsgBoxResult.Ok Then
                 ' Each of the seven trait blocks gets its NOB box set and its 1 to 5 marks
                 ' cleared, so no trait keeps a grade.
                 cbFProfNOB.Checked = True
@@ -443,9 +443,9 @@ Partial Public Class NF_FitRep
                 cbFNOB.Focus()
             End If
         Else
-            Dim dldgrslt As MsgBoxResult = MsgBox("Unmarking Blk 16/Blk 42 (NOB), will force Blks 33-39 (all traits) to be unmarked, " &
+            Dim unmarkAnswer As MsgBoxResult = MsgBox("Unmarking Blk 16/Blk 42 (NOB), will force Blks 33-39 (all traits) to be unmarked, " &
                                                   "and  Member Trait Average and Summary Group Average to be blanked. Is this ok?", vbOKCancel + vbQuestion, "Block 16 - NOB")
-            If dldgrslt = MsgBoxResult.Ok Then
+            If unmarkAnswer = MsgBoxResult.Ok Then
                 ' Only the NOB marks are cleared here. The 1 to 5 marks were already cleared when
                 ' NOB was set.
                 cbFProfNOB.Checked = False
@@ -535,7 +535,7 @@ Partial Public Class NF_FitRep
     Private Sub TbFAchievements_Leave(sender As Object, e As EventArgs) Handles tbFAchievements.Leave
 
         Dim max As Integer = 3
-        Dim idx As Integer = tbFAchievements.Text.Length
+        Dim textLen As Integer = tbFAchievements.Text.Length
         ' EM_GETLINECOUNT counts display lines, so wrapped text counts as well as hard line
         ' breaks. Three lines is the limit for this block.
         Dim ln As Long = CLng(SendMessage(tbFAchievements.Handle, EM_GETLINECOUNT, IntPtr.Zero, IntPtr.Zero))
@@ -547,7 +547,7 @@ Partial Public Class NF_FitRep
             Dim ix As Integer = CInt(SendMessage(tbFAchievements.Handle, EM_LINEINDEX, CType(max, IntPtr), IntPtr.Zero))
             If ix > 0 Then
                 tbFAchievements.SelectionStart = ix
-                tbFAchievements.SelectionLength = idx - ix
+                tbFAchievements.SelectionLength = textLen - ix
                 tbFAchievements.SelectedText = Nothing
             End If
         End If

@@ -147,18 +147,18 @@ Partial Public Class NF_FitRep
     End Sub
 
     Private Sub CofCommentsPitch_SelectedIndexChanged(sender As Object, e As EventArgs) Handles coFCommentsPitch.SelectedIndexChanged
-        Dim tfFontStyle As New Font("Courier New", 14)
-        Dim taSize As Integer = 920
-        Dim tnSize As Integer = 390
+        Dim commentsFont As New Font("Courier New", 14)
+        Dim commentsWidth As Integer = 920
+        Dim commentsHeight As Integer = 390
         ' Index 0 selects 12-point Courier New in a 925x330 box. Any other pitch uses 14-point in
         ' a 920x390 box.
         If coFCommentsPitch.SelectedIndex = 0 Then
-            tfFontStyle = New Font("Courier New", 12)
-            taSize = 925
-            tnSize = 330
+            commentsFont = New Font("Courier New", 12)
+            commentsWidth = 925
+            commentsHeight = 330
         End If
-        tbFComments.Font = tfFontStyle
-        tbFComments.Size = New Size(taSize, tnSize)
+        tbFComments.Font = commentsFont
+        tbFComments.Size = New Size(commentsWidth, commentsHeight)
         tbFComments.Refresh()
         ' Re-applies the comment box's leave processing after the font and size change.
         TbFComments_Leave(sender, e)
