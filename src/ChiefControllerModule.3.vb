@@ -18,18 +18,18 @@ Partial Module ChiefControllerModule
 
         Dim paramStringSSN As String
         Dim paramStringRSSSN As String
-        Dim PromRecomCnt As Integer
+        Dim PromRecomVal As Integer
 
         ' With no database path configured the method returns silently and nothing is saved.
         If Len(My.Settings.DBPath) <= 0 Then
             Exit Sub
         End If
 
-        Dim DBConnection As OleDbConnectionStringBuilder
-        DBConnection = AddDataSourceDBPath()
-        AddDBProvider(DBConnection)
+        Dim connBuilder As OleDbConnectionStringBuilder
+        connBuilder = AddDataSourceDBPath()
+        AddDBProvider(connBuilder)
 
-        Dim ChiefDBConnection As OleDbConnection = New OleDbConnection(DBConnection.ConnectionString)
+        Dim ChiefDBConnection As OleDbConnection = New OleDbConnection(connBuilder.ConnectionString)
         Try
         ChiefDBConnection.Open()
 
@@ -354,8 +354,8 @@ Partial Module ChiefControllerModule
                 If Len(NF_Chief.coCIndPromRecom.SelectedItem) > 0 Then
                     ' The stored value is the PromotionVal of the promRecomArray entry whose
                     ' PromotionDn equals the displayed text, not the text itself.
-                    PromRecomCnt = promRecomArray.Find(Function(d) d.PromotionDn = NF_Chief.coCIndPromRecom.SelectedItem.ToString).PromotionVal
-                    ChiefDBCommand.Parameters.AddWithValue("PromotionRecom", PromRecomCnt)
+                    PromRecomVal = promRecomArray.Find(Function(d) d.PromotionDn = NF_Chief.coCIndPromRecom.SelectedItem.ToString).PromotionVal
+                    ChiefDBCommand.Parameters.AddWithValue("PromotionRecom", PromRecomVal)
                 Else
                     ' With no usable selection the recommendation is stored as 0, not NULL, unlike
                     ' PromotionStatus above.

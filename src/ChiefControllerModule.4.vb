@@ -15,7 +15,7 @@ Partial Module ChiefControllerModule
     ''' </summary>
     Public Sub LoadChiefForm(rptId As String)
 
-        Dim cnSq3Cmd As OleDbCommand
+        Dim cnReportCmd As OleDbCommand
         Dim reader As OleDbDataReader = Nothing
         Dim dbName As String
 
@@ -27,16 +27,16 @@ Partial Module ChiefControllerModule
             ' dbName includes both the data source and the provider.
             IdentifySettings.AddDBProvider(connBuilder)
             dbName = connBuilder.ConnectionString
-            Dim cnSq3 As New OleDbConnection(dbName)
+            Dim cnReport As New OleDbConnection(dbName)
             Try
-            cnSq3.Open()
+            cnReport.Open()
             ' OLE DB binds "?" placeholders by position, not by name, so the parameter added below
             ' must stay the only one and stay first.
-            cnSq3Cmd = New OleDbCommand("Select * from Reports where reportid = ? ", cnSq3)
-            cnSq3Cmd.Parameters.Clear()
+            cnReportCmd = New OleDbCommand("Select * from Reports where reportid = ? ", cnReport)
+            cnReportCmd.Parameters.Clear()
 
-            cnSq3Cmd.Parameters.AddWithValue("reportid", CInt(Trim(rptId)))
-            reader = cnSq3Cmd.ExecuteReader
+            cnReportCmd.Parameters.AddWithValue("reportid", CInt(Trim(rptId)))
+            reader = cnReportCmd.ExecuteReader
             ' When no row matches, no field is touched, but ScreenAction is still set to "Update"
             ' below.
             If reader.HasRows = True Then
@@ -422,8 +422,8 @@ Partial Module ChiefControllerModule
             ' while the reader is open.
             Finally
                 If reader IsNot Nothing Then reader.Close()
-                cnSq3.Close()
-                cnSq3.Dispose()
+                cnReport.Close()
+                cnReport.Dispose()
             End Try
             ' Marks the form as editing an existing report. This happens on every load that
             ' reaches the database, even when no row was found.

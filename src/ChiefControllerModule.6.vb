@@ -47,8 +47,7 @@ Partial Module ChiefControllerModule
         ' counted.
         RepCountCmd.Parameters.AddWithValue("Rate", "%" & GradeSymbol)
 
-        Dim RepCount As Integer = 0
-        RepCount += CInt(RepCountCmd.ExecuteScalar())
+        Dim RepCount As Integer = CInt(RepCountCmd.ExecuteScalar())
 
         DBConnection.Close()
         DBConnection.Dispose()

@@ -107,14 +107,14 @@ Public Class NF_Import
             ' 1 means the new format and 2 the old one; anything else is rejected. Every outcome
             ' other than 1 closes the form.
             format = IsThisTheNewDatabaseFormat(Selection.FileName.ToString)
-            If (format = 1) Then    ' this is the correct format
+            If (format = DBFormat.Valid) Then    ' this is the correct format
                 tbImportSelection.Text = Selection.FileName.ToString
                 My.Settings.DBImportPath = Selection.FileName.ToString
                 PopulateImportFolders(TreeView1)
                 ' Shows the reports of folder ID 1 before the user picks a node.
                 PopulateImportReports(1, ListView1)
                 ListView1.FullRowSelect = True
-            ElseIf (format = 2) Then
+            ElseIf (format = DBFormat.ValidOld) Then
                 MsgBox("The Selected Database is in an Old format. " + vbCrLf +
                        vbTab + "Select Help/How To.. for instructions on how " + vbCrLf +
                        vbTab + "to convert a Database", vbCritical, "BELREBEX - Import Database")

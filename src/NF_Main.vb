@@ -216,7 +216,7 @@ Public Class NF_Main
         LblReports.Text = "Reports (0 Evals / 0 Chief Evals / 0 Fit Reps)"
     End Sub
 
-    Public Function PickAnOldDatabasetotoconvert() As Boolean
+    Public Function PickAnOldDatabaseToConvert() As Boolean
 
         If Len(Trim(My.Settings.DBPath)) = 0 Then
             My.Settings.DBPath = "c:\"
@@ -478,7 +478,7 @@ Public Class NF_Main
                 ' old-format source.
                 Select Case (IsThisTheNewDatabaseFormat(My.Settings.DBPath.ToString))
                     Case DBFormat.Valid
-                        If PickAnOldDatabasetotoconvert() Then
+                        If PickAnOldDatabaseToConvert() Then
                             PopulateFolders(tvFolders)
                             If dbHasRows Then
                                 PopulateReports(tbFolderSelection.Text, ListView1)
@@ -593,17 +593,17 @@ Public Class NF_Main
     End Sub
 
     Private Sub EditFolder_Click(sender As Object, e As EventArgs) Handles EditFolder.Click
-        Edit_Eval_And_Menu_Click()
+        Edit_Folder_And_Menu_Click()
     End Sub
     Private Sub EditFolderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditFolderToolStripMenuItem.Click
-        Edit_Eval_And_Menu_Click()
+        Edit_Folder_And_Menu_Click()
 
     End Sub
 
     ''' <summary>
     ''' Opens the folder screen (NF_Template) in Load mode for the selected folder.
     ''' </summary>
-    Private Sub Edit_Eval_And_Menu_Click()
+    Private Sub Edit_Folder_And_Menu_Click()
         My.Settings.ScreenAction = "Load"
         NF_Template.Visible = True
         Me.Visible = False

@@ -201,8 +201,8 @@ Partial Module ProceduresModule
     ''' leaves the detected file version in oldFileFormat.
     ''' </summary>
     Public Function IsThisTheNewDatabaseFormat(ByVal dbpath As String) As Integer
-        Dim theResults As Integer, fileVersion As Single
-        fileVersion = DefineCurrentVersion(My.Settings.AppVersion)
+        Dim theResults As Integer, appVersion As Single
+        appVersion = DefineCurrentVersion(My.Settings.AppVersion)
 
         Dim DataBaseConnection As OleDbConnectionStringBuilder
         DataBaseConnection = AddDataDBPath(dbpath)
@@ -258,9 +258,9 @@ Partial Module ProceduresModule
             DbAccessConnection.Dispose()
         End Try
 
-        If fileVersion = oldFileFormat Then
+        If appVersion = oldFileFormat Then
             theResults = 1
-        ElseIf fileVersion > oldFileFormat Then
+        ElseIf appVersion > oldFileFormat Then
             theResults = 2
         Else
             theResults = 3
@@ -355,46 +355,46 @@ Partial Module ProceduresModule
                                       Optional ByVal theStateCd As String = "",
                                       Optional ByVal theZip As String = "",
                                       Optional ByVal thePhone As String = "",
-                                      Optional ByVal theDataSourceName As String = "") As String
+                                      Optional ByVal theDsn As String = "") As String
 
-        Dim classificationString As New StringBuilder("")
+        Dim combinedAddress As New StringBuilder("")
         If address1 <> "" Then
-            classificationString.Append(Trim(address1))
+            combinedAddress.Append(Trim(address1))
         End If
 
-        If address2 <> "" AndAlso classificationString.ToString <> "" Then
-            classificationString.Append(vbCrLf)
-            classificationString.Append(Trim(address2))
+        If address2 <> "" AndAlso combinedAddress.ToString <> "" Then
+            combinedAddress.Append(vbCrLf)
+            combinedAddress.Append(Trim(address2))
         End If
 
-        If theCity <> "" AndAlso classificationString.ToString <> "" Then
-            classificationString.Append(vbCrLf)
-            classificationString.Append(Trim(theCity))
+        If theCity <> "" AndAlso combinedAddress.ToString <> "" Then
+            combinedAddress.Append(vbCrLf)
+            combinedAddress.Append(Trim(theCity))
         End If
 
         ' The state is included when a state has been selected (index not -1). The text that is
         ' appended comes from theStateCd.
-        If theStateIndx <> -1 AndAlso classificationString.ToString <> "" Then
-            classificationString.Append(" ")
-            classificationString.Append(Trim(theStateCd))
+        If theStateIndx <> -1 AndAlso combinedAddress.ToString <> "" Then
+            combinedAddress.Append(" ")
+            combinedAddress.Append(Trim(theStateCd))
         End If
 
-        If theZip <> "" AndAlso classificationString.ToString <> "" Then
-            classificationString.Append(" ")
-            classificationString.Append(Trim(theZip))
+        If theZip <> "" AndAlso combinedAddress.ToString <> "" Then
+            combinedAddress.Append(" ")
+            combinedAddress.Append(Trim(theZip))
         End If
 
-        If thePhone <> "" AndAlso classificationString.ToString <> "" Then
-            classificationString.Append(vbCrLf)
-            classificationString.Append(Trim(thePhone))
+        If thePhone <> "" AndAlso combinedAddress.ToString <> "" Then
+            combinedAddress.Append(vbCrLf)
+            combinedAddress.Append(Trim(thePhone))
         End If
 
-        If theDataSourceName <> "" AndAlso classificationString.ToString <> "" Then
-            classificationString.Append(vbCrLf)
-            classificationString.Append(Trim(theDataSourceName))
+        If theDsn <> "" AndAlso combinedAddress.ToString <> "" Then
+            combinedAddress.Append(vbCrLf)
+            combinedAddress.Append(Trim(theDsn))
         End If
 
-        Return UCase$(Trim(classificationString.ToString))
+        Return UCase$(Trim(combinedAddress.ToString))
     End Function
 
     Public Function BuildRSAddressToPrint(ByVal reader As OleDbDataReader, ByVal ReportType As String) As String

@@ -227,7 +227,7 @@ Partial Module ProceduresModule
         If Len(Trim(payGrade)) = 0 Then Return ""
 
         Dim MyConnection As OleDbConnection
-        Dim subLookUpdateCaseData As OleDbDataReader
+        Dim perDatesReader As OleDbDataReader
         Dim myCommand As OleDbCommand
 
         Dim connBuilder As OleDbConnectionStringBuilder = IdentifySettings.AddDataSourceDBPathDte
@@ -246,18 +246,18 @@ Partial Module ProceduresModule
         myCommand.Parameters.Clear()
         myCommand.Parameters.AddWithValue("PerCLASS", mbrStatus)
         myCommand.Parameters.AddWithValue("PerGRADE", payGrade)
-        subLookUpdateCaseData = myCommand.ExecuteReader
+        perDatesReader = myCommand.ExecuteReader
         Dim sDate As String = ""
         ' Only the first PerDates row for the status and grade is used.
-        If subLookUpdateCaseData.HasRows Then
-            subLookUpdateCaseData.Read()
-            sDate = CalculateToDateValue(subLookUpdateCaseData!PerDATE)
+        If perDatesReader.HasRows Then
+            perDatesReader.Read()
+            sDate = CalculateToDateValue(perDatesReader!PerDATE)
             If Len(Trim(sDate)) = 0 Then MsgBox("Grade/Rate is required to determine the ToDate of the Periodic Report ", MsgBoxStyle.Critical, "BELREBEX Error")
         Else
             MsgBox("Grade/Rate invalid", MsgBoxStyle.Critical, "BELREBEX Error")
         End If
-        subLookUpdateCaseData.Close()
-        subLookUpdateCaseData.Dispose()
+        perDatesReader.Close()
+        perDatesReader.Dispose()
         MyConnection.Close()
         Return sDate
     End Function
@@ -276,7 +276,7 @@ Partial Module ProceduresModule
         ' For February the last day of the month is returned, so leap years give 29 instead of 28.
         If mm = "02" Then
             Return mm & "/" & Date.DaysInMonth(
-                Integer.Parse(CStr(yyyy)), Integer.Parse(mm)
+                yyyy, Integer.Parse(mm)
             ) & "/" & Mid(CStr(yyyy), 3, 2)
         Else
             ' The day is taken from the input's last two characters, so it must end in a two-digit
@@ -287,7 +287,7 @@ Partial Module ProceduresModule
 
     Public Function RateToPayGrade(ByVal inputRankRate As String) As String
         Dim MyConnection As OleDbConnection
-        Dim subLookUpdateCaseData As OleDbDataReader
+        Dim rankRateReader As OleDbDataReader
         Dim myCommand As OleDbCommand
         Dim connBuilder As OleDbConnectionStringBuilder = IdentifySettings.AddDataSourceDBPathDte
         IdentifySettings.AddDBProvider(connBuilder)
@@ -305,16 +305,16 @@ Partial Module ProceduresModule
         myCommand = New OleDbCommand("Select * from RankRating where RankRate= ? ", MyConnection)
         myCommand.Parameters.Clear()
         myCommand.Parameters.AddWithValue("RankRate", inputRankRate)
-        subLookUpdateCaseData = myCommand.ExecuteReader
+        rankRateReader = myCommand.ExecuteReader
         Dim sGrade As String = Nothing
         ' Returns Nothing when the rate has no row; otherwise only the first row's Grade is used.
-        If subLookUpdateCaseData.HasRows Then
-            subLookUpdateCaseData.Read()
-            sGrade = subLookUpdateCaseData!Grade
+        If rankRateReader.HasRows Then
+            rankRateReader.Read()
+            sGrade = rankRateReader!Grade
         End If
 
-        subLookUpdateCaseData.Close()
-        subLookUpdateCaseData.Dispose()
+        rankRateReader.Close()
+        rankRateReader.Dispose()
         MyConnection.Close()
         Return sGrade
     End Function
