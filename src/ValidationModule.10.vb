@@ -12,7 +12,7 @@ Partial Module ValidationModule
         Dim vintIndividualTrait_6 As Integer
         Dim vintIndividualTrait_7 As Integer
         Dim vintNumOfGradedTraits As Integer
-        Dim vintNumOfTraitsGradedSignProb As Integer
+        Dim vintNumOfTraitsGradedProg As Integer
         Dim vobjName
         Do While rs.Read
 
@@ -46,14 +46,14 @@ Partial Module ValidationModule
 
             ' Counts traits graded exactly 2, which the messages below call Progressing. A grade
             ' of 1 is the Significant Problems grade and is not counted here.
-            vintNumOfTraitsGradedSignProb = 0
-            If vintIndividualTrait_1 = 2 Then vintNumOfTraitsGradedSignProb = vintNumOfTraitsGradedSignProb + 1
-            If vintIndividualTrait_2 = 2 Then vintNumOfTraitsGradedSignProb = vintNumOfTraitsGradedSignProb + 1
-            If vintIndividualTrait_3 = 2 Then vintNumOfTraitsGradedSignProb = vintNumOfTraitsGradedSignProb + 1
-            If vintIndividualTrait_4 = 2 Then vintNumOfTraitsGradedSignProb = vintNumOfTraitsGradedSignProb + 1
-            If vintIndividualTrait_5 = 2 Then vintNumOfTraitsGradedSignProb = vintNumOfTraitsGradedSignProb + 1
-            If vintIndividualTrait_6 = 2 Then vintNumOfTraitsGradedSignProb = vintNumOfTraitsGradedSignProb + 1
-            If vintIndividualTrait_7 = 2 Then vintNumOfTraitsGradedSignProb = vintNumOfTraitsGradedSignProb + 1
+            vintNumOfTraitsGradedProg = 0
+            If vintIndividualTrait_1 = 2 Then vintNumOfTraitsGradedProg = vintNumOfTraitsGradedProg + 1
+            If vintIndividualTrait_2 = 2 Then vintNumOfTraitsGradedProg = vintNumOfTraitsGradedProg + 1
+            If vintIndividualTrait_3 = 2 Then vintNumOfTraitsGradedProg = vintNumOfTraitsGradedProg + 1
+            If vintIndividualTrait_4 = 2 Then vintNumOfTraitsGradedProg = vintNumOfTraitsGradedProg + 1
+            If vintIndividualTrait_5 = 2 Then vintNumOfTraitsGradedProg = vintNumOfTraitsGradedProg + 1
+            If vintIndividualTrait_6 = 2 Then vintNumOfTraitsGradedProg = vintNumOfTraitsGradedProg + 1
+            If vintIndividualTrait_7 = 2 Then vintNumOfTraitsGradedProg = vintNumOfTraitsGradedProg + 1
 
             ' Chief reports build the name from its parts. A null or other report type uses
             ' FullName.
@@ -91,7 +91,7 @@ Partial Module ValidationModule
                                 Else
                                     ' With no trait graded 2, the recommendation passes this
                                     ' block.
-                                    Select Case vintNumOfTraitsGradedSignProb
+                                    Select Case vintNumOfTraitsGradedProg
                                         Case Is > 2
                                             LogMsg(vstrTraitCode, "Failed", rs("SSN"), vobjName, "Cannot mark individual as Promotable, Must or Early Promote with any 3 or more traits graded as Progressing")
                                         Case 1, 2

@@ -87,7 +87,7 @@ Partial Module ValidationModule
             cmd = New OleDb.OleDbCommand(sql, cn)
             cmd.Parameters.Clear()
             cmd.Parameters.AddWithValue("Rate", theRankRate)
-            Dim ratingCount = 0 + CInt(cmd.ExecuteScalar)
+            Dim ratingCount = CInt(cmd.ExecuteScalar)
 
             Return If(ratingCount > 0, True, False)
             Finally

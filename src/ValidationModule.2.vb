@@ -10,33 +10,33 @@ Partial Module ValidationModule
 
         If rptType = "Chief" Then
             Dim SpecialCharacters = ItContainsSpecialCharacters("Chief", rs("RSLastName"))
-            If SpecialCharacters IsNot Nothing AndAlso CInt(Len(SpecialCharacters)) > 0 Then
+            If SpecialCharacters IsNot Nothing AndAlso Len(SpecialCharacters) > 0 Then
                 LogMsg("22", "Failed", "", "", "RS Last Name " & SpecialCharacters)
             End If
 
             SpecialCharacters = ItContainsSpecialCharacters("Chief", rs("RSFI"))
-            If SpecialCharacters IsNot Nothing AndAlso CInt(Len(SpecialCharacters)) > 0 Then
+            If SpecialCharacters IsNot Nothing AndAlso Len(SpecialCharacters) > 0 Then
                 LogMsg("22", "Failed", "", "", "RS First Initial " & SpecialCharacters)
-            ElseIf Not IsDBNull(rs("RSFI")) AndAlso CInt(Len(CStr(rs("RSFI")))) > 1 Then
+            ElseIf Not IsDBNull(rs("RSFI")) AndAlso Len(CStr(rs("RSFI"))) > 1 Then
                 LogMsg("22", "Failed", "", "", "Only the initial of the first and middle name is allowed")
             End If
 
             SpecialCharacters = ItContainsSpecialCharacters("Chief", rs("RSMI"))
-            If SpecialCharacters IsNot Nothing AndAlso CInt(Len(SpecialCharacters)) > 0 Then
+            If SpecialCharacters IsNot Nothing AndAlso Len(SpecialCharacters) > 0 Then
                 LogMsg("22", "Failed", "", "", "RS Middle Initial " & SpecialCharacters)
-            ElseIf Not IsDBNull(rs("RSMI")) AndAlso CInt(Len(CStr(rs("RSMI")))) > 1 AndAlso CStr(rs("RSMI")) <> "NMN" Then
+            ElseIf Not IsDBNull(rs("RSMI")) AndAlso Len(CStr(rs("RSMI"))) > 1 AndAlso CStr(rs("RSMI")) <> "NMN" Then
                 LogMsg("22", "Failed", "", "", "Only the initial of the first and middle name is allowed")
             End If
             ' "Not marked" fires on a null last name, or when all three fields are empty. An empty
             ' last name with an initial present passes.
-            If IsDBNull(rs("RSLastName")) OrElse ((CInt(Len(CStr(rs("RSLastName")))) = 0) AndAlso (IsDBNull(rs("RSFI")) OrElse CInt(Len(CStr(rs("RSFI")))) = 0) AndAlso (IsDBNull(rs("RSMI")) OrElse CInt(Len(CStr(rs("RSMI")))) = 0)) Then
+            If IsDBNull(rs("RSLastName")) OrElse ((Len(CStr(rs("RSLastName"))) = 0) AndAlso (IsDBNull(rs("RSFI")) OrElse Len(CStr(rs("RSFI"))) = 0) AndAlso (IsDBNull(rs("RSMI")) OrElse Len(CStr(rs("RSMI"))) = 0)) Then
                 LogMsg("22", "Failed", "", "", "Not marked")
             End If
         Else
 
             '
             'Test RS 
-            If IsDBNull(rs("ReportingSenior")) OrElse Not (CInt(Len(Trim(CStr(rs("ReportingSenior"))))) > 0) Then
+            If IsDBNull(rs("ReportingSenior")) OrElse Not (Len(Trim(CStr(rs("ReportingSenior")))) > 0) Then
                 LogMsg("22", "Failed", "", "", "Not marked")
                 Return
             End If
@@ -44,7 +44,7 @@ Partial Module ValidationModule
             '  Look for special characters
             Dim SpecialCharacters = ItContainsSpecialCharacters(rptType, rs("ReportingSenior"))
             If SpecialCharacters IsNot Nothing Then
-                If CInt(Len(SpecialCharacters)) > 0 Then
+                If Len(SpecialCharacters) > 0 Then
                     LogMsg("22", "Failed", "", "", "Contains illegal characters: " & SpecialCharacters)
                 End If
             End If
@@ -69,9 +69,9 @@ Partial Module ValidationModule
             ' Example: "Smith, J A" gives "J A", and only "J" is measured; "Smith, John" gives
             ' "John", length 4, which fails.
             If InStr(ct, " ") = 0 Then
-                If CInt(Len(ct)) > 1 Then LogMsg("22", "Failed", "", "", "Only the initial of the first and middle name is allowed")
+                If Len(ct) > 1 Then LogMsg("22", "Failed", "", "", "Only the initial of the first and middle name is allowed")
             Else
-                If CInt(Len(Mid(ct, 1, InStr(ct, " ") - 1))) > 1 Then LogMsg("22", "Failed", "", "", "Only the initial of the first and middle name is allowed")
+                If Len(Mid(ct, 1, InStr(ct, " ") - 1)) > 1 Then LogMsg("22", "Failed", "", "", "Only the initial of the first and middle name is allowed")
             End If
         End If
     End Sub

@@ -243,7 +243,7 @@ Partial Module ValidationModule
     ''' </summary>
     Public Sub ReportCheckPromotionRecom(ByVal rpttype As String, ByVal rs As OleDbDataReader)
 
-        Dim significantProblemCount As Integer = 0
+        Dim gradedTraitCount As Integer = 0
         Dim progressingCount As Integer = 0
         Dim prof As Integer
         Dim mil As Integer
@@ -254,7 +254,7 @@ Partial Module ValidationModule
         Dim team As Integer
 
         Dim rate As String = If(Not IsDBNull(rs("RATE")) AndAlso Len(Trim(rs("RATE"))) <> 0, CStr(rs("RATE")), "")
-        Dim pLRate As String = If(Not IsDBNull(rs("DESIG")) AndAlso Len(Trim(rs("DESIG"))) <> 0, CStr(rs("DESIG")), "")
+        Dim desig As String = If(Not IsDBNull(rs("DESIG")) AndAlso Len(Trim(rs("DESIG"))) <> 0, CStr(rs("DESIG")), "")
 
         Select Case Trim(rpttype)
 
@@ -295,14 +295,14 @@ Partial Module ValidationModule
 
         End Select
 
-        ' Despite its name, this counts every graded trait, whatever the grade.
-        If prof > 0 Then significantProblemCount += 1
-        If quals > 0 Then significantProblemCount += 1
-        If eo > 0 Then significantProblemCount += 1
-        If mil > 0 Then significantProblemCount += 1
-        If pa > 0 Then significantProblemCount += 1
-        If team > 0 Then significantProblemCount += 1
-        If lead > 0 Then significantProblemCount += 1
+        ' Counts every graded trait, whatever the grade.
+        If prof > 0 Then gradedTraitCount += 1
+        If quals > 0 Then gradedTraitCount += 1
+        If eo > 0 Then gradedTraitCount += 1
+        If mil > 0 Then gradedTraitCount += 1
+        If pa > 0 Then gradedTraitCount += 1
+        If team > 0 Then gradedTraitCount += 1
+        If lead > 0 Then gradedTraitCount += 1
 
         If prof = 2 Then progressingCount += 1
         If quals = 2 Then progressingCount += 1
@@ -347,7 +347,7 @@ Partial Module ValidationModule
             Case 0
 
                 ' A NOB recommendation allows at most 3 graded traits.
-                If significantProblemCount > 3 Then LogMsg(itemNumber, "Failed", "", "", "Exceeded maximum Of 3 graded traits for NOB Promotion Recommendation")
+                If gradedTraitCount > 3 Then LogMsg(itemNumber, "Failed", "", "", "Exceeded maximum Of 3 graded traits for NOB Promotion Recommendation")
 
                 Exit Sub
 
@@ -380,7 +380,7 @@ Partial Module ValidationModule
 
             ' Must or Early Promote is refused for an O1 or O2 FitRep member unless the designator
             ' starts with "6". Both rate and designator must be non-blank for this check to apply.
-            If Len(Trim(rate)) > 0 AndAlso (InStr("O1*O2", RateToPayGrade(CStr(rs("Rate")))) > 0) AndAlso Len(Trim(pLRate)) > 0 AndAlso (Mid(Trim(pLRate), 1, 1) <> "6") Then LogMsg(itemNumber, "Failed", "", "", "Cannot mark individual as Must Promote or Early Promote if member is an ENS or LTJG (NON-LDO)")
+            If Len(Trim(rate)) > 0 AndAlso (InStr("O1*O2", RateToPayGrade(CStr(rs("Rate")))) > 0) AndAlso Len(Trim(desig)) > 0 AndAlso (Mid(Trim(desig), 1, 1) <> "6") Then LogMsg(itemNumber, "Failed", "", "", "Cannot mark individual as Must Promote or Early Promote if member is an ENS or LTJG (NON-LDO)")
 
         End If
 

@@ -6,7 +6,7 @@ Partial Module ValidationModule
         Dim ldStrLogType As String
         ' "Eval" reports log under type 46; every other report type logs under 43.
         If rpttype = "Eval" Then ldStrLogType = "46" Else ldStrLogType = "43"
-        Dim datatoVerify As String
+        Dim failMessage As String
 
         ' **************************************************************************
         ' Extract data
@@ -27,7 +27,7 @@ Partial Module ValidationModule
             ' A blank summary entry reads as -1, so it also fails this NOB check. Only explicit
             ' zeros pass.
             If SummarySP <> 0 OrElse SummaryProg <> 0 OrElse SummaryProm <> 0 OrElse SummaryMP <> 0 OrElse SummaryEP <> 0 Then
-                datatoVerify = "Summary entries must be 0 For NOB report"
+                failMessage = "Summary entries must be 0 For NOB report"
             End If
             ' Jumping to the single log point means at most one summary message is logged per
             ' report, apart from the conflict message logged directly above.
@@ -53,14 +53,14 @@ Partial Module ValidationModule
         ' 2 may not hold 2 early promotions.
         If total < 3 Then
             If total = 2 AndAlso SummaryEP > 1 Then
-                datatoVerify = "Not within NPC guidelines"
+                failMessage = "Not within NPC guidelines"
             End If
             GoTo RET_CheckSummary
         End If
         ' Early promotions may not exceed 20% of the total, rounded up. For example, a total of 7
         ' gives Ceiling(1.4) = 2, so up to 2 are allowed.
         If SummaryEP > Math.Ceiling(total * 0.2R) Then
-            datatoVerify = "Not within NPC guidelines For Early Promotion"
+            failMessage = "Not within NPC guidelines For Early Promotion"
             GoTo RET_CheckSummary
         End If
 
@@ -77,29 +77,29 @@ Partial Module ValidationModule
                     ' E5, E6 and O3 get 60%, rounded up. A total of 7 gives Ceiling(4.2) = 5 for
                     ' must plus early promotions.
                     If Math.Max(SummaryMP, 0) + Math.Max(SummaryEP, 0) > Math.Ceiling(total * 0.6R) Then
-                        datatoVerify = "Not within NPC guidelines For Must and Early Promotion"
+                        failMessage = "Not within NPC guidelines For Must and Early Promotion"
                     End If
                 Case "O5", "O6"
                     ' O5 and O6 get 40%, rounded up. A total of 7 gives Ceiling(2.8) = 3.
                     If Math.Max(SummaryMP, 0) + Math.Max(SummaryEP, 0) > Math.Ceiling(total * 0.4R) Then
-                        datatoVerify = "Not within NPC guidelines For Must and Early Promotion"
+                        failMessage = "Not within NPC guidelines For Must and Early Promotion"
                     End If
                 Case Else
                     ' Other pay grades get 50%, rounded up. A total of 7 gives Ceiling(3.5) = 4.
                     If Math.Max(SummaryMP, 0) + Math.Max(SummaryEP, 0) > Math.Ceiling(total * 0.5R) Then
-                        datatoVerify = "Not within NPC guidelines For Must and Early Promotion"
+                        failMessage = "Not within NPC guidelines For Must and Early Promotion"
                     End If
             End Select
         Else
             ' Without a rate, the 50% limit applies.
             If Math.Max(SummaryMP, 0) + Math.Max(SummaryEP, 0) > Math.Ceiling(total * 0.5R) Then
-                datatoVerify = "Not within NPC guidelines For Must and Early Promotion"
+                failMessage = "Not within NPC guidelines For Must and Early Promotion"
             End If
         End If
 
 RET_CheckSummary:
         ' Only the last message assigned reaches the log. Each path above assigns at most one.
-        If datatoVerify IsNot Nothing Then LogMsg(ldStrLogType, "Failed", "", "", datatoVerify)
+        If failMessage IsNot Nothing Then LogMsg(ldStrLogType, "Failed", "", "", failMessage)
     End Sub
 
     Public Sub ReportCheckRetention(ByVal nob As Boolean, ByVal retentionYes As Boolean, ByVal retentionNo As Boolean)
@@ -202,59 +202,59 @@ RET_CheckSummary:
             '
             If InStr(datatoVerify, ", ") = 0 Then LogMsg(ldStrLogType, "Failed", "", "", "A space is required following the comma")
             ' This is the text after the first ", ", here "J A, CDR, USS X, 12345".
-            Dim IntroductorySegment As String = LTrim(Mid(datatoVerify, InStr(datatoVerify, ",") + 1))
+            Dim remainder As String = LTrim(Mid(datatoVerify, InStr(datatoVerify, ",") + 1))
             ' With no space, the rest must be a single initial.
-            If InStr(IntroductorySegment, " ") = 0 Then
-                If Len(IntroductorySegment) > 1 Then LogMsg(ldStrLogType, "Failed", "", "", "Only the initial of the first and middle name is allowed")
+            If InStr(remainder, " ") = 0 Then
+                If Len(remainder) > 1 Then LogMsg(ldStrLogType, "Failed", "", "", "Only the initial of the first and middle name is allowed")
             Else
-                If InStr(IntroductorySegment, ",") = 0 Then
+                If InStr(remainder, ",") = 0 Then
                     LogMsg(ldStrLogType, "Failed", "", "", "Regulart Reporting Senior name must be followed by a comma and the rate/grade")
                 Else
                     ' The appended space makes sure the search for a space below finds one even
                     ' when there is no middle initial. "J A" becomes "J A ".
-                    Dim fname As String = Mid(IntroductorySegment, 1, InStr(IntroductorySegment, ",") - 1) & " "
+                    Dim fname As String = Mid(remainder, 1, InStr(remainder, ",") - 1) & " "
                     If (Len(Mid(fname, 1, InStr(fname, " ") - 1))) > 1 Then LogMsg(ldStrLogType, "Failed", "", "", "Only the initial of the first and middle name is allowed")
                     fname = Trim(Mid(fname, InStr(fname, " ") + 1))
                     If Len(fname) > 1 Then LogMsg(ldStrLogType, "Failed", "", "", "Only the initial of the first and middle name is allowed")
                     ' **************************************************************************
                     ' Checks grade
                     ' **************************************************************************
-                    IntroductorySegment = Mid(IntroductorySegment, InStr(IntroductorySegment, ","))
+                    remainder = Mid(remainder, InStr(remainder, ","))
                     ' At this point the segment starts at the comma after the initials, here ",
                     ' CDR, USS X, 12345".
-                    If InStr(IntroductorySegment, ", ") = 0 Then
+                    If InStr(remainder, ", ") = 0 Then
                         LogMsg(ldStrLogType, "Failed", "", "", "A space must follow the comma preceding the rate/grade")
                     Else
                         ' Leaves "CDR, USS X, 12345". The grade ends at the next comma, so it
                         ' cannot contain one.
-                        IntroductorySegment = Mid(IntroductorySegment, InStr(IntroductorySegment, ",") + 2)
-                        If Len(IntroductorySegment) = 0 Then
+                        remainder = Mid(remainder, InStr(remainder, ",") + 2)
+                        If Len(remainder) = 0 Then
                             LogMsg(ldStrLogType, "Failed", "", "", "Must supply the reporting senior's rate/grade")
                         Else
-                            If InStr(IntroductorySegment, ",") = 0 Then
+                            If InStr(remainder, ",") = 0 Then
                                 LogMsg(ldStrLogType, "Failed", "", "", "Regular Reporting Senior rate/grade must be followed by a comma and the command of the reporting senior")
                             Else
-                                If InStr(IntroductorySegment, ", ") = 0 Then
+                                If InStr(remainder, ", ") = 0 Then
                                     LogMsg(ldStrLogType, "Failed", "", "", "A space must follow the comma preceding the reporting senior rate/grade")
                                 Else
                                     ' **************************************************************************
                                     ' Command
                                     ' **************************************************************************
-                                    IntroductorySegment = Mid(IntroductorySegment, InStr(IntroductorySegment, ",") + 2)
+                                    remainder = Mid(remainder, InStr(remainder, ",") + 2)
                                     ' Leaves "USS X, 12345". The command ends at the next comma.
-                                    If InStr(IntroductorySegment, ",") = 0 Then
+                                    If InStr(remainder, ",") = 0 Then
                                         LogMsg(ldStrLogType, "Failed", "", "", "Regular Reporting Senior command must be followed by a comma and the UIC of the reporting senior")
                                     Else
-                                        If InStr(IntroductorySegment, ", ") = 0 Then
+                                        If InStr(remainder, ", ") = 0 Then
                                             LogMsg(ldStrLogType, "Failed", "", "", "A space must follow the comma preceding the reporting senior command")
                                         Else
                                             ' **************************************************************************
                                             ' UIC
                                             ' **************************************************************************
-                                            IntroductorySegment = Mid(IntroductorySegment, InStr(IntroductorySegment, ",") + 2)
+                                            remainder = Mid(remainder, InStr(remainder, ",") + 2)
                                             ' "12345" passes. Only lengths over 5 fail; shorter
                                             ' values are not checked here.
-                                            If (Len(IntroductorySegment) > 5) Then LogMsg(ldStrLogType, "Failed", "", "", "Only the reporting senior UIC may follow the comma preceding the reporting senior command")
+                                            If (Len(remainder) > 5) Then LogMsg(ldStrLogType, "Failed", "", "", "Only the reporting senior UIC may follow the comma preceding the reporting senior command")
                                         End If
                                     End If
                                 End If
@@ -292,7 +292,7 @@ RET_CheckRrsInfo:
         ' Every offending occurrence is listed, repeats included. For example, "A-B-C" gives "'-',
         ' '-'".
         For i As Integer = 1 To Len(valueCheckStr)
-            If InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789 " & LegalCharacters, CStr(Mid(valueCheckStr, i, 1))) = 0 Then
+            If InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789 " & LegalCharacters, Mid(valueCheckStr, i, 1)) = 0 Then
                 If fragment.Length > 0 Then fragment.Append(", ")
                 fragment.Append("'" & Mid(valueCheckStr, i, 1) & "'")
             End If

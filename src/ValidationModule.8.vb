@@ -28,16 +28,16 @@ Partial Module ValidationModule
         ' check.
         rs.Close()
     End Sub
-    Private Function DateDiff15MonthsElegible(ByVal diffElegible As OleDb.OleDbDataReader) As Boolean
+    Private Function DateDiff15MonthsElegible(ByVal rs As OleDb.OleDbDataReader) As Boolean
 
         ' These exemptions return before the month count, so a rate ending in "CM", a CWO5 with a
         ' designator starting with "7" or a CAPT with one starting with "6" is never held to the
         ' 15-month limit.
-        If IsDBNull(diffElegible("rate")) = False AndAlso Len(Trim(diffElegible("rate"))) > 0 Then
-            If Right(Trim(diffElegible("rate")), 2) = "CM" Then
+        If IsDBNull(rs("rate")) = False AndAlso Len(Trim(rs("rate"))) > 0 Then
+            If Right(Trim(rs("rate")), 2) = "CM" Then
                 Return True
-            ElseIf IsDBNull(diffElegible("desig")) = False AndAlso Len(Trim(diffElegible("desig"))) > 0 Then
-                If (CStr(diffElegible("rate")) = "CWO5" AndAlso Left(Trim(diffElegible("desig")), 1) = "7") OrElse (CStr(diffElegible("rate")) = "CAPT" AndAlso Left(Trim(diffElegible("desig")), 1) = "6") Then
+            ElseIf IsDBNull(rs("desig")) = False AndAlso Len(Trim(rs("desig"))) > 0 Then
+                If (CStr(rs("rate")) = "CWO5" AndAlso Left(Trim(rs("desig")), 1) = "7") OrElse (CStr(rs("rate")) = "CAPT" AndAlso Left(Trim(rs("desig")), 1) = "6") Then
                     Return True
                 End If
             End If
@@ -46,7 +46,7 @@ Partial Module ValidationModule
         ' DateDiff with "m" counts calendar-month boundaries, not whole months. For example, 1 Jan
         ' 2020 to 30 Apr 2021 gives 15 and passes, although the period is almost 16 months; 31 Jan
         ' 2020 to 1 May 2021 gives 16 and fails.
-        If CInt(DateDiff("m", diffElegible("FromDate"), diffElegible("ToDate"))) > 15 Then
+        If CInt(DateDiff("m", rs("FromDate"), rs("ToDate"))) > 15 Then
             Return False
         Else
             Return True
