@@ -489,7 +489,7 @@ Partial Public Class NF_Eval
     End Sub
 
     Private Sub PrintSetupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintSetupToolStripMenuItem.Click
-        Dim pDialog As New PrintDialog()
+        Dim pDialog As New PrintDialog With {.PrinterSettings = EvalPrinterSettings}
         pDialog.ShowDialog()
     End Sub
 

@@ -161,6 +161,7 @@ Partial Public Module PrintModule
         ' document.
         Dim theDoc As New PrintDocument
         Dim thePrintDialog As New PrintDialog
+        theDoc.PrinterSettings = EvalPrinterSettings
         ' Attaching the document lets the dialog store the chosen printer and settings in
         ' theDoc.PrinterSettings before Print runs.
         thePrintDialog.Document = theDoc
@@ -182,6 +183,7 @@ Partial Public Module PrintModule
         PrintPage = 1
         Dim theDoc As New PrintDocument
         Dim thePrintDialog As New PrintDialog
+        theDoc.PrinterSettings = EvalPrinterSettings
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Evaluation Page 2"
         AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths
@@ -363,6 +365,7 @@ Partial Public Module PrintModule
         PrintPage = 1
         Dim theDoc As New PrintDocument
         Dim thePrintDialog As New PrintDialog
+        theDoc.PrinterSettings = EvalPrinterSettings
         thePrintDialog.Document = theDoc
         theDoc.DocumentName = "BELREBEX Evaluation"
         AddHandler theDoc.PrintPage, AddressOf PrintScale.Hundredths

@@ -100,10 +100,14 @@ Public Class PrintTests
                                NF_Eval.PrintToolStripMenuItem.PerformClick()
                                NF_Eval.PrintFrontPageToolStripMenuItem.PerformClick()
                                NF_Eval.PrintBackPageToolStripMenuItem.PerformClick()
-                               ' Print Setup only shows the printer dialog; it prints nothing.
+                               ' Print Setup prints nothing; the copies chosen there are the next print's.
                                Dim setup = Ui.Seen.Count
+                               Ui.Answer("Copies 2")
                                NF_Eval.PrintSetupToolStripMenuItem.PerformClick()
                                Assert.Equal({"Print|"}, Ui.Seen.Skip(setup))
+                               NF_Eval.PrintFrontPageToolStripMenuItem.PerformClick()
+                               Ui.Answer("Copies 1")
+                               NF_Eval.PrintSetupToolStripMenuItem.PerformClick()
                                NF_Eval.CloseToolStripMenuItem.PerformClick()
                                Screens.AddFitRep()
                                NF_FitRep.PrintToolStripMenuItem.PerformClick()
@@ -116,11 +120,12 @@ Public Class PrintTests
                            End Function)
         Assert.Equal(3, count)
         Assert.Equal(2, Ui.Seen.Skip(seen).Count(Function(m) m = "BELREBEX|Data has changed. You must save before you print."))
-        Dim pdfs = Printed.NewFiles(before, 9)
-        Assert.Equal({2, 1, 1, 2, 1, 1, 2, 1, 1}, pdfs.Select(Function(f) Printed.Pages(f)).ToArray())
+        Dim pdfs = Printed.NewFiles(before, 10)
+        Assert.Equal({2, 1, 1, 2, 1, 1, 2, 2, 1, 1}, pdfs.Select(Function(f) Printed.Pages(f)).ToArray())
         Assert.Contains("SMITH, JOHN Q", Printed.Text(pdfs(1), 1))
         Assert.Contains("DOE, JANE A", Printed.Text(pdfs(4), 1))
-        Assert.Contains("ROE, RICHARD", Printed.Text(pdfs(7), 1))
+        Assert.Contains("DOE, JANE A", Printed.Text(pdfs(6), 2))
+        Assert.Contains("ROE, RICHARD", Printed.Text(pdfs(8), 1))
     End Sub
 
     <Fact>

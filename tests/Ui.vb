@@ -15,7 +15,7 @@ Public Module Ui
     ''' <summary>Caption and message of every dialog answered, in order.</summary>
     Public ReadOnly Seen As New List(Of String)
 
-    ''' <summary>Queues the answers to the next dialogs: "Yes", "No", "OK", "Cancel", or a file path.</summary>
+    ''' <summary>Queues the answers to the next dialogs: "Yes", "No", "OK", "Cancel", a file path, or "Copies n" for a print dialog.</summary>
     Public Sub Answer(ParamArray replies() As String)
         SyncLock answers
             For Each r In replies
@@ -88,6 +88,10 @@ Public Module Ui
                 ' A file dialog: the path goes in its file name box, then Open or Save.
                 AllControls(f).Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = reply
                 reply = If(buttons.Any(Function(b) Label(b) = "Save"), "Save", "Open")
+            End If
+            If reply IsNot Nothing AndAlso reply.StartsWith("Copies ") Then
+                AllControls(f).OfType(Of NumericUpDown)().First().Value = CInt(reply.Substring(7))
+                reply = "OK"
             End If
             Dim target = buttons.FirstOrDefault(Function(b) Label(b) = reply)
             If target Is Nothing Then target = buttons.FirstOrDefault(Function(b) {"OK", "Print", "No", "Cancel"}.Contains(Label(b)))
