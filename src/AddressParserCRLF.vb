@@ -102,9 +102,10 @@ Public Class AddressParserCRLF
 
         ' Find where the State line is, if any.
         Dim stateLine As Integer = -1
-        For i As Integer = 0 To addressLines.Count - 1
-            ' The first line holding a standalone two-capital-letter word counts as the city/state
-            ' line; this is case-sensitive, so "va" doesn't match.
+        For i As Integer = addressLines.Count - 1 To 0 Step -1
+            ' The last line holding a standalone two-capital-letter word counts as the city/state
+            ' line, so a street line's "NE" or "PO" doesn't; this is case-sensitive, so "va" doesn't
+            ' match.
             If stateRegex.IsMatch(addressLines(i)) Then
                 stateLine = i
                 Exit For

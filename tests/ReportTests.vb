@@ -2,7 +2,7 @@
 ''' The Evaluation screen NF_Eval and the Fitness Report screen NF_FitRep, opened from NF_Main: a
 ''' report added from its folder's template, saved, listed, reopened, changed, New and Close; their
 ''' print and validate menus; the trait averages, promotion summary, Auto Summary, NOB and the
-''' periodic To Date.
+''' periodic To Date; the parser of a pasted address.
 ''' </summary>
 Public Class ReportTests
 
@@ -248,6 +248,14 @@ Public Class ReportTests
                    NF_Eval.CloseToolStripMenuItem.PerformClick()
                    NF_Main.Close()
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddressLinesGiveStreetCityStateZipPhoneAndDsn()
+        ' A two-capital word on a street line does not make it the city/state line.
+        Dim address As New AddressParserCRLF("100 NE MAIN ST" & vbCrLf & "PO BOX 7" & vbCrLf & "NORFOLK, VA 23511-1234" & vbCrLf & "757-555-1234 DSN 555-1234")
+        Assert.Equal({"100 NE MAIN ST", "PO BOX 7", "NORFOLK", "VA", "23511-1234", "757-555-1234", "555-1234"},
+                     {address.Address1, address.Address2, address.City, address.State, address.ZipCd, address.Phone, address.DSN})
     End Sub
 
     ' ---- helpers: the main screen on a folder, a user's click on a box
