@@ -277,6 +277,8 @@ Module MainControllerModule
                 oledbRdr.Close()
 
             Catch ex As Exception
+                ' A row that breaks off the listing must not leave the list's drawing suspended.
+                listView1.EndUpdate()
                 ' This HResult is the one treated as a database in the old format. Any other error
                 ' shows its own message.
                 If ex.HResult = -2147217904 Then

@@ -12,6 +12,7 @@ Public Class FolderTests
         AddReport(path, 2, "FitRep", "ADAMS ANN", "LT")
         Exec(path, "INSERT INTO Reports (Parent, ReportType, LastName, FirstName, MI, Rate, IsValidated) VALUES ('a 2', 'Chief', 'BROWN', 'CARL', 'D', 'BMC', 0)")
         AddReport(path, 3, "Eval", "OTHER ONE", "YN2")
+        Exec(path, "INSERT INTO Reports (Parent, FullName, IsValidated) VALUES ('a 3', 'NO TYPE', 0)")
         Ui.Run(Sub()
                    My.Settings.DBPath = path
                    NF_Main.Show()
@@ -28,6 +29,12 @@ Public Class FolderTests
                    ClickColumn(0)
                    Assert.Equal({"BM1", "BMC", "LT"}, Column(0))
                    Assert.Equal({"Eval", "Chief", "FitRep"}, Column(3))
+
+                   ' A row without a report type breaks off the listing with a message; the list draws again.
+                   Ui.Answer("OK")
+                   NF_Main.tvFolders.SelectedNode = root.Nodes(0)
+                   Assert.StartsWith("Error on Open Database|", Ui.Seen.Last())
+                   Assert.False(CBool(GetType(ListView).GetField("updating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(NF_Main.ListView1)))
                    NF_Main.Close()
                End Sub)
     End Sub
