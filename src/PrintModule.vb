@@ -31,7 +31,10 @@ Partial Public Module PrintModule
     ''' layouts.
     ''' </summary>
     Private PrintPage As Integer = 0
-    ''' <summary>The printer and options chosen in the Evaluation screen's Print Setup; its print jobs start from them.</summary>
+    ''' <summary>
+    ''' The printer and options chosen in the Evaluation screen's Print Setup; its print jobs start
+    ''' from them.
+    ''' </summary>
     Public EvalPrinterSettings As New PrinterSettings()
     Private ReadOnly VerticalDirection As New StringFormat With {
         .FormatFlags = StringFormatFlags.DirectionVertical
